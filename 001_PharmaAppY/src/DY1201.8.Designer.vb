@@ -1,0 +1,57 @@
+Partial Class DY1201
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tbrVitalRow04 As GrapeCity.Win.Containers.TableRow
+    Friend WithEvents tbrVitalRow05 As GrapeCity.Win.Containers.TableRow
+    Friend WithEvents tbrVitalRow06 As GrapeCity.Win.Containers.TableRow
+    Friend WithEvents cbxTypeG01 As System.Windows.Forms.ComboBox
+    Friend WithEvents GcLabel10 As GrapeCity.Win.Buttons.GcLabel
+    Friend WithEvents GdtSyohouYukoEd As GrapeCity.Win.Editors.GcDate
+    Friend WithEvents DropDownButton42 As GrapeCity.Win.Editors.DropDownButton
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents cbxTypeG06 As System.Windows.Forms.ComboBox
+    Friend WithEvents cbxTypeG05 As System.Windows.Forms.ComboBox
+    Friend WithEvents cbxTypeG04 As System.Windows.Forms.ComboBox
+    Friend WithEvents cbxTypeG03 As System.Windows.Forms.ComboBox
+    Friend WithEvents cbxTypeG02 As System.Windows.Forms.ComboBox
+    Friend WithEvents gccDateInvalidValidator As GrapeCity.Win.Editors.GcDateValidator
+    Friend WithEvents GcChkSub1 As GrapeCity.Win.Buttons.GcCheckBox
+    Friend WithEvents PnlSub1 As System.Windows.Forms.Panel
+    Friend WithEvents GcChkSub2 As GrapeCity.Win.Buttons.GcCheckBox
+    Friend WithEvents PnlSub2 As System.Windows.Forms.Panel
+    Friend WithEvents GcChkSub3 As GrapeCity.Win.Buttons.GcCheckBox
+    Friend WithEvents PnlSub3 As System.Windows.Forms.Panel
+    Friend WithEvents lblHindo As System.Windows.Forms.Label
+    Friend WithEvents cbxHindo As System.Windows.Forms.ComboBox
+    Friend WithEvents lblYakujousyoNo As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents lblNyukyosyaNm As System.Windows.Forms.Label
+    Friend WithEvents lblNyukyosyaNmT As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents dgvYakujo As System.Windows.Forms.DataGridView
+    Public WithEvents btnYakujoAdd As System.Windows.Forms.Button
+    Public WithEvents btnYakujoDelete As System.Windows.Forms.Button
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents UscKanjaInfo1 As PharmaLibClient.UscKanjaInfo
+    Public WithEvents btnKanjaSel As System.Windows.Forms.Button
+    Friend WithEvents GcChkCopy As GrapeCity.Win.Buttons.GcCheckBox
+    Friend WithEvents btnSyunoRireki As System.Windows.Forms.Button
+    Friend WithEvents gbxFukuyo As System.Windows.Forms.GroupBox
+    Friend WithEvents rdoRinji As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoTeiki As System.Windows.Forms.RadioButton
+    Friend WithEvents GccChkSyuno As GrapeCity.Win.Buttons.GcCheckBox
+    Friend WithEvents pnlSyunoInfo As System.Windows.Forms.Panel
+    Friend WithEvents lblSyunouS As System.Windows.Forms.Label
+    Friend WithEvents GdtSyunouS As GrapeCity.Win.Editors.GcDate
+    Friend WithEvents DropDownButton47 As GrapeCity.Win.Editors.DropDownButton
+    Friend WithEvents gccNumKeikaSNissu As GrapeCity.Win.Editors.GcNumber
+    Friend WithEvents lblKeikaSNissu As System.Windows.Forms.Label
+    Friend WithEvents gccNumSZanNissu As GrapeCity.Win.Editors.GcNumber
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents gccNumSyunoZanNissu As GrapeCity.Win.Editors.GcNumber
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents pnlSyuno As System.Windows.Forms.Panel
+End Class
