@@ -377,7 +377,7 @@ Partial Public Class DY1201
                 Dim wcboKubunG = CType(gccTblGaiyo.Controls("cbxTypeG" & b.ToString.PadLeft(2, "0"c)), ComboBox)
                 ' When either date is empty, the day span is 0, so only the start day is
                 ' processed.
-                wintYMD = If((Me.GdtSiyouSt.Value.HasValue And Me.GdtSiyouEd.Value.HasValue), DateDiff(DateInterval.Day, Me.GdtSiyouSt.Value, Me.GdtSiyouEd.Value), 0)
+                wintYMD = If((Me.GdtSiyouSt.Value.HasValue And Me.GdtSiyouEd.Value.HasValue), DateDiff(DateInterval.Day, Me.GdtSiyouSt.Value.Value, Me.GdtSiyouEd.Value.Value), 0)
                 Dim wcboHindoG = CType(gccTblGaiyo.Controls("cbxHindoG" & b.ToString.PadLeft(2, "0"c)), ComboBox)
                 Dim wcboJitenG = CType(gccTblGaiyo.Controls("cbxJitenG" & b.ToString.PadLeft(2, "0"c)), ComboBox)
 
@@ -394,7 +394,7 @@ Partial Public Class DY1201
                         For f As Integer = 0 To wintYMD
                             ' A frequency value of 0 would raise DivideByZeroException here.
                             If f Mod wintHindoG = 0 Then            '頻度チェック（０の場合頻度発生日）
-                                wstrNengappi = RemvdateStringSep(Format(DateAdd(DateInterval.Day, f, Me.GdtSiyouSt.Value), "yyyyMMdd"))  '年月日算出
+                                wstrNengappi = RemvdateStringSep(Format(DateAdd(DateInterval.Day, f, Me.GdtSiyouSt.Value.Value), "yyyyMMdd"))  '年月日算出
                                 wstrJitenG = wcboJitenG.SelectedValue
                                 Dim w_LstFukuyaku = From m_stuLstFukuyakuInfoData As StuFukuyakuInfoData In m_stuLstFukuyakuInfoData
                                                     Where m_stuLstFukuyakuInfoData.SyohouCD = m_strYakujousyoNo And

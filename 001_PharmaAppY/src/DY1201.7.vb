@@ -496,7 +496,7 @@ Partial Public Class DY1201
                 GdtFukuEd.Value = ConvertFunctions.ConvdateStringToDate(CalcFunctions.CalcAddDate((StringFunctions.LeftTrim(GdtFukuSt.Number, 8)), (gccNumNissu.Text - 1) * (nHindo)))
 
                 '服用期間の経過日数を取得
-                Me.m_nKeikaDays = DateDiff(DateInterval.Day, GdtFukuEd.Value, ConvertFunctions.ConvdateStringToDate(m_strTaisyoDate))
+                Me.m_nKeikaDays = DateDiff(DateInterval.Day, GdtFukuEd.Value.Value, ConvertFunctions.ConvdateStringToDate(m_strTaisyoDate))
             Else
                 GdtFukuEd.Number = 0
             End If

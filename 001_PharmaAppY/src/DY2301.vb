@@ -111,7 +111,7 @@ Partial Public Class DY2301
         Return retStuDicKmk
     End Function
 
-    Private Structure StuPeriod
+    Friend Structure StuPeriod
         Dim dteStart As DateTime
         Dim dteEnd As DateTime
     End Structure
@@ -123,20 +123,24 @@ Partial Public Class DY2301
     ''' day 29 in a 29-day month. With no item checked both ends stay at DateTime's default.
     ''' </summary>
     Private Function GetStuPeriod() As StuPeriod
+        Return GetStuPeriod(gccRdoPeriodDay.Checked, gccRdoPeriodWeek.Checked, gccRdoPeriodMonth.Checked, m_strTaisyoDate)
+    End Function
+
+    Friend Shared Function GetStuPeriod(bDay As Boolean, bWeek As Boolean, bMonth As Boolean, m_strTaisyoDate As String) As StuPeriod
         Dim retStuPeriod As New StuPeriod With {
             .dteStart = New DateTime,
             .dteEnd = New DateTime
             }
         Dim dteWk As DateTime
         Select Case True
-            Case gccRdoPeriodDay.Checked
+            Case bDay
                 retStuPeriod.dteStart = ConvertDateTime(m_strTaisyoDate, "000000")
                 retStuPeriod.dteEnd = ConvertDateTime(m_strTaisyoDate, "235959")
-            Case gccRdoPeriodWeek.Checked
+            Case bWeek
                 dteWk = ConvertDateTime(m_strTaisyoDate, "000000")
                 retStuPeriod.dteStart = dteWk.AddDays(-6)
                 retStuPeriod.dteEnd = ConvertDateTime(m_strTaisyoDate, "235959")
-            Case gccRdoPeriodMonth.Checked
+            Case bMonth
                 Dim dteMnthStt As DateTime = ConvertDateTime(m_strTaisyoDate, "000000")
                 retStuPeriod.dteStart = New DateTime(dteMnthStt.Year, dteMnthStt.Month, 1, dteMnthStt.Hour, dteMnthStt.Minute, dteMnthStt.Second)
                 dteMnthStt = ConvertDateTime(m_strTaisyoDate, "235959")
@@ -180,7 +184,7 @@ Partial Public Class DY2301
         ' フィールドフィルター
         Dim strWkField = cmbField.SelectedValue
         ercQuery = FilterByField(strWkField, ercQuery)
-        ercQuery = FilterByPeriod(ercQuery)
+        ercQuery = FilterByPeriod(ercQuery, GetStuPeriod())
         ' 周期ごとに集約
         Select Case m_enmShrinkMode
             Case EnmShrinkMode.Latest
@@ -209,8 +213,7 @@ Partial Public Class DY2301
     ''' <summary>
     ''' 期間でクエリを絞込します
     ''' </summary>
-    Private Function FilterByPeriod(ercQuery As IEnumerable(Of DSetIchiran.FY2300Row)) As IEnumerable(Of DSetIchiran.FY2300Row)
-        Dim stuPrd As StuPeriod = GetStuPeriod()
+    Friend Shared Function FilterByPeriod(ercQuery As IEnumerable(Of DSetIchiran.FY2300Row), stuPrd As StuPeriod) As IEnumerable(Of DSetIchiran.FY2300Row)
         Dim dteStart As DateTime = stuPrd.dteStart
         Dim dteEnd As DateTime = stuPrd.dteEnd
         ' The lambda runs only when the query is enumerated, in CopyToDtbChart, so a bad 測定年月日
@@ -472,7 +475,7 @@ Partial Public Class DY2301
         Dim imgPrtImage As System.Drawing.Bitmap = PharmaLibUtility.ImageModule.CaptureControl(Me.Chart1, 1)
         Dim objReport As New RY2301(imgPrtImage, Me.gccLblPeriodo.Text, Me.m_stuDispKanjaInfo)
         Dim dlgReport As New PharmaLibClient.DlgReport(objReport)
-        SetDialog(Me, dlgReport)
+        c_frmParent.SetDialog(Me, dlgReport)
     End Sub
 
 
@@ -578,7 +581,7 @@ Partial Public Class DY2301
         Catch ex As Exception
             AddExceptionInfo(ex)
             OutputException(Me, ex)
-            CloseFormForException(Me)
+            c_frmParent.CloseFormForException(Me)
         End Try
     End Sub
 

@@ -96,6 +96,7 @@ Public NotInheritable Class FY0000
             If Not ClientModules.IsInternetAvail() Then
                 Call ClientModules.CustomMsgBox(My.Resources.CM_X_NetUnavail)
                 Call ClientModules.ExitApplication()
+                Exit Sub
             End If
 
 
@@ -106,6 +107,7 @@ Public NotInheritable Class FY0000
                     '-- ローカル設定の呼び出し
                     Call ClientDefines.c_clsSetting.LoadSetting(strPrimaryUpdateUrl, strSecondaryUpdateUrl)
                 End Sub)
+            ClientDefines.c_strApiBaseUrl = ClientDefines.c_clsSetting.ApiBaseUrl
 
 
             AddLogArea("Settingファイル読み込み完了")

@@ -19,10 +19,9 @@ Partial Public Class FY1100
         End If
 
         Dim kanafilter = uscKanaFilter1.GetSelectedKana()
-        ' The kana range is applied on every call, and both ends are inclusive. Rows whose reading
-        ' falls outside First..Last are dropped even when no facility is chosen.
+        ' The kana filter is applied on every call, even when no facility is chosen.
         ienQuery = From drwItem In ienQuery
-                   Where drwItem.利用者カナ >= kanafilter.First And drwItem.利用者カナ <= kanafilter.Last
+                   Where FilterByKana(drwItem.利用者カナ, kanafilter)
 
         ' This value is matched against the Case strings below and is also used as the column name
         ' for drwItem(strSort). Sort keys must therefore equal DataTable column names.

@@ -109,7 +109,7 @@ Partial Public Class FY2100
 
         Dim astKana = uscKanaFilter1.GetSelectedKana()
         ienQuery = From drwItem As DSetIchiran.FY2100Row In ienQuery _
-                    Where Functions.GetKanaFilterSelIdx(astKana, drwItem("利用者カナ"))
+                    Where FilterByKana(drwItem("利用者カナ"), astKana)
 
 
         ' The value must match a Case label below; a sort entry added to InitCmbSort without a

@@ -67,6 +67,20 @@ Partial Public Class FY2100
 
     End Function
 
+    ''' <summary>
+    ''' 患者一覧の取得
+    ''' </summary>
+    Private Sub dk()
+        m_stuLstRiyousyaIchiran = ClsWebApiOfT(Of PharmaLibGlobal.StuRiyousyaIchiranData).GetLstData(CreateApiUrl(m_strCstApiUrlGetKanja, m_strTaisyoDate, c_strKikanCode))
+    End Sub
+
+    ''' <summary>
+    ''' 対象日のバイタル情報(患者ごとの最新)の取得
+    ''' </summary>
+    Private Sub dl()
+        m_stuLstVitalInfo = ClsWebApiOfT(Of PharmaLibGlobal.StuVitalInfoData).GetLstData(CreateApiUrl(m_strCstApiUrlGetVital, m_strTaisyoDate, c_strKikanCode))
+    End Sub
+
 #End Region
 
 #Region "イベント処理"

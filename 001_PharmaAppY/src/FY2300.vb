@@ -87,7 +87,7 @@ Partial Public Class FY2300
         Dim ercQuery As IEnumerable(Of DSetIchiran.FY2300Row) = m_dtbAllPage.AsEnumerable
 
         '対象期間指定
-        ercQuery = FilterByPeriod(ercQuery)
+        ercQuery = DY2301.FilterByPeriod(ercQuery, DY2301.GetStuPeriod(gccRdoPeriodDay.Checked, gccRdoPeriodWeek.Checked, gccRdoPeriodMonth.Checked, m_strTaisyoDate))
 
         'ソート項目指定
         Dim strSortItem As Object = Me.cbxSort.SelectedItem.Value

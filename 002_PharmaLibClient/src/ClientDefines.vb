@@ -241,6 +241,8 @@ Public Module ClientDefines
         ''' 就寝時
         ''' </summary>
         Syusin = 4
+        ''' <summary>Syusinと同じ</summary>
+        Syushin = Syusin
         ''' <summary>
         ''' 毎回
         ''' </summary>
@@ -249,6 +251,8 @@ Public Module ClientDefines
         ''' その他
         ''' </summary>
         etc = 9
+        ''' <summary>etcと同じ</summary>
+        Sonota = etc
 
     End Enum
     ''' <summary>
@@ -269,6 +273,19 @@ Public Module ClientDefines
 
         YakkyokuToShisetsu = 1      '　薬局→施設
 
+        Shisetsu = ShisetsuToYakkyoku   '　施設→薬局と同じ
+
+    End Enum
+    ''' <summary>連絡区分　施設→薬局</summary>
+    Public Const RENRAKUTYPE_SHISETSU As EnmRenrakuType = EnmRenrakuType.ShisetsuToYakkyoku
+    ''' <summary>連絡区分　薬局→施設</summary>
+    Public Const RENRAKUTYPE_YAKKYOKU As EnmRenrakuType = EnmRenrakuType.YakkyokuToShisetsu
+    ''' <summary>
+    ''' アクセス権限レベル
+    ''' </summary>
+    Public Enum enuAccessLevel
+        ''' <summary>管理者(権限レベルの最上位)</summary>
+        admin = 5
     End Enum
     ''' <summary>
     ''' 画面モードの列挙
@@ -278,6 +295,14 @@ Public Module ClientDefines
         Shinki = 1
         ''' <summary>変更</summary>
         Hensyu = 2
+        ''' <summary>Shinkiと同じ</summary>
+        NewMode = Shinki
+        ''' <summary>Hensyuと同じ</summary>
+        HenkouMode = Hensyu
+        ''' <summary>Shinkiと同じ</summary>
+        emAdd = Shinki
+        ''' <summary>Hensyuと同じ</summary>
+        emEdit = Hensyu
     End Enum
     ''' <summary>
     ''' DB処理区分
@@ -298,6 +323,14 @@ Public Module ClientDefines
         delete = 4
         ''' <summary>追加変更</summary>
         AddModify = 5
+        ''' <summary>処理(Modifyと同じ)</summary>
+        SyoriFlg = Modify
+        ''' <summary>追加(Addと同じ)</summary>
+        AddFlg = Add
+        ''' <summary>修正なし(Readと同じ)</summary>
+        NoSyuseiFlg = Read
+        ''' <summary>消し(deleteと同じ)</summary>
+        KesiFlg = delete
     End Enum
     ''' <summary>
     ''' コントロールプロパティ種別
@@ -314,6 +347,16 @@ Public Module ClientDefines
         SelectedIndex = 1
         ''' <summary>テキストボックス判定用</summary>
         Text = 2
+        ''' <summary>Defと同じ</summary>
+        Auto = Def
+        ''' <summary>Defと同じ</summary>
+        NUMBER = Def
+        ''' <summary>Defと同じ</summary>
+        enmValue = Def
+        ''' <summary>SelectedIndexと同じ</summary>
+        COMBO_BOX = SelectedIndex
+        ''' <summary>Textと同じ(コンボボックスは項目の文字列で選択)</summary>
+        SelectedItem = Text
     End Enum
 
 #End Region

@@ -23,6 +23,47 @@ Public Module ClientModules
     End Sub
 
     ''' <summary>
+    ''' ログイン。アカウント・ユーザーID・パスワードをサーバーで照合し、ログイン情報を設定する
+    ''' </summary>
+    ''' <returns>True...ログイン成功 / False...ログイン不可(理由を表示済み)</returns>
+    Public Function Login(ByVal strUserID As String, ByVal strPassword As String, ByVal strAccount As String,
+                          ByVal enmAppType As GlobalDefines.EnmAppType) As Boolean
+
+        '-- ログイン前なので仮トークンで照合する
+        Dim strUrl As String = CreateApiUrl("AC0010/CheckLoginUser?Tdate={0}&Account={1}&UID={2}&Password={3}",
+                                            Format(Now, "yyyyMMdd"), Uri.EscapeDataString(strAccount), Uri.EscapeDataString(strUserID),
+                                            Uri.EscapeDataString(EncryptModule.EncryptPassword(strPassword)))
+        Dim strGetData As String = ""
+        Dim strError As String = ""
+        Call New ClsAuthorizationWebAPI(ClsCheckLogin.cWebAPIP, True).GetDataFromWebAPI(strUrl, ClsWebApi.GetProvisionalToken(), strError, strGetData)
+
+        Dim objResult As Newtonsoft.Json.Linq.JObject = Newtonsoft.Json.Linq.JObject.Parse(strGetData)
+        If Not CBool(objResult("Result")) Then
+            CustomMsgBox(My.Resources.CM_W_LoginFailed, ConvertFunctions.ConvStr(objResult("Message")))
+            Return False
+        End If
+
+        '-- アカウントのパスワード(WebAPI接続用)を復号
+        Dim objMdbPass As New ClsMdbPass
+        objMdbPass.Decrypt(ConvertFunctions.ConvStr(objResult("AccessPass")), "パスワード")
+
+        c_strKikanCode = ConvertFunctions.ConvStr(objResult("KikanCode"))
+        c_strAccessID = strAccount
+        c_strAccessPass = objMdbPass.DecPassword
+        c_stuOperator = New StuOperator With {
+            .strAccountID = strAccount,
+            .strOPID = ConvertFunctions.ConvStr(objResult("OPID")),
+            .strOPCD = ConvertFunctions.ConvStr(objResult("OPCD")),
+            .strOPName = ConvertFunctions.ConvStr(objResult("OPName")),
+            .nAccessLevel = CInt(objResult("KengenLv")),
+            .bIslogined = True
+        }
+
+        Return True
+
+    End Function
+
+    ''' <summary>
     ''' ログアウト確認
     ''' </summary>
     ''' <returns></returns>
@@ -159,6 +200,10 @@ Public Module ClientModules
     End Sub
 
     Public Sub WriteExceptionLog(objException As Exception)
+
+        '-- テンプディレクトリのログファイルに追記する
+        System.IO.File.AppendAllText(c_strTempDir & "PharmaAppY_Exception.log",
+                                     Now.ToString("yyyy/MM/dd HH:mm:ss") & vbCrLf & objException.ToString() & vbCrLf & vbCrLf)
 
     End Sub
     ''' <summary>

@@ -268,6 +268,15 @@ Public Class ClsIchiranManager
         LeftMiddle
         RightMiddle
         CenterMiddle
+        LeftCenter = LeftMiddle
+        alCenter = CenterMiddle
+        alLeft = LeftMiddle
+        alRight = RightMiddle
+        alTopLeft = LeftTop
+        Center = CenterMiddle
+        Right = RightMiddle
+        Left = LeftMiddle
+        LeftFixed = LeftMiddle
     End Enum
 
 End Class

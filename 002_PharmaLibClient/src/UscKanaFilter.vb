@@ -12,6 +12,7 @@ Public Class UscKanaFilter
         Ya
         Ra
         Wa
+        アカサタナ = All
     End Enum
     ''' <summary>
     ''' 頭文字ボタンがクリックされたときに発生

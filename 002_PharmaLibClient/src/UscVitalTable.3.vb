@@ -9,11 +9,6 @@ Partial Public Class UscVitalTable
         EditSwichable = 1
         NotEditable = 2
     End Enum
-
-    ''' <summary>
-    ''' 画面の状態
-    ''' </summary>
-    Public Property TableState As EnmTableState
 #End Region
 
 #Region "Method"
