@@ -19,10 +19,10 @@ Public Class ClsVersions
     Public Property VersionPharmaWebApi As String = ""
 
     ''' <summary>
-    ''' 実行中のアセンブリからバージョン情報を読み込む
+    ''' 実行ファイルのアセンブリと各ライブラリからバージョン情報を読み込む
     ''' </summary>
-    Public Sub New()
-        Dim asmApp As Assembly = Assembly.GetEntryAssembly()
+    ''' <param name="asmApp">実行ファイル(プログラム)のアセンブリ</param>
+    Public Sub New(ByVal asmApp As Assembly)
         If asmApp IsNot Nothing Then
             Dim verApp As Version = asmApp.GetName().Version
             FileNamePharmaApp = Path.GetFileName(asmApp.Location)

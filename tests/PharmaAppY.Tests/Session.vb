@@ -6,7 +6,8 @@ Imports System.Configuration
 ''' </summary>
 Public NotInheritable Class Session
 
-    Public Const Port As Integer = 18090
+    ''' <summary>スタンドインのポート(PHARMA_TEST_PORTで変更可)</summary>
+    Public Shared ReadOnly Port As Integer = CInt(If(Environment.GetEnvironmentVariable("PHARMA_TEST_PORT"), "18090"))
     Public Const Account As String = "yakkyoku@example.jp"
     Public Shared ReadOnly Property BaseUrl As String = "http://127.0.0.1:" & Port & "/"
 
@@ -25,7 +26,7 @@ Public NotInheritable Class Session
                 objSettings("strCstSettingPrimaryUrl") = BaseUrl & "Setting/PharmaAppY.json"
                 objSettings("strCstSettingSecondaryUrl") = BaseUrl & "Setting/PharmaAppY.json"
                 ClientDefines.c_objAppMySettings = objSettings
-                ClientDefines.c_clsVersions = New ClsVersions
+                ClientDefines.c_clsVersions = New ClsVersions(GetType(PharmaAppY.FY0000).Assembly)
                 ClientDefines.c_clsSetting.LoadSetting(BaseUrl & "Setting/PharmaAppY.json", "")
                 ClientDefines.c_strApiBaseUrl = ClientDefines.c_clsSetting.ApiBaseUrl
             End If

@@ -92,9 +92,9 @@ Public NotInheritable Class Ui
     Public Shared Function Field(target As Object, strName As String) As Object
         Dim t = target.GetType()
         While t IsNot Nothing
-            Dim f = t.GetField(strName, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.DeclaredOnly)
+            Dim f = t.GetField(strName, BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.DeclaredOnly)
             If f IsNot Nothing Then Return f.GetValue(target)
-            Dim p = t.GetProperty(strName, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.DeclaredOnly)
+            Dim p = t.GetProperty(strName, BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.DeclaredOnly)
             If p IsNot Nothing Then Return p.GetValue(target)
             t = t.BaseType
         End While

@@ -8,7 +8,7 @@ Namespace My
 
         Private Sub MyApplication_Startup(sender As Object, e As ApplicationServices.StartupEventArgs) Handles Me.Startup
             '-- バージョン情報とアプリ種別をClientDefines/GlobalDefinesに設定
-            ClientDefines.c_clsVersions = New ClsVersions
+            ClientDefines.c_clsVersions = New ClsVersions(GetType(MyApplication).Assembly)
             GlobalDefines.g_nAppType = GlobalDefines.EnmAppType.PharmaApp
             GlobalDefines.g_strExeName = My.Application.Info.AssemblyName
         End Sub
