@@ -150,7 +150,6 @@ Partial Class FY0020
         Me.btnAccount.TabIndex = 144
         Me.btnAccount.Text = "アカウント設定"
         Me.btnAccount.UseVisualStyleBackColor = True
-        Me.btnAccount.Visible = False
         '
         'FY0020
         '

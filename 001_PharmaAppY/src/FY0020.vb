@@ -4,9 +4,6 @@ Imports PharmaLibClient
 Imports PharmaLibGlobal
 Imports PharmaLibClient.FrmParent
 
-''' <summary>
-''' btnAccount is hidden at design time, and nothing in this class makes it visible.
-''' </summary>
 Public Class FY0020
 
     '=====================================================================

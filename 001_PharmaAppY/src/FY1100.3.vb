@@ -15,7 +15,7 @@ Partial Public Class FY1100
         Dim strShisetsuFilter As String = CStr(cbxShisetsuFilter.SelectedItem.Key)
         If (strShisetsuFilter <> "") Then   '絞込対象の施設が設定されている場合
             ienQuery = From drwItem In ienQuery
-                       Where drwItem.施設名 = strShisetsuFilter
+                       Where drwItem.施設コード = strShisetsuFilter
         End If
 
         Dim kanafilter = uscKanaFilter1.GetSelectedKana()

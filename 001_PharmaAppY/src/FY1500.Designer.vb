@@ -297,7 +297,7 @@ Partial Class FY1500
         '
         '起
         '
-        Me.起.DataPropertyName = "起"
+        Me.起.DataPropertyName = "起床"
         DataGridViewCellStyle6.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         Me.起.DefaultCellStyle = DataGridViewCellStyle6
         Me.起.HeaderText = "起"

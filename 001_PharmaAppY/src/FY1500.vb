@@ -806,7 +806,7 @@ Public Class FY1500
             m_clsArrSyohoYakuzaiInf(intYakuNo).strJkbnFuka = ConvStr(r.時点区分付加情報, "")
             m_clsArrSyohoYakuzaiInf(intYakuNo).strHindoSbt = ConvStr(r.頻度種別, "")
             m_clsArrSyohoYakuzaiInf(intYakuNo).strHindo = r.頻度
-            m_clsArrSyohoYakuzaiInf(intYakuNo).strHindoSbt = r.休薬頻度種別
+            m_clsArrSyohoYakuzaiInf(intYakuNo).strKHindoSbt = r.休薬頻度種別
             m_clsArrSyohoYakuzaiInf(intYakuNo).strKHindo = r.休薬頻度
             m_clsArrSyohoYakuzaiInf(intYakuNo).nKNissu = r.休薬日数
             m_clsArrSyohoYakuzaiInf(intYakuNo).strGaiyo = r.概説
@@ -1091,11 +1091,12 @@ Public Class FY1500
         Dim strError As String = ""
         Dim objResult As Object = ""
         ExecSelectQueryFromWebAPI(strGetPath, comandObject, strError, objResult)
-        ' A 10-character maximum has its last three characters incremented. Any other result, or
-        ' none at all, starts the numbering at "001" after the working date.
+        ' An 11-character maximum (yyyyMMdd + 3 digits) has its last three characters incremented,
+        ' zero-padded. Any other result, or none at all, starts the numbering at "001" after the
+        ' working date.
         If Not objResult Is Nothing Then
-            If objResult(0).Item("Value1").ToString.Length = 10 Then
-                strSyohoCDMax = m_TaisyoDate & CStr(CInt(RightTrim(ConvStr(objResult(0).Item("Value1"), ""), 3) + 1))
+            If objResult(0).Item("Value1").ToString.Length = 11 Then
+                strSyohoCDMax = m_TaisyoDate & Format(CInt(RightTrim(ConvStr(objResult(0).Item("Value1"), ""), 3) + 1), "000")
             Else
                 strSyohoCDMax = m_TaisyoDate & "001"
             End If
@@ -1376,7 +1377,7 @@ Public Class FY1500
 
             Dim row As DSetCommon.TT_処方薬剤情報Row = Nothing
             Dim r As DSetCommon.TT_処方薬剤情報Row() = CType(m_dtbTT_処方薬剤情報.Select(
-                        "行コード='" & dgvIchiran.SelectedRows.Item(0).Cells.Item(0).Value & "'"), DSetCommon.TT_処方薬剤情報Row())
+                        "行コード='" & CType(dgvIchiran.SelectedRows.Item(0).DataBoundItem, DataRowView).Item("RowNO") & "'"), DSetCommon.TT_処方薬剤情報Row())
             If r.Count > 0 Then
                 row = r(0)
 
@@ -1513,16 +1514,12 @@ Public Class FY1500
     Private Sub dgvIchiran_RowEnter(ByVal sender As System.Object,
                             ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvIchiran.RowEnter
 
-        Dim drDispRow() As DSetIchiran.FY0210_YRow
-
         Try
-            For Each dgvrRowItem As DataGridViewRow In dgvYakujo.SelectedRows()  ' 選択している行は、常に1行であることが条件
-
-                drDispRow = CType(m_dtbDispYakuzai.Select("RowNo='" & dgvrRowItem.Cells.Item("colRowNo").Value & "'"), FY0210_YRow())
-                If drDispRow.Length > 0 Then
-                    m_strRowNo = CStr(drDispRow(0).Item("RowNo"))
-                End If
-            Next
+            ' 入った薬剤行の行コード（RowNO）
+            Dim drvItem As DataRowView = TryCast(dgvIchiran.Rows(e.RowIndex).DataBoundItem, DataRowView)
+            If drvItem IsNot Nothing Then
+                m_strRowNo = CStr(drvItem.Item("RowNO"))
+            End If
 
         Catch ex As Exception
             AddExceptionInfo(ex)

@@ -497,7 +497,7 @@ Module SetDatatableDataCommon
             objRows.コード種別1 = ConvStr(jsonData(i).item("YCdSbt1"))
             objRows.コード1 = ConvStr(jsonData(i).item("YCd1"))
             objRows.コード種別2 = ConvStr(jsonData(i).item("YCdSbt2"))
-            objRows.コード2 = ConvStr(jsonData(i).item("YCd21"))
+            objRows.コード2 = ConvStr(jsonData(i).item("YCd2"))
             objRows.薬品名称 = ConvStr(jsonData(i).item("YakuNm"))
             objRows.識別 = ConvStr(jsonData(i).item("YakuSb"))
             objRows.色 = ConvStr(jsonData(i).item("YakuCl"))
@@ -521,7 +521,7 @@ Module SetDatatableDataCommon
             objRows.休薬頻度 = ConvStr(jsonData(i).item("KHindo"))
             ' Day and count fields go through CInt, so a missing or non-numeric value stops the
             ' load with an exception.
-            objRows.休薬日数 = CStr(CInt(jsonData(i).item("Knissu")))
+            objRows.休薬日数 = CStr(CInt(jsonData(i).item("KNissu")))
             objRows.日数 = CStr(CInt(jsonData(i).item("Nissu")))
             objRows.回数 = CStr(CInt(jsonData(i).item("Kaisu")))
             objRows.概説 = ConvStr(jsonData(i).item("Gaiyo"))

@@ -66,7 +66,12 @@ Public Class ClsUpdater
             objClient.DownloadFile(strPackageUrl, strPackageFile)
         End Using
 
-        Process.Start(strPackageFile)
+        '-- パッケージを起動する(Unix系ではシェルスクリプトのパッケージ)
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            Process.Start("sh",  & strPackageFile & )
+        Else
+            Process.Start(strPackageFile)
+        End If
 
     End Sub
 

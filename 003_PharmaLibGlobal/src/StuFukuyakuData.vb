@@ -465,6 +465,8 @@ Public Class ClsSyohoYakuzaiInfData
     Public strHindoSbt As String
     ''' <summary>頻度</summary>
     Public strHindo As String
+    ''' <summary>休薬頻度種別</summary>
+    Public strKHindoSbt As String
     ''' <summary>休薬頻度</summary>
     Public strKHindo As String
     ''' <summary>休薬日数</summary>

@@ -559,10 +559,8 @@ Partial Public Class ApiServer
             Dim jobNew As New JObject
             For Each prp As JProperty In jobRec.Properties()
                 If prp.Name = "nSecNo" OrElse prp.Name = "nFlg" Then Continue For
-                '型の接頭辞を外し、読み出し側の名前（YCd21, Knissu）に合わせる
+                '型の接頭辞を外した名前で持つ（strYCd2→YCd2, nKNissu→KNissu）
                 Dim strName As String = Regex.Replace(prp.Name, "^(str|n|d|b)(?=[A-Z])", "")
-                If strName = "YCd2" Then strName = "YCd21"
-                If strName = "KNissu" Then strName = "Knissu"
                 jobNew(strName) = prp.Value.DeepClone()
             Next
             If S(jobRec, "nFlg") = "4" Then

@@ -69,9 +69,9 @@ Public Class ApiServer
         {"Vitals", "{SistuCD:'',RiyouCD:'',Nengappi:'',Jikoku:'',DevID:'',Myaku:'',Hketsu:'',Lketsu:'',Taion:'',Spo2:''," &
                    "Komoku1:'',Komoku2:'',Komoku3:'',Komoku4:'',Komoku5:'',Comment:'',NReJikou:''}"},
         {"VitalTitles", "{Jiyu:false,Name:'',Unit:'',MinVal:0,MaxVal:100}"},
-        {"Yakuzai", "{SistuCD:'',RiyouCD:'',SyohoCD:'',RowCD:'',KbnCD:'',KuSbtCD:'',YCdSbt1:'',YCd1:'',YCdSbt2:'',YCd21:'',YakuNm:'',YakuSb:'',YakuCl:''," &
+        {"Yakuzai", "{SistuCD:'',RiyouCD:'',SyohoCD:'',RowCD:'',KbnCD:'',KuSbtCD:'',YCdSbt1:'',YCd1:'',YCdSbt2:'',YCd2:'',YakuNm:'',YakuSb:'',YakuCl:''," &
                     "PictIn:'',Pict:'',Syohoryo:0,Fukuyoryo:0,JKisyo:0,JAsa:0,JHiru:0,JYuu:0,JSyushin:0,JEtc:0,JKbn:'',JkbnFuka:'',HindoSbt:'',Hindo:''," &
-                    "KHindoSbt:'',KHindo:'',Knissu:0,Nissu:0,Kaisu:0,Gaiyo:'',Sayo:'',Tokucho:'',Chuui:'',Kouno:'',Yoho:'',Fukusayo:''}"}
+                    "KHindoSbt:'',KHindo:'',KNissu:0,Nissu:0,Kaisu:0,Gaiyo:'',Sayo:'',Tokucho:'',Chuui:'',Kouno:'',Yoho:'',Fukusayo:''}"}
     }
 
     ''' <summary>提供する最新バージョン（Startの前に設定。Nothingならseedのまま）</summary>
