@@ -75,6 +75,9 @@ Partial Public Class DY1201
                     .GSdate = IIf(GdtSiyouSt.Number = 0, "", LeftTrim(GdtSiyouSt.Number, 8))
                     '頓服使用終了日時
                     .GEdate = IIf(GdtSiyouEd.Number = 0, "", LeftTrim(GdtSiyouEd.Number, 8))
+                Else
+                    .GSdate = ""
+                    .GEdate = ""
                 End If
 
                 '当日指示チェック
@@ -83,6 +86,10 @@ Partial Public Class DY1201
                     .TSdate = IIf(GdtYukoSt.Number = 0, "", LeftTrim(GdtYukoSt.Number, 8))
                     .TEdate = IIf(GdtYukoEd.Number = 0, "", LeftTrim(GdtYukoEd.Number, 8))
                     .Kaisu = Me.gccNumKaisu.Text
+                Else
+                    .TSdate = ""
+                    .TEdate = ""
+                    .Kaisu = ""
                 End If
 
                 ' These fields are set whatever the checkboxes say.
@@ -330,7 +337,8 @@ Partial Public Class DY1201
                     Dim w_LstFukuyaku = From m_stuLstFukuyakuInfoData As StuFukuyakuInfoData In m_stuLstFukuyakuInfoData
                                         Where m_stuLstFukuyakuInfoData.SyohouCD = m_strYakujousyoNo And
                                         m_stuLstFukuyakuInfoData.Nengappi = wstrNengappi And
-                                        m_stuLstFukuyakuInfoData.JitenCD = w_strJitenCD
+                                        m_stuLstFukuyakuInfoData.JitenCD = w_strJitenCD And
+                                        m_stuLstFukuyakuInfoData.Kbn = "1"
 
                     If w_LstFukuyaku.Count > 0 Then
                         With w_LstFukuyaku(0)
@@ -360,6 +368,7 @@ Partial Public Class DY1201
                         wstuFukuyakuInfoData.Cflg = "0"
                         wstuFukuyakuInfoData.KsyubtCD = "0"
                         wstuFukuyakuInfoData.nFlg = 3
+                        wstuFukuyakuInfoData.No = m_stuLstFukuyakuInfoData.Count + 1
                         m_stuLstFukuyakuInfoData.Add(wstuFukuyakuInfoData)
                     End If
                 Next
@@ -399,7 +408,8 @@ Partial Public Class DY1201
                                 Dim w_LstFukuyaku = From m_stuLstFukuyakuInfoData As StuFukuyakuInfoData In m_stuLstFukuyakuInfoData
                                                     Where m_stuLstFukuyakuInfoData.SyohouCD = m_strYakujousyoNo And
                                                     m_stuLstFukuyakuInfoData.Nengappi = wstrNengappi And
-                                                    m_stuLstFukuyakuInfoData.JitenCD = wstrJitenG
+                                                    m_stuLstFukuyakuInfoData.JitenCD = wstrJitenG And
+                                                    m_stuLstFukuyakuInfoData.Kbn = "5"
                                 If w_LstFukuyaku.Count > 0 Then
                                     With w_LstFukuyaku(0)
                                         Dim wo As Integer = w_LstFukuyaku(0).No - 1
@@ -437,6 +447,7 @@ Partial Public Class DY1201
                                     wstuFukuyakuInfoData.Cflg = "0"
                                     wstuFukuyakuInfoData.KsyubtCD = wcboKubunG.SelectedValue
                                     wstuFukuyakuInfoData.nFlg = 3
+                                    wstuFukuyakuInfoData.No = m_stuLstFukuyakuInfoData.Count + 1
                                     m_stuLstFukuyakuInfoData.Add(wstuFukuyakuInfoData)
                                 End If
                             End If
@@ -471,6 +482,15 @@ Partial Public Class DY1201
                 Next
             End If
         End If
+
+        ' 内服・外用の記録で今回の入力に当たらなかったもの（外した時点・期間外の日）は削除する
+        For j As Integer = 0 To m_stuLstFukuyakuInfoData.Count - 1
+            Dim wstuOld As StuFukuyakuInfoData = m_stuLstFukuyakuInfoData(j)
+            If wstuOld.SyohouCD = m_strYakujousyoNo AndAlso wstuOld.nFlg = 0 AndAlso (wstuOld.Kbn = "1" OrElse wstuOld.Kbn = "5") Then
+                wstuOld.nFlg = 4
+                m_stuLstFukuyakuInfoData(j) = wstuOld
+            End If
+        Next
 
         '副作用情報データをデータテーブルにセット
         Dim intLoopCount As Integer = 0

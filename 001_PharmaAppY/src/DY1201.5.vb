@@ -69,6 +69,7 @@ Partial Public Class DY1201
                         strCtrlName = CStr(i) & "1"
                     End If
                     Dim linqResultData = From m_stuLstFukuyakuInfoData In Me.m_stuLstFukuyakuInfoData
+                                         Where m_stuLstFukuyakuInfoData.SyohouCD = strSyohouCD AndAlso m_stuLstFukuyakuInfoData.Kbn = "1" AndAlso m_stuLstFukuyakuInfoData.JitenCD = strCtrlName
                     If linqResultData.Count > 0 Then
                         Call SaveValueToDictionaly(strCtrlName, CSng(ConvStr(linqResultData(0).Josu, "0")), m_dctJiten)
                     End If
@@ -76,6 +77,7 @@ Partial Public Class DY1201
                     For j As Integer = 1 To 9
                         strCtrlName = CStr(i) & CStr(j)
                         Dim linqResultData = From m_stuLstFukuyakuInfoData In Me.m_stuLstFukuyakuInfoData
+                                             Where m_stuLstFukuyakuInfoData.SyohouCD = strSyohouCD AndAlso m_stuLstFukuyakuInfoData.Kbn = "1" AndAlso m_stuLstFukuyakuInfoData.JitenCD = strCtrlName
                         If linqResultData.Count > 0 Then
                             Call SaveValueToDictionaly(strCtrlName, CSng(ConvStr(linqResultData(0).Josu, "0")), m_dctJiten)
                         End If

@@ -200,7 +200,7 @@ Partial Public Class DY1201
 #End Region
 
 #Region "保存ボタンを押下時のイベント"
-    Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
+    Private Async Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
         Try
             '入力チェックを行う
             If Not CheckPostData() Then Exit Sub
@@ -216,7 +216,7 @@ Partial Public Class DY1201
             m_bSyohoInfoChange = ClientFunctions.CheckInputUpdate(Me, m_dctControl)
 
             '処方情報をサーバーにPostする。
-            PostDataAsync()
+            Await PostDataAsync()
 
             '新規モードだったら時間系コントロールを使用不能に
             If m_isAddMode Then SetAddTimeCtrlEnable(True)

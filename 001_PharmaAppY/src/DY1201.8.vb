@@ -91,10 +91,8 @@ Partial Public Class DY1201
     End Function
 
     ''' <summary>登録ボタン処理</summary>
-    Public Async Sub PostDataAsync()
+    Public Async Function PostDataAsync() As Task
 
-        ' Being Async Sub, this cannot be awaited, so the rethrown exception surfaces on the UI
-        ' context rather than at the caller.
         Try
 
             ShowLoading(Me)
@@ -122,7 +120,7 @@ Partial Public Class DY1201
             Throw New Exception(MakeExceptionMsg(2), ex)
         End Try
 
-    End Sub
+    End Function
 
     ''' <summary>削除処理</summary>
     Public Async Function DeleteDataAsync() As Task

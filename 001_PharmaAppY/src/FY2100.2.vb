@@ -233,6 +233,7 @@ Partial Public Class FY2100
                 drwAdd.測定項目3 = ConvertStr(stuVtInfoData.Komoku3)
                 drwAdd.測定項目4 = ConvertStr(stuVtInfoData.Komoku4)
                 drwAdd.測定項目5 = ConvertStr(stuVtInfoData.Komoku5)
+                drwAdd.連絡情報 = ConvertStr(stuVtInfoData.NReJikou)
 
                 ' Marks the row Unchanged, so the copies made later with ImportRow carry no Added
                 ' state.

@@ -58,6 +58,8 @@ Public Structure StuVitalInfoData
     Public Komoku5 As String
     ''' <summary>対応メモ</summary>
     Public Comment As String
+    ''' <summary>連絡情報</summary>
+    Public NReJikou As String
 End Structure
 
 ''' <summary>

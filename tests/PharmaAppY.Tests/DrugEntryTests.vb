@@ -14,7 +14,7 @@ Public Class DrugEntryTests
                           frm.SetRiyousyaCD = strRiyouCD
                           frm.SetTaisyoDay = strDate
                           ClientDefines.c_frmParent.UnsetActiveForm()
-                          ClientDefines.c_frmParent.SetForm(frm, New ClsFormSetting(True))
+                          ClientDefines.c_frmParent.SetForm(frm, New FrmParent.ClsFormSetting(True))
                           Return frm
                       End Function)
     End Function
