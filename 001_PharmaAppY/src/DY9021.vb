@@ -22,6 +22,7 @@ Public Class DY9021
     Private m_enmMode As EnmMode                        ''処理モード
     Private m_clsArrPostMasterData() As ClsLoginInfData = Nothing   ''送信データ配列
     Private m_strBeforeUID As String = ""               ''変更前ユーザID
+    Private m_bRootFlg As Boolean = False               ''ルート管理者フラグ
     ''' <summary>
     ''' Passed to every SetLoadDataToControl call in the constructors, then to CheckInputUpdate to
     ''' tell whether anything was edited.
@@ -129,6 +130,7 @@ Public Class DY9021
 
             ' Keeping the loaded ID lets an unchanged ID skip the duplicate check on save.
             m_strBeforeUID = strId
+            m_bRootFlg = bRootFlg
 
             'bRootFlg=true時(rootユーザーの場合)の入力制限
             If bRootFlg = True Then
@@ -191,7 +193,7 @@ Public Class DY9021
             m_clsArrPostMasterData(0).strOpName = Me.gccTbxName.Text   'オペレーター名称
             m_clsArrPostMasterData(0).strBiko = Me.gccTbxBiko.Text     '備考
             m_clsArrPostMasterData(0).strUseFlg = ConvBooleanToNum(chkUse.Checked)        '使用可能フラグ
-            m_clsArrPostMasterData(0).strRootFlg = "0"   '管理者フラグ　ROOT:1
+            m_clsArrPostMasterData(0).strRootFlg = CStr(ConvBooleanToNum(m_bRootFlg))   '管理者フラグ　ROOT:1
             m_clsArrPostMasterData(0).strOPCD = tbxCode.Text
             m_clsArrPostMasterData(0).strRegisterOPCD = c_stuOperator.strOPCD
 

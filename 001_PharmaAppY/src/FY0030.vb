@@ -249,7 +249,7 @@ Public Class FY0030
         End Try
     End Sub
 
-    Private Sub btnRegist_Click(sender As Object, e As EventArgs) Handles btnRegist.Click
+    Private Async Sub btnRegist_Click(sender As Object, e As EventArgs) Handles btnRegist.Click
         Try
             '入力必須、形式チェック
             If CheckPostData() = False Then
@@ -261,9 +261,7 @@ Public Class FY0030
                 Exit Sub
             End If
 
-            ' PostDataAsync is not awaited, so the Catch here does not see exceptions thrown after
-            ' its first Await.
-            PostDataAsync()
+            Await PostDataAsync()
 
             Exit Sub
         Catch ex As Exception
@@ -312,7 +310,7 @@ Public Class FY0030
     End Function
 
     '非同期処理　アカウント情報送信
-    Async Sub PostDataAsync()
+    Async Function PostDataAsync() As Task
 
         Try
             ShowLoading(Me)
@@ -323,7 +321,7 @@ Public Class FY0030
 
             CustomMsgBox(My.Resources.Resources.CM_I_Saved)
 
-            Exit Sub
+            Exit Function
 
         Catch ex As Exception
 
@@ -335,7 +333,7 @@ Public Class FY0030
         End Try
 
 
-    End Sub
+    End Function
 
     '''<summary>
     '''▼SetCmnDtbsFromJson（サーバーからパスワードを取得する――非同期）
@@ -394,7 +392,7 @@ Public Class FY0030
 
             AddExceptionInfo(ex)
             OutputException(Me, ex)
-            Me.Close()
+            c_frmParent.CloseFormForException(Me)
         End Try
     End Sub
 

@@ -380,7 +380,7 @@ Public Class FY9020
         Try
             Dim intRow As Integer = e.RowIndex
             If e.ColumnIndex = 0 Then
-                dgvMaster.Rows(intRow).Cells(0).Value = intRow + 1
+                e.Value = intRow + 1
             End If
 
             'パスワードは伏字で表示する

@@ -258,7 +258,7 @@ Partial Public Class ApiServer
                                             {"Value3", ""}, {"Value4", ""}, {"Value5", ""}})
     End Function
 
-    ''' <summary>POST AC9020/PostLoginUserInfo：(strKikanCD, strOPCD) で追加・更新（ルートフラグは保持）</summary>
+    ''' <summary>POST AC9020/PostLoginUserInfo：(strKikanCD, strOPCD) で追加・更新</summary>
     Private Function PostLoginUserInfo(ByVal r As ClsReq) As Object
         Dim lstRec As List(Of JObject) = ArrBody(r)
         For Each jobRec As JObject In lstRec
@@ -269,12 +269,10 @@ Partial Public Class ApiServer
             If lstOp.Any(Function(o) S(o, "OPCD") <> strOPCD AndAlso SameId(S(o, "UserID"), S(jobRec, "strUserID"))) Then
                 Throw New ClsApiException(409, "ユーザーID " & S(jobRec, "strUserID") & " は既に使用されています。")
             End If
-            Dim jobOld As JObject = lstOp.FirstOrDefault(Function(o) S(o, "OPCD") = strOPCD)
-            Dim bRoot As Boolean = ToBool(jobRec("strRootFlg")) OrElse (jobOld IsNot Nothing AndAlso ToBool(jobOld("RootFlg")))
             Dim jobNew As JObject = Map(jobRec, "KikanCD,OPCD,UserID,Password,OpName,Biko,KiSbtCD,RegisterOPCD")
             jobNew("KengenLv") = CInt(Val(S(jobRec, "nKengenLv")))
             jobNew("UseFlg") = ToBool(jobRec("strUseFlg"))
-            jobNew("RootFlg") = bRoot
+            jobNew("RootFlg") = ToBool(jobRec("strRootFlg"))
             Upsert("Operators", jobNew, "KikanCD,OPCD")
         Next
         Return New JValue(lstRec.Count)

@@ -100,6 +100,7 @@ Public Class LibraryPartsTests
                End Sub)
         Threading.Thread.Sleep(1000)
         Diagnostics.Process.Start("import", "-window root /tmp/libparts_2.png").WaitForExit()
+        IO.File.WriteAllText("/tmp/libparts_vals.txt", Ui.Run(Function() uvt.GetValByRowIdx(3) & "|" & uvt.CtlArrVal(3).Value.ToString() & "|" & uvt.GetValByRowIdx(0) & "|" & uvt.gccLblMemoCnt.Text & "|" & uvt.GetCtlGccTimeStart().Text & "|" & uvt.GetCtlGccTimeStart().Value.ToString()))
         Ui.Run(Sub() frm.Close())
         For Each t In {GetType(FrmDebugSetting), GetType(PharmaAppY.FrmDebugShow)}
             Dim f2 = Ui.Run(Function()

@@ -1,6 +1,0 @@
-''' <summary>
-''' ログ出力の共通処理
-''' ※FY2300.3.vb が Imports しているが、呼ばれているメンバーはない。
-''' </summary>
-Public Module LogFunctions
-End Module

@@ -1,0 +1,125 @@
+Imports Newtonsoft.Json.Linq
+
+''' <summary>
+''' DY1201 (処方薬時点情報入力) opened from FY1100's 編集 and 新規 buttons, with DY1211 (患者選択) and DY1231 (収納日一覧).
+''' </summary>
+<Collection("UI")>
+Public Class PrescriptionEditorTests
+
+    Private Shared ReadOnly m_strToday As String = Today.ToString("yyyyMMdd")
+
+    Private Shared Function D(nDays As Integer) As String
+        Return Today.AddDays(nDays).ToString("yyyyMMdd")
+    End Function
+
+    ''' <summary>臨時の内服処方（開始が2日前、7日分）と、その時点strJitenの服薬記録をストアに作る</summary>
+    Private Shared Sub AddPrescription(strSistuCD As String, strRiyouCD As String, strCode As String, strJiten As String, Optional bTaken As Boolean = False)
+        SyncLock Session.Server.SyncRoot
+            CType(Session.Server.Store("Syohosen"), JArray).Add(New JObject From {
+                {"SistuCD", strSistuCD}, {"RiyouCD", strRiyouCD}, {"SyohouCD", strCode}, {"SyohouDate", D(-2)}, {"SHdate", D(-2)},
+                {"SSdate", D(-2)}, {"SEdate", D(4)}, {"GSdate", ""}, {"GEdate", ""}, {"TSdate", ""}, {"TEdate", ""}, {"SYEdate", D(4)},
+                {"Nisuu", "7"}, {"Kaisu", ""}, {"FukuHindo", "1"}, {"TeikiyakuFlg", False}, {"IryouKCD", "1341000011"},
+                {"TokkiJiko", ""}, {"Yakuzaishi", "桜井 薫"}, {"nFlg", 0}})
+            For i As Integer = -2 To 4
+                CType(Session.Server.Store("Fukuyaku1"), JArray).Add(New JObject From {
+                    {"SistuCD", strSistuCD}, {"RiyouCD", strRiyouCD}, {"SyohouCD", strCode}, {"Nengappi", D(i)}, {"JitenCD", strJiten},
+                    {"sikiCD", 1}, {"Kbn", "1"}, {"Josu", 1}, {"Sflg", If(bTaken AndAlso i < 0, "1", "0")}, {"Cflg", "0"}, {"KsyubtCD", "0"},
+                    {"JitenMemo", ""}, {"nFlg", 0}})
+            Next
+        End SyncLock
+    End Sub
+
+    ''' <summary>メニューから服薬状況一覧(FY1100)を開き、一覧が出るまで待つ</summary>
+    Private Shared Function OpenFY1100(Optional strUser As String = "admin", Optional strPass As String = "admin123") As PharmaAppY.FY1100
+        Dim frmMenu = Session.Login(strUser, strPass)
+        Ui.Run(Sub() frmMenu.btnFukuyaku.PerformClick())
+        Assert.True(Ui.WaitFor(Function() TypeOf Session.Active() Is PharmaAppY.FY1100))
+        Dim frm = CType(Session.Active(), PharmaAppY.FY1100)
+        Assert.True(Ui.WaitFor(Function() frm.gccTblIchiran.Controls.Cast(Of Control).Any(Function(c) c.Name.StartsWith("lblYakujousyoNo") AndAlso c.Text <> "")))
+        Return frm
+    End Function
+
+    ''' <summary>FY1100の一覧で処方コードの行のラベル（名前の頭strPrefix）</summary>
+    Private Shared Function RowLabel(frm As PharmaAppY.FY1100, strCode As String, strPrefix As String) As Control
+        Return Ui.Run(Function()
+                          Dim lbl = frm.gccTblIchiran.Controls.Cast(Of Control).FirstOrDefault(Function(c) c.Name.StartsWith("lblYakujousyoNo") AndAlso c.Text = strCode)
+                          If lbl Is Nothing Then Return Nothing
+                          Return frm.gccTblIchiran.Controls(strPrefix & lbl.Name.Substring("lblYakujousyoNo".Length))
+                      End Function)
+    End Function
+
+    ''' <summary>モーダルを開くボタンを、UIスレッドに積んで押す（押した側はダイアログが閉じるまで戻らないため）</summary>
+    Private Shared Sub ClickLater(btn As Control)
+        Ui.Run(Sub() btn.BeginInvoke(New Action(Sub() CType(btn, Button).PerformClick())))
+    End Sub
+
+    ''' <summary>開いて読込が済んだDY1201</summary>
+    Private Shared Function WaitDY1201() As PharmaAppY.DY1201
+        Assert.True(Ui.WaitFor(Function()
+                                   Dim f = Application.OpenForms.OfType(Of PharmaAppY.DY1201).LastOrDefault()
+                                   Return f IsNot Nothing AndAlso f.Visible AndAlso Not CBool(Ui.Field(f, "m_bSyokika"))
+                               End Function))
+        Return Ui.Run(Function() Application.OpenForms.OfType(Of PharmaAppY.DY1201).Last())
+    End Function
+
+    ''' <summary>一覧の編集ボタンで処方を開く</summary>
+    Private Shared Function OpenEdit(frm As PharmaAppY.FY1100, strCode As String) As PharmaAppY.DY1201
+        Dim btn = RowLabel(frm, strCode, "btnYakujoEdit")
+        Assert.NotNull(btn)
+        ClickLater(btn)
+        Return WaitDY1201()
+    End Function
+
+    Private Shared Function CheckedTimings(frm As PharmaAppY.DY1201) As String
+        Return Ui.Run(Function() String.Join(",", frm.gccTblJiten.Controls.OfType(Of CheckBox).Where(Function(c) c.Name.StartsWith("chkTeiki") AndAlso c.Checked).
+                                                  Select(Function(c) c.Name.Substring(8)).OrderBy(Function(s) s)))
+    End Function
+
+    Private Shared Sub CloseDY1201(frm As PharmaAppY.DY1201)
+        Ui.Run(Sub() frm.btnBack.PerformClick())
+        Assert.True(Ui.WaitFor(Function() Not frm.Visible))
+    End Sub
+
+    <Fact>
+    Public Sub Edit_ChangeDaysAndTiming_Save_ComesBackOnReopenAndInList()
+        Dim strCode = D(-2) & "101"
+        AddPrescription("0002", "000005", strCode, "12")
+        Dim frmList = OpenFY1100()
+
+        Dim frm = OpenEdit(frmList, strCode)
+        '-- 保存した時点（朝食後）だけにチェック
+        Assert.Equal("12", CheckedTimings(frm))
+        Assert.Equal("7", Ui.Run(Function() frm.gccNumNissu.Text))
+
+        Ui.TakeMessages()
+        Ui.Run(Sub()
+                   frm.gccNumNissu.Text = "5"
+                   Ui.Invoke(frm, "gccNumNissu_LostFocus", frm.gccNumNissu, EventArgs.Empty)
+                   frm.chkTeiki12.Checked = False
+                   CType(frm.gccTblJiten.Controls("chkTeiki32"), CheckBox).Checked = True
+                   frm.btnSave.PerformClick()
+               End Sub)
+        Assert.True(Ui.WaitFor(Function() Ui.Messages.Any(Function(m) m.Contains("保存しました"))))
+        Assert.True(Ui.WaitFor(Function() Not CBool(Ui.Field(frm, "m_bSyokika")) AndAlso frm.Visible))
+
+        Dim jobPres = Session.Table("Syohosen").Cast(Of JObject).Single(Function(p) CStr(p("SyohouCD")) = strCode)
+        Assert.Equal("5", CStr(jobPres("Nisuu")))
+        Assert.Equal(D(2), CStr(jobPres("SEdate")))
+        Dim lstDose = Session.Table("Fukuyaku1").Cast(Of JObject).Where(Function(f) CStr(f("SyohouCD")) = strCode).ToList()
+        Assert.Equal({"32"}, lstDose.Select(Function(f) CStr(f("JitenCD"))).Distinct().ToArray())
+        Assert.Equal(5, lstDose.Count)
+        Assert.Equal("32", CheckedTimings(frm))
+
+        '-- 閉じると一覧が読み直され、夕に○、朝は -
+        CloseDY1201(frm)
+        Assert.True(Ui.WaitFor(Function() RowLabel(frmList, strCode, "lblTeikiyaku4")?.Text = "○"))
+        Assert.Equal("-", RowLabel(frmList, strCode, "lblTeikiyaku2").Text)
+
+        '-- 開き直しても同じ
+        Dim frm2 = OpenEdit(frmList, strCode)
+        Assert.Equal("32", CheckedTimings(frm2))
+        Assert.Equal("5", Ui.Run(Function() frm2.gccNumNissu.Text))
+        CloseDY1201(frm2)
+    End Sub
+
+End Class
