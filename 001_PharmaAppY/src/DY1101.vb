@@ -152,7 +152,7 @@ Public Class DY1101
             ' Exceptions are handled here and not rethrown, so the caller's Await returns
             ' normally.
             OutputException(Me, ex, My.Resources.CM_X_Exception, "服薬連絡事項(薬局=>施設)送信")
-            c_frmParent.CloseFormForException(Me)
+            Me.Close()
 
         Finally
             HideLoading(Me)

@@ -354,13 +354,13 @@ Public Class DlgExceptionMsg
         m_dteErrOccur = Now
         Me.TopMost = True
         gccHeadingContainer.IsExpanded = False
-        Me.Height = m_nCstDetailHideHight
+        Me.Height = ScaleHight(m_nCstDetailHideHight)
 
-        Me.MinimumSize = New Size(800, m_nCstDetailHideHight)
+        Me.MinimumSize = New Size(800, ScaleHight(m_nCstDetailHideHight))
         ' The collapsed size of 800x300 equals the minimum and the expanded size of 1300x800
         ' equals the maximum. The literal 800s match m_nCstDetailHideWidth and
         ' m_nCstDetailShowHight and must stay in step with them.
-        Me.MaximumSize = New Size(m_nCstDetailShowWidth, 800)
+        Me.MaximumSize = New Size(m_nCstDetailShowWidth, ScaleHight(800))
 
         'ログインされていない=ログイン画面発生の場合
         If c_stuOperator.bIslogined = False AndAlso c_strApiBaseUrl = "" Then
@@ -385,12 +385,17 @@ Public Class DlgExceptionMsg
     Private Sub gccHeadingContainer_IsExpandedChanged(sender As Object, e As EventArgs) Handles gccHeadingContainer.IsExpandedChanged
         If gccHeadingContainer.IsExpanded Then
             Me.Width = m_nCstDetailShowWidth
-            Me.Height = 800
+            Me.Height = ScaleHight(800)
         Else
             Me.Width = 800
-            Me.Height = m_nCstDetailHideHight
+            Me.Height = ScaleHight(m_nCstDetailHideHight)
         End If
     End Sub
+
+    ''' <summary>高さをフォントによる自動スケーリングに合わせる(デザイン時のAutoScaleDimensionsの高さは12)</summary>
+    Private Function ScaleHight(ByVal nHight As Integer) As Integer
+        Return CInt(nHight * Me.CurrentAutoScaleDimensions.Height / 12.0F)
+    End Function
 
     ''' <summary>フォームの表示履歴を表示する</summary>
     ''' <param name="sender">呼び出し元オブジェクト(フォーム名)</param>

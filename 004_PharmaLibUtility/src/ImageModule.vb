@@ -17,7 +17,15 @@ Public Module ImageModule
         Dim nHeight As Integer = Math.Max(1, ctlTarget.Height)
 
         Using bmpFull As New Bitmap(nWidth, nHeight)
-            ctlTarget.DrawToBitmap(bmpFull, New Rectangle(0, 0, nWidth, nHeight))
+            If TypeOf ctlTarget Is Form AndAlso ctlTarget.Visible Then
+                '-- 表示中のフォームは画面から取り込む(MonoのDrawToBitmapは子コントロールを描かない)
+                Dim rctScreen As Rectangle = If(ctlTarget.Parent Is Nothing, ctlTarget.Bounds, ctlTarget.Parent.RectangleToScreen(ctlTarget.Bounds))
+                Using grpFull As Graphics = Graphics.FromImage(bmpFull)
+                    grpFull.CopyFromScreen(rctScreen.Location, Point.Empty, New Size(nWidth, nHeight))
+                End Using
+            Else
+                ctlTarget.DrawToBitmap(bmpFull, New Rectangle(0, 0, nWidth, nHeight))
+            End If
 
             Dim nScaledWidth As Integer = Math.Max(1, CInt(Math.Round(nWidth * dScale)))
             Dim nScaledHeight As Integer = Math.Max(1, CInt(Math.Round(nHeight * dScale)))

@@ -86,4 +86,30 @@ Public Class AccountRegistrationTests
         Assert.Equal("ひまわり薬局 新宿店", Ui.Run(Function() CType(ClientDefines.c_frmParent.GetActiveForm(), PharmaAppY.FY0020).lblShisetuName.Text))
     End Sub
 
+    <Fact>
+    Public Sub Search_ServerUnreachable_ReturnsToMenu()
+        Dim frmMenu = Session.Login()
+        Ui.Run(Sub() frmMenu.btnAccount.PerformClick())
+        Dim frm = CType(Session.Active(), PharmaAppY.FY0030)
+        Dim strBase = ClientDefines.c_strApiBaseUrl
+        Try
+            ClientDefines.c_strApiBaseUrl = "http://127.0.0.1:1/"
+            Ui.Run(Sub()
+                       frm.CbxSrcTodoufuken.SelectedValue = "13"
+                       Ui.Invoke(frm, "CbxSrcTodoufuken_SelectionChangeCommitted", frm.CbxSrcTodoufuken, EventArgs.Empty)
+                       frm.btnSearch.PerformClick()
+                   End Sub)
+            '-- 閉じた画面が残って何も映らない、にはならない
+            Assert.True(Ui.WaitFor(Function()
+                                       For Each dlg In Application.OpenForms.OfType(Of DlgExceptionMsg).ToList()
+                                           dlg.Close()
+                                       Next
+                                       Return TypeOf ClientDefines.c_frmParent.GetActiveForm() Is PharmaAppY.FY0020
+                                   End Function))
+            Assert.True(Ui.Run(Function() frmMenu.Visible))
+        Finally
+            ClientDefines.c_strApiBaseUrl = strBase
+        End Try
+    End Sub
+
 End Class

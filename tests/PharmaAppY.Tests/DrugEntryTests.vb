@@ -27,15 +27,39 @@ Public Class DrugEntryTests
     <Fact>
     Public Sub Explore()
         Dim frm = OpenFY1500("000001", m_strToday)
-        Shot("open")
-        Threading.Thread.Sleep(2000)
-        Ui.Run(Sub() frm.Refresh())
-        Shot("open2")
-        Console.WriteLine("cell=" & Ui.Run(Function() CStr(frm.dgvYakujo.Rows(0).Cells(3).FormattedValue) & "|" & CStr(frm.dgvIchiran.Rows(0).Cells(4).FormattedValue)))
-        Console.WriteLine("hdr=" & Ui.Run(Function() frm.dgvYakujo.ColumnHeadersHeight & " " & frm.dgvYakujo.Rows(0).Height & " " & frm.dgvIchiran.Rows(0).Height))
-        Dim lst = Ui.TakeMessages()
-        Console.WriteLine("MSG: " & String.Join(" | ", lst))
-        Console.WriteLine("rows syohou=" & Ui.Run(Function() frm.dgvYakujo.Rows.Count) & " yakuzai=" & Ui.Run(Function() frm.dgvIchiran.Rows.Count))
+        Ui.TakeMessages()
+        '-- 新規で DY1501 を開く(モーダル)
+        Ui.Run(Sub() frm.BeginInvoke(Sub() frm.btnNew.PerformClick()))
+        Assert.True(Ui.WaitFor(Function() Ui.OpenForm("DY1501") IsNot Nothing AndAlso Ui.OpenForm("DY1501").Visible))
+        Dim dlg = CType(Ui.OpenForm("DY1501"), PharmaAppY.DY1501)
+        Shot("dy1501")
+        Ui.Run(Sub()
+                   dlg.cbxFukuSbt.SelectedValue = "5"
+               End Sub)
+        Console.WriteLine("gaiyo kinds=" & Ui.Run(Function() dlg.cbxKusuriSbt.Items.Count))
+        Ui.Run(Sub()
+                   dlg.cbxFukuSbt.SelectedValue = "1"
+               End Sub)
+        Console.WriteLine("naifuku kinds=" & Ui.Run(Function() dlg.cbxKusuriSbt.Items.Count))
+        Ui.Run(Sub()
+                   dlg.cbxKusuriSbt.SelectedValue = "01"
+                   dlg.tbxYakuName.Text = "テスト錠"
+                   dlg.GtxAsa.Text = "1"
+                   dlg.GtxYuu.Text = "1"
+                   dlg.GtxSyohoRyo.Text = "3"
+               End Sub)
+        Shot("dy1501b")
+        Ui.Run(Sub() dlg.btnSave.PerformClick())
+        Assert.True(Ui.WaitFor(Function() Not dlg.Visible))
+        Console.WriteLine("MSG1: " & String.Join(" | ", Ui.TakeMessages()))
+        Console.WriteLine("rows yakuzai=" & Ui.Run(Function() frm.dgvIchiran.Rows.Count))
+        Ui.Run(Sub() frm.btnSave.PerformClick())
+        Console.WriteLine("MSG2: " & String.Join(" | ", Ui.TakeMessages()))
+        Console.WriteLine("active=" & Session.Active()?.Name)
+        Console.WriteLine("YAKUZAI " & Session.Table("Yakuzai").ToString(Newtonsoft.Json.Formatting.None))
+        Dim f1 = Session.Table("Fukuyaku1")
+        Console.WriteLine("FUKU " & f1.Where(Function(x) CStr(x("RiyouCD")) = "000001").Count())
+        Console.WriteLine("SYOHO " & Session.Table("Syohosen").Where(Function(x) CStr(x("RiyouCD")) = "000001").Count())
     End Sub
 
 End Class

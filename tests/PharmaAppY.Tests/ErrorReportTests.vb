@@ -52,6 +52,8 @@ Public Class ErrorReportTests
     <Fact>
     Public Sub LoggedIn_DialogShowsDetails_SendStoresReport()
         Dim frmMenu = Session.Login("admin", "admin123")
+        '-- 画面が描かれてから(キャプチャは画面から取り込む)
+        Thread.Sleep(1000)
         Dim strMark = Guid.NewGuid().ToString("N")
         Dim tskOutput As Task = Nothing
         Dim dlg = OpenDialog(frmMenu, RaiseInScreen(strMark), tskOutput)
@@ -88,7 +90,15 @@ Public Class ErrorReportTests
         Assert.Contains("LibClient", CStr(jobRec("strVersions")))
         '-- 画面キャプチャ(Base64の画像)
         Using stm As New IO.MemoryStream(Convert.FromBase64String(CStr(jobRec("strScreenshot"))))
-            Assert.True(Image.FromStream(stm).Width > 0)
+            Dim bmp As New Bitmap(stm)
+            Dim hsColors As New HashSet(Of Integer)
+            For x = 0 To bmp.Width - 1
+                For y = 0 To bmp.Height - 1
+                    hsColors.Add(bmp.GetPixel(x, y).ToArgb())
+                Next
+            Next
+            '-- 背景だけでなくボタンや文字も写っている
+            Assert.True(hsColors.Count > 100, "colors: " & hsColors.Count)
         End Using
 
         '-- 例外ログにも残る

@@ -76,42 +76,4 @@ Public Class LibraryPartsTests
         End Try
     End Sub
 
-    <Fact>
-    Public Sub Tmp_Screens()
-        Dim uvt As UscVitalTable = Nothing
-        Dim frm = Ui.Run(Function()
-                             uvt = New UscVitalTable
-                             Dim f = ShowOnForm(uvt)
-                             uvt.SetValidate(0, 0, 30D, 200D)
-                             uvt.SetValidate(3, 1, 34D, 42D)
-                             uvt.TableState = UscVitalTable.EnmTableState.EditSwichable
-                             Return f
-                         End Function)
-        Threading.Thread.Sleep(1000)
-        Diagnostics.Process.Start("import", "-window root /tmp/libparts_1.png").WaitForExit()
-        Ui.Run(Sub() uvt.GetCtlGccBtnTimeStart().PerformClick())
-        Ui.Run(Sub()
-                   uvt.GetCtlGccTbxMemo().Text = "朝食前"
-                   frm.ActiveControl = uvt.CtlArrVal(3)
-                   uvt.CtlArrVal(3).Text = "36.55"
-                   frm.ActiveControl = uvt.CtlArrVal(0)
-                   uvt.CtlArrVal(0).Text = "250"
-                   frm.ActiveControl = uvt.CtlArrVal(1)
-               End Sub)
-        Threading.Thread.Sleep(1000)
-        Diagnostics.Process.Start("import", "-window root /tmp/libparts_2.png").WaitForExit()
-        IO.File.WriteAllText("/tmp/libparts_vals.txt", Ui.Run(Function() uvt.GetValByRowIdx(3) & "|" & uvt.CtlArrVal(3).Value.ToString() & "|" & uvt.GetValByRowIdx(0) & "|" & uvt.gccLblMemoCnt.Text & "|" & uvt.GetCtlGccTimeStart().Text & "|" & uvt.GetCtlGccTimeStart().Value.ToString()))
-        Ui.Run(Sub() frm.Close())
-        For Each t In {GetType(FrmDebugSetting), GetType(PharmaAppY.FrmDebugShow)}
-            Dim f2 = Ui.Run(Function()
-                                Dim f As Form = CType(Activator.CreateInstance(t), Form)
-                                f.Show()
-                                Return f
-                            End Function)
-            Threading.Thread.Sleep(800)
-            Diagnostics.Process.Start("import", "-window root /tmp/libparts_" & t.Name & ".png").WaitForExit()
-            Ui.Run(Sub() f2.Close())
-        Next
-    End Sub
-
 End Class
