@@ -1607,7 +1607,7 @@ Public Class DSetCommon
             Me.Columns.Add("頻度", GetType(String))
             Me.Columns.Add("休薬頻度種別", GetType(String))
             Me.Columns.Add("休薬頻度", GetType(String))
-            Me.Columns.Add("休薬日数", GetType(String))
+            Me.Columns.Add("休薬日数", GetType(String)).DefaultValue = "0"     'DY1501で追加した行も送信時にCIntされる
             Me.Columns.Add("日数", GetType(String))
             Me.Columns.Add("回数", GetType(String))
             Me.Columns.Add("概説", GetType(String))
@@ -1617,7 +1617,7 @@ Public Class DSetCommon
             Me.Columns.Add("効能", GetType(String))
             Me.Columns.Add("用法", GetType(String))
             Me.Columns.Add("副作用", GetType(String))
-            Me.Columns.Add("フラグ", GetType(Integer))
+            Me.Columns.Add("フラグ", GetType(Integer)).DefaultValue = 0     '追加行は読込(1)・削除(4)以外
         End Sub
 
         Public Function NewTT_処方薬剤情報Row() As TT_処方薬剤情報Row

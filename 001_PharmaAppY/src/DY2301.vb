@@ -581,7 +581,7 @@ Partial Public Class DY2301
         Catch ex As Exception
             AddExceptionInfo(ex)
             OutputException(Me, ex)
-            c_frmParent.CloseFormForException(Me)
+            Me.Close()
         End Try
     End Sub
 

@@ -1134,7 +1134,9 @@ Public Class FY1500
         btnYakujoAdd.Enabled = False
         m_dtbDispYakuzai.Rows.Clear()
 
-        ' The new prescription is the last grid row.
+        ' The new prescription is the last grid row, and the only one selected (Mono keeps the
+        ' earlier row selected otherwise, and the save would take its code).
+        dgvYakujo.ClearSelection()
         dgvYakujo.Rows(dgvYakujo.Rows.Count - 1).Selected = True
 
         SetControlEnable(True)

@@ -303,6 +303,7 @@ Module SetDatatableDataCommon
             objRows.済フラグ = ConvStr(jsonData(i).item("Sflg"))    ' 済フラグ
             objRows.中止フラグ = ConvStr(jsonData(i).item("Cflg"))      ' 中止フラグ
             objRows.頓服記述 = ConvStr(jsonData(i).item("JitenMemo"))      ' 頓服記述
+            objRows.フラグ = 1
             objRows.AcceptChanges()
         Next
         Return True

@@ -20,8 +20,12 @@ Public Module ImageModule
             If TypeOf ctlTarget Is Form AndAlso ctlTarget.Visible Then
                 '-- 表示中のフォームは画面から取り込む(MonoのDrawToBitmapは子コントロールを描かない)
                 Dim rctScreen As Rectangle = If(ctlTarget.Parent Is Nothing, ctlTarget.Bounds, ctlTarget.Parent.RectangleToScreen(ctlTarget.Bounds))
+                '-- 画面外にはみ出した部分は取り込まない
+                Dim rctCopy As Rectangle = Rectangle.Intersect(rctScreen, Screen.FromControl(ctlTarget).Bounds)
                 Using grpFull As Graphics = Graphics.FromImage(bmpFull)
-                    grpFull.CopyFromScreen(rctScreen.Location, Point.Empty, New Size(nWidth, nHeight))
+                    If rctCopy.Width > 0 AndAlso rctCopy.Height > 0 Then
+                        grpFull.CopyFromScreen(rctCopy.Location, New Point(rctCopy.X - rctScreen.X, rctCopy.Y - rctScreen.Y), rctCopy.Size)
+                    End If
                 End Using
             Else
                 ctlTarget.DrawToBitmap(bmpFull, New Rectangle(0, 0, nWidth, nHeight))

@@ -300,6 +300,12 @@ Partial Public Class ApiServer
         Return strCode = "" OrElse strSistuCD = strCode OrElse S(FindFacility(strSistuCD), "IryouKCD") = strCode
     End Function
 
+    ''' <summary>FY1500は施設コードの欄に薬局コードを送る：施設でないコードは利用者の施設コードに読み替える</summary>
+    Private Sub ToPatientFacility(ByVal jobRec As JObject)
+        Dim jobPat As JObject = FindPatient(S(jobRec, "RiyouCD"))
+        If FindFacility(S(jobRec, "SistuCD")) Is Nothing AndAlso jobPat IsNot Nothing Then jobRec("SistuCD") = S(jobPat, "SistuCD")
+    End Sub
+
     Private Function FindPatient(ByVal strRiyouCD As String) As JObject
         Return Rows("Patients").FirstOrDefault(Function(p) S(p, "RiyouCD") = strRiyouCD)
     End Function
@@ -436,7 +442,9 @@ Partial Public Class ApiServer
     ''' <summary>GET AC1000/GetFukuyakuInfo?SCode&amp;RCode&amp;ShCode：処方の全服薬時点記録（ShCode ""は空）</summary>
     Private Function GetFukuyakuInfo(ByVal r As ClsReq) As Object
         If r.Q("ShCode") = "" Then Return New JArray
-        Return OutList(Rows("Fukuyaku1").Where(Function(f) PresMatch(f, r)).
+        'SCodeは施設コード（DY1201）または薬局コード（FY1500）
+        Return OutList(Rows("Fukuyaku1").Where(Function(f) FacilityMatch(S(f, "SistuCD"), r.Q("SCode")) AndAlso
+                                                   (r.Q("RCode") = "" OrElse S(f, "RiyouCD") = r.Q("RCode")) AndAlso S(f, "SyohouCD") = r.Q("ShCode")).
                        OrderBy(Function(f) S(f, "Nengappi")).ThenBy(Function(f) S(f, "Kbn")).ThenBy(Function(f) S(f, "JitenCD")))
     End Function
 
@@ -444,7 +452,7 @@ Partial Public Class ApiServer
     Private Function GetSyohouCodeMaxNo(ByVal r As ClsReq) As Object
         Dim strMax As String = Rows("Syohosen").Where(Function(p) S(p, "SyohouCD").StartsWith(r.Q("Tdate")) AndAlso
                                                            (r.Q("RCode") = "" OrElse S(p, "RiyouCD") = r.Q("RCode")) AndAlso
-                                                           (r.Q("SCode") = "" OrElse S(p, "IryouKCD") = r.Q("SCode") OrElse S(p, "SistuCD") = r.Q("SCode"))).
+                                                           (r.Q("SCode") = "" OrElse S(p, "IryouKCD") = r.Q("SCode") OrElse FacilityMatch(S(p, "SistuCD"), r.Q("SCode")))).
                                                Select(Function(p) S(p, "SyohouCD")).DefaultIfEmpty("").Max()
         Return New JArray(New JObject From {{"Value1", strMax}, {"Value2", ""}, {"Value3", ""}, {"Value4", ""}, {"Value5", ""}})
     End Function
@@ -492,6 +500,7 @@ Partial Public Class ApiServer
             Dim jobNew As JObject = Map(jobRec, "SistuCD,RiyouCD,SyohouCD,SyohouDate,SHdate,SSdate,SEdate,GSdate,GEdate,TSdate,TEdate,NkikanSCD," &
                                                 "IryouKCD,SYEdate,Nisuu,Kaisu,FukuHindo,TokkiJiko,Yakuzaishi,RegisterOPCD,TeikiyakuFlg=bTeikiyakuFlg," &
                                                 "GaiyoInf1=clsGaiyoInf1,GaiyoInf2=clsGaiyoInf2,GaiyoInf3=clsGaiyoInf3,GaiyoInf4=clsGaiyoInf4,GaiyoInf5=clsGaiyoInf5,GaiyoInf6=clsGaiyoInf6")
+            ToPatientFacility(jobNew)
             If m_strCstPresKey.Split(","c).Any(Function(k) S(jobNew, k) = "") Then Throw New ClsApiException(400, "処方のキーがありません。")
             Upsert("Syohosen", jobNew, m_strCstPresKey)
         Next
@@ -509,6 +518,7 @@ Partial Public Class ApiServer
         End If
         For Each jobRec As JObject In lstRec
             Dim jobNew As JObject = Map(jobRec, "SistuCD,RiyouCD,SyohouCD,Nengappi,JitenCD,Sflg,Cflg,Kbn=strYKubun,KsyubtCD=strKSbtCD,RegisterOPCD")
+            ToPatientFacility(jobNew)
             If S(jobNew, "Kbn") = "" Then jobNew("Kbn") = "1"
             If S(jobRec, "strJosu") <> "" Then jobNew("Josu") = Val(S(jobRec, "strJosu"))
             If S(jobRec, "strShikiCD") <> "" Then jobNew("sikiCD") = CInt(Val(S(jobRec, "strShikiCD")))

@@ -1,65 +1,180 @@
 ''' <summary>
-''' FY1500 (処方薬剤の入力) with DY1501 and RY1500.
+''' FY1500 (処方と薬剤の入力): list, drug add/edit in DY1501, save expanded into dose records, print RY1500.
+''' Nothing in the program opens FY1500, so it is opened here the way its setters say (利用者CD, 対象日 yyyyMMdd).
+''' Changes are made on dates in 2020 so that no other test's "today" lists see them.
 ''' </summary>
 <Collection("UI")>
 Public Class DrugEntryTests
 
-    Private Shared ReadOnly m_strToday As String = Today.ToString("yyyyMMdd")
-
-    ''' <summary>FY1500をセッターで利用者と日付を渡してc_frmParentに出す</summary>
+    ''' <summary>ログインしてFY1500をc_frmParentに出す</summary>
     Private Shared Function OpenFY1500(strRiyouCD As String, strDate As String) As PharmaAppY.FY1500
         Session.Login()
-        Return Ui.Run(Function()
-                          Dim frm As New PharmaAppY.FY1500
-                          frm.SetRiyousyaCD = strRiyouCD
-                          frm.SetTaisyoDay = strDate
-                          ClientDefines.c_frmParent.UnsetActiveForm()
-                          ClientDefines.c_frmParent.SetForm(frm, New FrmParent.ClsFormSetting(True))
-                          Return frm
-                      End Function)
+        Dim frm = Ui.Run(Function()
+                             Dim frmNew As New PharmaAppY.FY1500
+                             frmNew.SetRiyousyaCD = strRiyouCD
+                             frmNew.SetTaisyoDay = strDate
+                             ClientDefines.c_frmParent.UnsetActiveForm()
+                             ClientDefines.c_frmParent.SetForm(frmNew, New FrmParent.ClsFormSetting(True))
+                             Return frmNew
+                         End Function)
+        Assert.Same(frm, Session.Active())
+        Return frm
     End Function
 
-    Private Shared Sub Shot(strName As String)
-        Threading.Thread.Sleep(500)
-        Process.Start("import", "-window root /tmp/fy1500/" & strName & ".png").WaitForExit()
+    ''' <summary>ボタンでDY1501を開いて返す（モーダルなので押下は後から流す）</summary>
+    Private Shared Function OpenDY1501(btn As Button) As PharmaAppY.DY1501
+        Ui.Run(Sub() btn.BeginInvoke(New Action(Sub() btn.PerformClick())))
+        Assert.True(Ui.WaitFor(Function() Ui.OpenForm("DY1501") IsNot Nothing AndAlso Ui.OpenForm("DY1501").Visible))
+        Return CType(Ui.OpenForm("DY1501"), PharmaAppY.DY1501)
+    End Function
+
+    ''' <summary>DY1501で内服薬を入力して決定する</summary>
+    Private Shared Sub AddDrug(frm As PharmaAppY.FY1500, strName As String, strKisyo As String, strAsa As String, strYuu As String, strDays As String)
+        Dim dlg = OpenDY1501(frm.btnNew)
+        Ui.Run(Sub()
+                   dlg.cbxFukuSbt.SelectedValue = "1"
+                   dlg.cbxKusuriSbt.SelectedValue = "01"
+                   dlg.tbxYakuName.Text = strName
+                   dlg.GtxKisyo.Text = strKisyo
+                   dlg.GtxAsa.Text = strAsa
+                   dlg.GtxYuu.Text = strYuu
+                   dlg.GtxSyohoRyo.Text = strDays
+                   dlg.btnSave.PerformClick()
+               End Sub)
+        Assert.True(Ui.WaitFor(Function() Not dlg.Visible))
+        Ui.Run(Sub() dlg.Dispose())
+    End Sub
+
+    Private Shared Function Cells(dgv As DataGridView, strColumn As String) As List(Of String)
+        Return Ui.Run(Function() dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(strColumn).FormattedValue)).ToList())
+    End Function
+
+    Private Shared Function DoseRecords(strSyohouCD As String) As List(Of Newtonsoft.Json.Linq.JObject)
+        Return Session.Table("Fukuyaku1").OfType(Of Newtonsoft.Json.Linq.JObject).Where(Function(x) CStr(x("SyohouCD")) = strSyohouCD).
+                       OrderBy(Function(x) CStr(x("Nengappi"))).ThenBy(Function(x) CStr(x("JitenCD"))).ToList()
+    End Function
+
+    <Fact>
+    Public Sub Open_AddPrescriptionAndDrug_Save_ComesBackOnReopen_AndPrints()
+        Dim frm = OpenFY1500("000005", "20200110")
+        Dim nSeed = Ui.Run(Function() frm.dgvYakujo.Rows.Count)
+        Assert.True(nSeed >= 1)
+
+        '-- 薬情の新規：その日の最初の処方コード
+        Ui.Run(Sub() frm.btnYakujoAdd.PerformClick())
+        Assert.Equal("20200110001", Ui.Run(Function() frm.GetSyohoCD))
+        Assert.Equal(nSeed + 1, Ui.Run(Function() frm.dgvYakujo.Rows.Count))
+
+        AddDrug(frm, "ファモチジン錠10mg", "", "1", "1", "3")
+        Assert.Equal({"ファモチジン錠10mg"}, Cells(frm.dgvIchiran, "薬名").ToArray())
+
+        Ui.TakeMessages()
+        Ui.Run(Sub() frm.btnSave.PerformClick())
+        Assert.Contains("保存が完了しました", Ui.TakeMessages())
+        '-- 処方は利用者の施設で1件だけ
+        Dim lstPres = Session.Table("Syohosen").Where(Function(x) CStr(x("SyohouCD")) = "20200110001").ToList()
+        Assert.Single(lstPres)
+        Assert.Equal("0002", CStr(lstPres(0)("SistuCD")))
+
+        '-- 開き直すと出る（コードの小さい処方が先頭で、その薬剤が下の一覧に出る）
+        Dim frm2 = OpenFY1500("000005", "20200110")
+        Assert.Equal(nSeed + 1, Ui.Run(Function() frm2.dgvYakujo.Rows.Count))
+        Assert.Equal("20200110001", Ui.Run(Function() frm2.GetSyohoCD))
+        Assert.Equal({"ファモチジン錠10mg"}, Cells(frm2.dgvIchiran, "薬名").ToArray())
+        Assert.Equal({"1"}, Cells(frm2.dgvIchiran, "朝").ToArray())
+        Assert.Equal({"3"}, Cells(frm2.dgvIchiran, "日数").ToArray())
+
+        '-- 印刷はプレビューを開く
+        Ui.Run(Sub() frm2.btnPrint.BeginInvoke(New Action(Sub() frm2.btnPrint.PerformClick())))
+        Assert.True(Ui.WaitFor(Function() Ui.OpenForm("DlgReport") IsNot Nothing AndAlso Ui.OpenForm("DlgReport").Visible))
+        Dim dlgReport = Ui.OpenForm("DlgReport")
+        Ui.Run(Sub() dlgReport.Close())
+        Assert.True(Ui.WaitFor(Function() Not dlgReport.Visible))
+        Ui.Run(Sub() dlgReport.Dispose())
+        Assert.Same(frm2, Session.Active())
     End Sub
 
     <Fact>
-    Public Sub Explore()
-        Dim frm = OpenFY1500("000001", m_strToday)
-        Ui.TakeMessages()
-        '-- 新規で DY1501 を開く(モーダル)
-        Ui.Run(Sub() frm.BeginInvoke(Sub() frm.btnNew.PerformClick()))
-        Assert.True(Ui.WaitFor(Function() Ui.OpenForm("DY1501") IsNot Nothing AndAlso Ui.OpenForm("DY1501").Visible))
-        Dim dlg = CType(Ui.OpenForm("DY1501"), PharmaAppY.DY1501)
-        Shot("dy1501")
-        Ui.Run(Sub()
-                   dlg.cbxFukuSbt.SelectedValue = "5"
-               End Sub)
-        Console.WriteLine("gaiyo kinds=" & Ui.Run(Function() dlg.cbxKusuriSbt.Items.Count))
-        Ui.Run(Sub()
-                   dlg.cbxFukuSbt.SelectedValue = "1"
-               End Sub)
-        Console.WriteLine("naifuku kinds=" & Ui.Run(Function() dlg.cbxKusuriSbt.Items.Count))
-        Ui.Run(Sub()
-                   dlg.cbxKusuriSbt.SelectedValue = "01"
-                   dlg.tbxYakuName.Text = "テスト錠"
-                   dlg.GtxAsa.Text = "1"
-                   dlg.GtxYuu.Text = "1"
-                   dlg.GtxSyohoRyo.Text = "3"
-               End Sub)
-        Shot("dy1501b")
-        Ui.Run(Sub() dlg.btnSave.PerformClick())
-        Assert.True(Ui.WaitFor(Function() Not dlg.Visible))
-        Console.WriteLine("MSG1: " & String.Join(" | ", Ui.TakeMessages()))
-        Console.WriteLine("rows yakuzai=" & Ui.Run(Function() frm.dgvIchiran.Rows.Count))
+    Public Sub Save_ExpandsMorningAndEveningOverThreeDays_AndNextCodeOfTheDayIs002()
+        Dim frm = OpenFY1500("000004", "20200120")
+        Ui.Run(Sub() frm.btnYakujoAdd.PerformClick())
+        Assert.Equal("20200120001", Ui.Run(Function() frm.GetSyohoCD))
+        AddDrug(frm, "ランソプラゾール", "", "1", "1", "3")
         Ui.Run(Sub() frm.btnSave.PerformClick())
-        Console.WriteLine("MSG2: " & String.Join(" | ", Ui.TakeMessages()))
-        Console.WriteLine("active=" & Session.Active()?.Name)
-        Console.WriteLine("YAKUZAI " & Session.Table("Yakuzai").ToString(Newtonsoft.Json.Formatting.None))
-        Dim f1 = Session.Table("Fukuyaku1")
-        Console.WriteLine("FUKU " & f1.Where(Function(x) CStr(x("RiyouCD")) = "000001").Count())
-        Console.WriteLine("SYOHO " & Session.Table("Syohosen").Where(Function(x) CStr(x("RiyouCD")) = "000001").Count())
+
+        '-- 3日×(朝食後 11, 夕食後 31)、1錠ずつ、内服(区分1)、利用者の施設
+        Dim lst = DoseRecords("20200120001")
+        Assert.Equal({"20200120 11", "20200120 31", "20200121 11", "20200121 31", "20200122 11", "20200122 31"},
+                     lst.Select(Function(x) CStr(x("Nengappi")) & " " & CStr(x("JitenCD"))).ToArray())
+        Assert.All(lst, Sub(x)
+                            Assert.Equal(1.0, CDbl(x("Josu")))
+                            Assert.Equal("1", CStr(x("Kbn")))
+                            Assert.Equal("0002", CStr(x("SistuCD")))
+                        End Sub)
+
+        '-- 同じ日の次の処方は 002（11桁の最大コードの末尾3桁＋1）。新規は開き直すまで押せない
+        Assert.False(Ui.Run(Function() frm.btnYakujoAdd.Enabled))
+        Dim frm2 = OpenFY1500("000004", "20200120")
+        Ui.Run(Sub() frm2.btnYakujoAdd.PerformClick())
+        Assert.Equal("20200120002", Ui.Run(Function() frm2.GetSyohoCD))
+    End Sub
+
+    <Fact>
+    Public Sub DrugList_WakeUpColumn_FieldsSurviveSaveAndReload_EditTakesTheChosenRow()
+        Dim frm = OpenFY1500("000003", "20200130")
+        Ui.Run(Sub() frm.btnYakujoAdd.PerformClick())
+        AddDrug(frm, "薬A", "", "1", "", "5")
+        AddDrug(frm, "薬B", "2", "", "", "5")
+        '-- 起の列は起床の量
+        Assert.Equal({"", "2"}, Cells(frm.dgvIchiran, "起").ToArray())
+
+        '-- 送った名前で読み戻す：コード2・休薬日数・頻度種別・休薬頻度種別
+        Ui.Run(Sub()
+                   Dim drw = frm.GetTT_処方薬剤情報.Rows(1)
+                   drw("コード2") = "1234567F1234"
+                   drw("休薬日数") = "2"
+                   drw("頻度種別") = "1"
+                   drw("休薬頻度種別") = "3"
+                   frm.btnSave.PerformClick()
+               End Sub)
+        Dim frm2 = OpenFY1500("000003", "20200130")
+        Dim drwBack = Ui.Run(Function() frm2.GetTT_処方薬剤情報.Select("行コード='2'").Single())
+        Assert.Equal({"薬B", "1234567F1234", "2", "1", "3"},
+                     {"薬品名称", "コード2", "休薬日数", "頻度種別", "休薬頻度種別"}.Select(Function(c) CStr(drwBack(c))).ToArray())
+
+        '-- 2行目を選んで修正：その行の薬がDY1501に出る
+        Ui.Run(Sub() frm2.dgvIchiran.CurrentCell = frm2.dgvIchiran.Rows(1).Cells("薬名"))
+        Dim dlg = OpenDY1501(frm2.btnEdit)
+        Assert.Equal("薬B", Ui.Run(Function() dlg.tbxYakuName.Text))
+        Ui.Run(Sub() dlg.btnBack.PerformClick())
+        Assert.True(Ui.WaitFor(Function() Not dlg.Visible))
+        Ui.Run(Sub() dlg.Dispose())
+
+        '-- 読み込んだ服薬時点のある処方をもう一度保存できる
+        Ui.TakeMessages()
+        Ui.Run(Sub() frm2.btnSave.PerformClick())
+        Assert.Contains("保存が完了しました", Ui.TakeMessages())
+        Assert.Equal(10, DoseRecords("20200130001").Count)
+    End Sub
+
+    <Fact>
+    Public Sub DY1501_KindListFollowsTheDoseType()
+        Dim frm = OpenFY1500("000003", "20200130")
+        Dim dlg = OpenDY1501(frm.btnNew)
+        Dim fncKinds = Function(strSbt As String) Ui.Run(Function()
+                                                             dlg.cbxFukuSbt.SelectedValue = strSbt
+                                                             Return dlg.cbxKusuriSbt.Items.Cast(Of DataRowView).Select(Function(r) CStr(r("Name"))).Where(Function(s) s <> "－選択－").ToList()
+                                                         End Function)
+        Dim lstGaiyo = fncKinds("5")
+        Assert.Equal(9, lstGaiyo.Count)
+        Assert.All(lstGaiyo, Sub(s) Assert.StartsWith("外用薬", s))
+        Dim lstNaifuku = fncKinds("1")
+        Assert.Equal(8, lstNaifuku.Count)
+        Assert.All(lstNaifuku, Sub(s) Assert.StartsWith("内服薬", s))
+        Assert.All(fncKinds("9"), Sub(s) Assert.StartsWith("頓服薬", s))
+        Ui.Run(Sub() dlg.btnBack.PerformClick())
+        Assert.True(Ui.WaitFor(Function() Not dlg.Visible))
+        Ui.Run(Sub() dlg.Dispose())
     End Sub
 
 End Class

@@ -122,4 +122,88 @@ Public Class PrescriptionEditorTests
         CloseDY1201(frm2)
     End Sub
 
+    ''' <summary>画面のチェックボックスをユーザーのクリックと同じに切り替える（Checkedを変えてからClick）</summary>
+    Private Shared Sub ClickSection(frm As PharmaAppY.DY1201, chk As CheckBox)
+        chk.Checked = Not chk.Checked
+        Ui.Invoke(frm, "GcChkSubX_Click", chk, EventArgs.Empty)
+    End Sub
+
+    ''' <summary>新規の処方（コードstrCode）が画面の一覧に加わるまで待つ</summary>
+    Private Shared Function WaitAdded(strCode As String) As PharmaAppY.DY1201
+        Assert.True(Ui.WaitFor(Function()
+                                   Dim f = Application.OpenForms.OfType(Of PharmaAppY.DY1201).LastOrDefault()
+                                   Return f IsNot Nothing AndAlso f.Visible AndAlso Not CBool(Ui.Field(f, "m_bSyokika")) AndAlso
+                                          CType(Ui.Field(f, "m_dtbDispSyohou"), DataTable).Select("処方コード='" & strCode & "'").Length > 0
+                               End Function))
+        Return Ui.Run(Function() Application.OpenForms.OfType(Of PharmaAppY.DY1201).Last())
+    End Function
+
+    <Fact>
+    Public Sub Add_PickPatient_NumbersFromTargetDate_SaveShowsInList_ThenCopy()
+        Dim frmList = OpenFY1100()
+        ClickLater(frmList.btnYakujoAdd)
+        Assert.True(Ui.WaitFor(Function()
+                                   Dim f = Application.OpenForms.OfType(Of PharmaAppY.DY1211).LastOrDefault()
+                                   Return f IsNot Nothing AndAlso f.Visible AndAlso f.dgvKanja.Rows.Count > 0
+                               End Function))
+        Dim dlg = Ui.Run(Function() Application.OpenForms.OfType(Of PharmaAppY.DY1211).Last())
+        '-- 薬局の担当施設の患者（seedの5人）
+        Assert.Equal(5, Ui.Run(Function() dlg.dgvKanja.Rows.Count))
+        '-- 施設名・患者名で絞り込み、何も無ければ決定できない
+        Ui.TakeMessages()
+        Ui.Run(Sub()
+                   dlg.gccTbxShisetsuName.Text = "さくら荘"
+                   dlg.btnSearch.PerformClick()
+               End Sub)
+        Assert.Equal(2, Ui.Run(Function() dlg.dgvKanja.Rows.Count))
+        Ui.Run(Sub()
+                   dlg.gccTbxKanjaName.Text = "該当なし"
+                   dlg.btnSearch.PerformClick()
+                   dlg.btnCommit.PerformClick()
+               End Sub)
+        Assert.Equal(0, Ui.Run(Function() dlg.dgvKanja.Rows.Count))
+        Assert.Contains(Ui.TakeMessages(), Function(m) m.Contains("対象のレコードが選択されていません"))
+        Ui.Run(Sub()
+                   dlg.gccTbxKanjaName.Text = "鈴木"
+                   dlg.btnSearch.PerformClick()
+                   dlg.btnCommit.PerformClick()
+               End Sub)
+
+        '-- 対象日＋001の空の処方が開く
+        Dim strCode1 = m_strToday & "001"
+        Dim frm = WaitAdded(strCode1)
+        Assert.Equal("", CheckedTimings(frm))
+        Ui.Run(Sub()
+                   ClickSection(frm, frm.GcChkSub1)
+                   frm.gccNumNissu.Text = "3"
+                   Ui.Invoke(frm, "gccNumNissu_LostFocus", frm.gccNumNissu, EventArgs.Empty)
+                   frm.chkTeiki12.Checked = True
+                   frm.btnSave.PerformClick()
+               End Sub)
+        Assert.True(Ui.WaitFor(Function() Ui.Messages.Any(Function(m) m.Contains("保存しました"))))
+        Dim jobPres = Session.Table("Syohosen").Cast(Of JObject).Single(Function(p) CStr(p("SyohouCD")) = strCode1 AndAlso CStr(p("RiyouCD")) = "000004")
+        Assert.Equal("0002", CStr(jobPres("SistuCD")))
+        Assert.Equal("3", CStr(jobPres("Nisuu")))
+
+        '-- 新規（コピー）で次の番号に同じ内容の処方
+        Ui.TakeMessages()
+        Dim strCode2 = m_strToday & "002"
+        Ui.Run(Sub()
+                   frm.GcChkCopy.Checked = True
+                   frm.btnYakujoAdd.PerformClick()
+               End Sub)
+        WaitAdded(strCode2)
+        Assert.Equal("12", CheckedTimings(frm))
+        Assert.True(Ui.Run(Function() frm.GcChkSub1.Checked))
+        Ui.Run(Sub() frm.btnSave.PerformClick())
+        Assert.True(Ui.WaitFor(Function() Ui.Messages.Any(Function(m) m.Contains("保存しました"))))
+        Dim jobCopy = Session.Table("Syohosen").Cast(Of JObject).Single(Function(p) CStr(p("SyohouCD")) = strCode2 AndAlso CStr(p("RiyouCD")) = "000004")
+        Assert.Equal("3", CStr(jobCopy("Nisuu")))
+        Assert.Equal(3, Session.Table("Fukuyaku1").Cast(Of JObject).Count(Function(f) CStr(f("SyohouCD")) = strCode2 AndAlso CStr(f("JitenCD")) = "12"))
+
+        '-- 閉じると一覧に出る
+        CloseDY1201(frm)
+        Assert.True(Ui.WaitFor(Function() RowLabel(frmList, strCode1, "lblTeikiyaku2") IsNot Nothing AndAlso RowLabel(frmList, strCode2, "lblTeikiyaku2") IsNot Nothing))
+    End Sub
+
 End Class

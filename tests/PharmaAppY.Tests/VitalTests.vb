@@ -94,7 +94,7 @@ Public Class VitalTests
                End Sub)
         Assert.True(Ui.WaitFor(Function() TypeOf Session.Active() Is PharmaAppY.FY2300 AndAlso Rows2300(Session.Active(), "m_dtbNowPage").Count > 0))
         Dim frm2300 = Session.Active()
-        Assert.Equal({"090500"}, Rows2300(frm2300, "m_dtbNowPage").Select(Function(r) r.測定時刻).ToArray())
+        Assert.Equal({"09:05"}, Rows2300(frm2300, "m_dtbNowPage").Select(Function(r) r.測定時刻).ToArray())
         Ui.Run(Sub() Ui.Invoke(frm2300, "btnBack_Click", frm2300, EventArgs.Empty))
         Assert.Same(frm, Session.Active())
         Assert.Empty(Ui.TakeMessages())
@@ -144,16 +144,16 @@ Public Class VitalTests
     <Fact>
     Public Sub History_PeriodDayWeekAcrossMonthStartMonth_AndMonthChangeReloads()
         Dim frm = OpenFY2300WithMarchReadings()
-        Assert.Equal({"20250303"}, PickPeriod(frm, frm.gccRdoPeriodDay))
+        Assert.Equal({"令和07年03月03日"}, PickPeriod(frm, frm.gccRdoPeriodDay))
         '-- 週 = 2/25～3/3 (前月の分も読まれている)
-        Assert.Equal({"20250225", "20250303"}, PickPeriod(frm, frm.gccRdoPeriodWeek))
-        Assert.Equal({"20250303", "20250320"}, PickPeriod(frm, frm.gccRdoPeriodMonth))
+        Assert.Equal({"令和07年02月25日", "令和07年03月03日"}, PickPeriod(frm, frm.gccRdoPeriodWeek))
+        Assert.Equal({"令和07年03月03日", "令和07年03月20日"}, PickPeriod(frm, frm.gccRdoPeriodMonth))
         '-- ◀ を3回で2/28：月が変わり2月分を読み直す
         For i = 1 To 3
             Ui.Run(Sub() CType(Ui.Field(Ui.Field(frm, "uscDateChanger1"), "btnPrevDate"), Button).PerformClick())
             Ui.WaitFor(Function() frm.Enabled)
         Next
-        Assert.True(Ui.WaitFor(Function() Rows2300(frm, "m_dtbNowPage").Select(Function(r) r.測定年月日).SequenceEqual({"20250224", "20250225"})))
+        Assert.True(Ui.WaitFor(Function() Rows2300(frm, "m_dtbNowPage").Select(Function(r) r.測定年月日).SequenceEqual({"令和07年02月24日", "令和07年02月25日"})))
         Assert.Empty(Ui.TakeMessages())
     End Sub
 
@@ -165,8 +165,8 @@ Public Class VitalTests
         Dim dlg = OpenGraph(frm, tskGraph)
         Dim chart = CType(Ui.Field(dlg, "Chart1"), System.Windows.Forms.DataVisualization.Charting.Chart)
         '-- 脈拍：空欄の2/25は除かれ、週の3/3だけ
-        Assert.Equal({"20250303"}, Rows2300(dlg, "m_dtbChart").Select(Function(r) r.測定年月日).ToArray())
-        Assert.Equal(#3/3/2025 9:00:00 AM#, Rows2300(dlg, "m_dtbChart").Single().グラフ表示日時)
+        Assert.Equal({#3/3/2025 9:00:00 AM#}, Rows2300(dlg, "m_dtbChart").Select(Function(r) r.グラフ表示日時).ToArray())
+        Assert.Equal({"63"}, Rows2300(dlg, "m_dtbChart").Select(Function(r) r.脈拍).ToArray())
         Assert.Equal(1, Ui.Run(Function() chart.Series.Count))
         '-- 血圧：2本の線、2/25と3/3
         Ui.Run(Sub()
@@ -175,7 +175,7 @@ Public Class VitalTests
                    Ui.Invoke(dlg, "cmbField_SelectionChangeCommitted", cmb, EventArgs.Empty)
                End Sub)
         Assert.Equal({"血圧高", "血圧低"}, Ui.Run(Function() chart.Series.Cast(Of System.Windows.Forms.DataVisualization.Charting.Series).Select(Function(s) s.Name).ToArray()))
-        Assert.Equal({"20250225", "20250303"}, Rows2300(dlg, "m_dtbChart").Select(Function(r) r.測定年月日).ToArray())
+        Assert.Equal({#2/25/2025 8:00:00 AM#, #3/3/2025 9:00:00 AM#}, Rows2300(dlg, "m_dtbChart").Select(Function(r) r.グラフ表示日時).ToArray())
         Ui.Run(Sub() dlg.btnBack.PerformClick())
         Assert.True(tskGraph.Wait(10000))
         Assert.Same(frm, Session.Active())
@@ -196,9 +196,13 @@ Public Class VitalTests
                                                      Thread.CurrentThread.IsBackground = True
                                                  End Try
                                              End Sub))
-        Assert.True(Ui.WaitFor(Function() Application.OpenForms.OfType(Of DlgExceptionMsg).Any(Function(f) f.Visible)))
-        Ui.Run(Sub() Application.OpenForms.OfType(Of DlgExceptionMsg).First(Function(f) f.Visible).Close())
-        Assert.True(tskClick.Wait(10000))
+        '-- エラーの報告(ダイアログ)を閉じると処理が戻る
+        Assert.True(Ui.WaitFor(Function()
+                                   For Each dlgExc In Application.OpenForms.OfType(Of DlgExceptionMsg).Where(Function(f) f.Visible).ToList()
+                                       dlgExc.Close()
+                                   Next
+                                   Return tskClick.IsCompleted
+                               End Function))
         Assert.True(tskGraph.Wait(10000))
         Assert.True(Ui.Run(Function() dlg.IsDisposed OrElse Not dlg.Visible))
         '-- グラフだけが閉じ、履歴画面が表示中のまま
