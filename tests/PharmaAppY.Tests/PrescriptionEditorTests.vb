@@ -13,12 +13,12 @@ Public Class PrescriptionEditorTests
     End Function
 
     ''' <summary>臨時の内服処方（開始が2日前、7日分）と、その時点strJitenの服薬記録をストアに作る</summary>
-    Private Shared Sub AddPrescription(strSistuCD As String, strRiyouCD As String, strCode As String, strJiten As String, Optional bTaken As Boolean = False)
+    Private Shared Sub AddPrescription(strSistuCD As String, strRiyouCD As String, strCode As String, strJiten As String, Optional bTaken As Boolean = False, Optional bTeiki As Boolean = False)
         SyncLock Session.Server.SyncRoot
             CType(Session.Server.Store("Syohosen"), JArray).Add(New JObject From {
                 {"SistuCD", strSistuCD}, {"RiyouCD", strRiyouCD}, {"SyohouCD", strCode}, {"SyohouDate", D(-2)}, {"SHdate", D(-2)},
                 {"SSdate", D(-2)}, {"SEdate", D(4)}, {"GSdate", ""}, {"GEdate", ""}, {"TSdate", ""}, {"TEdate", ""}, {"SYEdate", D(4)},
-                {"Nisuu", "7"}, {"Kaisu", ""}, {"FukuHindo", "1"}, {"TeikiyakuFlg", False}, {"IryouKCD", "1341000011"},
+                {"Nisuu", "7"}, {"Kaisu", ""}, {"FukuHindo", "1"}, {"TeikiyakuFlg", bTeiki}, {"IryouKCD", "1341000011"},
                 {"TokkiJiko", ""}, {"Yakuzaishi", "桜井 薫"}, {"nFlg", 0}})
             For i As Integer = -2 To 4
                 CType(Session.Server.Store("Fukuyaku1"), JArray).Add(New JObject From {
@@ -26,6 +26,10 @@ Public Class PrescriptionEditorTests
                     {"sikiCD", 1}, {"Kbn", "1"}, {"Josu", 1}, {"Sflg", If(bTaken AndAlso i < 0, "1", "0")}, {"Cflg", "0"}, {"KsyubtCD", "0"},
                     {"JitenMemo", ""}, {"nFlg", 0}})
             Next
+            If bTeiki Then
+                CType(Session.Server.Store("Syuno"), JArray).Add(New JObject From {
+                    {"SistuCD", strSistuCD}, {"RiyouCD", strRiyouCD}, {"SyohouCD", strCode}, {"SyunoDate", D(-2)}, {"SyunoNissu", 7}})
+            End If
         End SyncLock
     End Sub
 
@@ -77,7 +81,7 @@ Public Class PrescriptionEditorTests
 
     Private Shared Sub CloseDY1201(frm As PharmaAppY.DY1201)
         Ui.Run(Sub() frm.btnBack.PerformClick())
-        Assert.True(Ui.WaitFor(Function() Not frm.Visible))
+        Assert.True(Ui.WaitFor(Function() Not frm.Visible), String.Join("|", Ui.Messages) & " / " & String.Join(",", Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible).Select(Function(f) f.Name)))
     End Sub
 
     <Fact>
@@ -147,8 +151,9 @@ Public Class PrescriptionEditorTests
                                    Return f IsNot Nothing AndAlso f.Visible AndAlso f.dgvKanja.Rows.Count > 0
                                End Function))
         Dim dlg = Ui.Run(Function() Application.OpenForms.OfType(Of PharmaAppY.DY1211).Last())
-        '-- 薬局の担当施設の患者（seedの5人）
-        Assert.Equal(5, Ui.Run(Function() dlg.dgvKanja.Rows.Count))
+        '-- 薬局の担当施設の患者
+        Dim lstSistu = Session.Table("Facilities").Cast(Of JObject).Where(Function(f) CStr(f("IryouKCD")) = ClientDefines.c_strKikanCode).Select(Function(f) CStr(f("SistuCD"))).ToList()
+        Assert.Equal(Session.Table("Patients").Cast(Of JObject).Count(Function(x) lstSistu.Contains(CStr(x("SistuCD")))), Ui.Run(Function() dlg.dgvKanja.Rows.Count))
         '-- 施設名・患者名で絞り込み、何も無ければ決定できない
         Ui.TakeMessages()
         Ui.Run(Sub()
@@ -173,6 +178,8 @@ Public Class PrescriptionEditorTests
         Dim strCode1 = m_strToday & "001"
         Dim frm = WaitAdded(strCode1)
         Assert.Equal("", CheckedTimings(frm))
+        '-- どの薬もチェックなしでは保存できない
+        Assert.Contains("薬が選択されていません", SaveMessages(frm))
         Ui.Run(Sub()
                    ClickSection(frm, frm.GcChkSub1)
                    frm.gccNumNissu.Text = "3"
@@ -186,6 +193,7 @@ Public Class PrescriptionEditorTests
         Assert.Equal("3", CStr(jobPres("Nisuu")))
 
         '-- 新規（コピー）で次の番号に同じ内容の処方
+        Assert.True(Ui.WaitFor(Function() frm.btnYakujoAdd.Enabled))
         Ui.TakeMessages()
         Dim strCode2 = m_strToday & "002"
         Ui.Run(Sub()
@@ -197,6 +205,7 @@ Public Class PrescriptionEditorTests
         Assert.True(Ui.Run(Function() frm.GcChkSub1.Checked))
         Ui.Run(Sub() frm.btnSave.PerformClick())
         Assert.True(Ui.WaitFor(Function() Ui.Messages.Any(Function(m) m.Contains("保存しました"))))
+        Assert.True(Ui.WaitFor(Function() frm.btnYakujoAdd.Enabled))
         Dim jobCopy = Session.Table("Syohosen").Cast(Of JObject).Single(Function(p) CStr(p("SyohouCD")) = strCode2 AndAlso CStr(p("RiyouCD")) = "000004")
         Assert.Equal("3", CStr(jobCopy("Nisuu")))
         Assert.Equal(3, Session.Table("Fukuyaku1").Cast(Of JObject).Count(Function(f) CStr(f("SyohouCD")) = strCode2 AndAlso CStr(f("JitenCD")) = "12"))
@@ -204,6 +213,75 @@ Public Class PrescriptionEditorTests
         '-- 閉じると一覧に出る
         CloseDY1201(frm)
         Assert.True(Ui.WaitFor(Function() RowLabel(frmList, strCode1, "lblTeikiyaku2") IsNot Nothing AndAlso RowLabel(frmList, strCode2, "lblTeikiyaku2") IsNot Nothing))
+    End Sub
+
+    ''' <summary>保存を押し、出たメッセージを返す（保存されないこと）</summary>
+    Private Shared Function SaveMessages(frm As PharmaAppY.DY1201) As String
+        Ui.TakeMessages()
+        Ui.Run(Sub() frm.btnSave.PerformClick())
+        Return String.Join("|", Ui.TakeMessages())
+    End Function
+
+    <Fact>
+    Public Sub Save_Rules_ShowTheirMessage_AndPostNothing()
+        Dim strCode = D(-2) & "102"
+        AddPrescription("0002", "000005", strCode, "22")
+        Dim frm = OpenEdit(OpenFY1100(), strCode)
+        Dim dteSyohou = Ui.Run(Function() frm.GdtSyohou.Value.Value)
+
+        '-- 処方箋発行日が空
+        Ui.Run(Sub() frm.GdtSyohouHakko.Value = Nothing)
+        Assert.Contains("処方箋発行日を入力してください", SaveMessages(frm))
+        '-- 発行日が処方日より後
+        Ui.Run(Sub() frm.GdtSyohouHakko.Value = dteSyohou.AddDays(1))
+        Assert.Contains("処方箋発行日は処方日以前の日付を入力してください", SaveMessages(frm))
+        Ui.Run(Sub() frm.GdtSyohouHakko.Value = dteSyohou)
+        '-- 処方日を服薬開始日より後にする
+        Ui.Run(Sub() frm.GdtSyohou.Value = dteSyohou.AddDays(1))
+        Assert.Contains("内服薬 服薬開始日は処方日以降の日付を入力してください", SaveMessages(frm))
+        Ui.Run(Sub() frm.GdtSyohou.Value = dteSyohou)
+
+        Assert.Equal("7", CStr(Session.Table("Syohosen").Cast(Of JObject).Single(Function(p) CStr(p("SyohouCD")) = strCode)("Nisuu")))
+        CloseDY1201(frm)
+    End Sub
+
+    <Fact>
+    Public Sub Delete_RefusedForPlainOperatorWithRecords_AdminAsksAndDeletes()
+        Dim strCode = D(-2) & "103"
+        AddPrescription("0002", "000005", strCode, "32", bTaken:=True)
+
+        Dim frm = OpenEdit(OpenFY1100("yamada", "pass1234"), strCode)
+        Ui.TakeMessages()
+        Ui.Run(Sub() frm.btnYakujoDelete.PerformClick())
+        Assert.True(Ui.WaitFor(Function() Ui.Messages.Any(Function(m) m.Contains("すでに記録がされているため、削除できません"))))
+        Assert.DoesNotContain(Ui.TakeMessages(), Function(m) m.Contains("削除しますか"))
+        CloseDY1201(frm)
+        Assert.True(Session.Table("Syohosen").Cast(Of JObject).Any(Function(p) CStr(p("SyohouCD")) = strCode))
+
+        Dim frm2 = OpenEdit(OpenFY1100(), strCode)
+        Ui.TakeMessages()
+        Ui.Run(Sub() frm2.btnYakujoDelete.PerformClick())
+        Assert.True(Ui.WaitFor(Function() Ui.Messages.Any(Function(m) m.Contains("削除しました"))))
+        Assert.Contains(Ui.TakeMessages(), Function(m) m.Contains("削除しますか"))
+        Assert.False(Session.Table("Syohosen").Cast(Of JObject).Any(Function(p) CStr(p("SyohouCD")) = strCode))
+        Assert.False(Session.Table("Fukuyaku1").Cast(Of JObject).Any(Function(p) CStr(p("SyohouCD")) = strCode))
+        Assert.True(Ui.WaitFor(Function() frm2.btnYakujoAdd.Enabled))
+        CloseDY1201(frm2)
+    End Sub
+
+    <Fact>
+    Public Sub StorageList_ListsTheStorageDates()
+        Dim strCode = D(-2) & "104"
+        AddPrescription("0002", "000005", strCode, "12", bTeiki:=True)
+        Dim frm = OpenEdit(OpenFY1100(), strCode)
+        ClickLater(frm.btnSyunoRireki)
+        Assert.True(Ui.WaitFor(Function() Application.OpenForms.OfType(Of PharmaAppY.DY1231).Any(Function(f) f.Visible)))
+        Dim dlg = Ui.Run(Function() Application.OpenForms.OfType(Of PharmaAppY.DY1231).Last())
+        Assert.Equal(1, Ui.Run(Function() dlg.dgvYakujo.Rows.Count))
+        Assert.Equal(strCode, Ui.Run(Function() CStr(dlg.dgvYakujo.Rows(0).Cells(dlg.薬情書番号.Index).Value)))
+        Assert.Equal("7", Ui.Run(Function() CStr(dlg.dgvYakujo.Rows(0).Cells(dlg.col処方日数.Index).Value)))
+        Ui.Run(Sub() dlg.btnBack.PerformClick())
+        CloseDY1201(frm)
     End Sub
 
 End Class

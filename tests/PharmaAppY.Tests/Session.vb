@@ -44,6 +44,14 @@ Public NotInheritable Class Session
     ''' <summary>ログイン画面(FY0010)を開く</summary>
     Public Shared Function OpenLogin() As PharmaAppY.FY0010
         Dim s = Server
+        '-- 前のテストが開いたままにしたダイアログを閉じる
+        Ui.WaitFor(Function()
+                       Dim lstModal = Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal AndAlso f.Visible).ToList()
+                       For Each frm In lstModal
+                           frm.DialogResult = DialogResult.Cancel
+                       Next
+                       Return lstModal.Count = 0
+                   End Function, 5000)
         Return Ui.Run(Function()
                           '-- 前のテストの画面を閉じる
                           If ClientDefines.c_frmParent IsNot Nothing AndAlso Not ClientDefines.c_frmParent.IsDisposed Then

@@ -7,6 +7,7 @@ Public Class StartAndLoginTests
     <Fact>
     Public Sub Start_ShowsVersion_ThenOpensLoginForm()
         Dim s = Session.Server
+        Dim lstBefore = Ui.Run(Function() Application.OpenForms.OfType(Of PharmaAppY.FY0010).ToList())
         Dim frmSplash = Ui.Run(Function()
                                    Dim frm As New PharmaAppY.FY0000
                                    frm.Show()
@@ -15,7 +16,7 @@ Public Class StartAndLoginTests
         Assert.True(Ui.WaitFor(Function() frmSplash.Version.Text <> ""))
         Assert.Equal("バージョン 1.00", Ui.Run(Function() frmSplash.Version.Text))
         '-- 設定の読込とアップデート判定のログの後、ログイン画面が開く
-        Assert.True(Ui.WaitFor(Function() Application.OpenForms.OfType(Of PharmaAppY.FY0010).Any(Function(f) f.Visible)))
+        Assert.True(Ui.WaitFor(Function() Application.OpenForms.OfType(Of PharmaAppY.FY0010).Any(Function(f) f.Visible AndAlso Not lstBefore.Contains(f))))
         Dim strLog = Ui.Run(Function() frmSplash.lblLogArea.Text)
         Assert.Contains("Settingファイル読み込み完了", strLog)
         Assert.Contains("最新のバージョン=(Ver1.00)", strLog)
