@@ -104,7 +104,7 @@ Public Class PrescriptionEditorTests
                    frm.btnSave.PerformClick()
                End Sub)
         Assert.True(Ui.WaitFor(Function() Ui.Messages.Any(Function(m) m.Contains("保存しました"))))
-        Assert.True(Ui.WaitFor(Function() Not CBool(Ui.Field(frm, "m_bSyokika")) AndAlso frm.Visible))
+        Assert.True(Ui.WaitFor(Function() frm.btnYakujoAdd.Enabled))
 
         Dim jobPres = Session.Table("Syohosen").Cast(Of JObject).Single(Function(p) CStr(p("SyohouCD")) = strCode)
         Assert.Equal("5", CStr(jobPres("Nisuu")))
