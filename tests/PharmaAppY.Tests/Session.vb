@@ -44,7 +44,8 @@ Public NotInheritable Class Session
     ''' <summary>ログイン画面(FY0010)を開く</summary>
     Public Shared Function OpenLogin() As PharmaAppY.FY0010
         Dim s = Server
-        '-- 前のテストが開いたままにしたダイアログを閉じる
+        '-- 前のテストの答えの残りを捨て、開いたままにしたダイアログを閉じる
+        Ui.Answers.Clear()
         Ui.WaitFor(Function()
                        Dim lstModal = Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal AndAlso f.Visible).ToList()
                        For Each frm In lstModal

@@ -107,3 +107,24 @@ Public NotInheritable Class Ui
     End Function
 
 End Class
+
+''' <summary>
+''' The UI tests share the UI thread and the stand-in. After the last of them, forms that were closed but never
+''' disposed are finalized while their fonts and owners still live (Mono's Form finalizer touches the owner's
+''' layout, and at process exit that fails once the fonts are finalized first).
+''' </summary>
+<CollectionDefinition("UI")>
+Public Class UiCollection
+    Implements ICollectionFixture(Of UiCleanup)
+End Class
+
+Public Class UiCleanup
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
+        GC.Collect()
+    End Sub
+
+End Class
