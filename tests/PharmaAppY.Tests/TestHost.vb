@@ -39,7 +39,30 @@ Public NotInheritable Class Ui
         End SyncLock
     End Sub
 
+    ''' <summary>テスト中に開いたフォーム(最後に破棄する)</summary>
+    Private Shared ReadOnly m_lstSeenForms As New HashSet(Of Form)
+
+    Private Shared Sub NoteOpenForms()
+        For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
+            m_lstSeenForms.Add(frm)
+        Next
+    End Sub
+
+    ''' <summary>開いたフォームを全て破棄する(Monoのフォームのファイナライザは終了時に失敗するため)</summary>
+    Public Shared Sub DisposeSeenForms()
+        Run(Sub()
+                NoteOpenForms()
+                For Each frm In m_lstSeenForms.Where(Function(f) Not f.IsDisposed AndAlso f.GetType().Name <> "MessageBoxForm").ToList()
+                    Try
+                        frm.Dispose()
+                    Catch ex As Exception
+                    End Try
+                Next
+            End Sub)
+    End Sub
+
     Private Shared Sub AnswerMessageBoxes(sender As Object, e As EventArgs)
+        NoteOpenForms()
         For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
             If frm.GetType().Name = "MessageBoxForm" AndAlso frm.Visible Then
                 Dim fld = frm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
@@ -56,12 +79,19 @@ Public NotInheritable Class Ui
     ''' <summary>UIスレッドで実行する(その間に出たメッセージボックスには自動で答える)</summary>
     Public Shared Sub Run(action As Action)
         EnsureThread()
-        m_ctlHost.Invoke(action)
+        m_ctlHost.Invoke(Sub()
+                             action()
+                             NoteOpenForms()
+                         End Sub)
     End Sub
 
     Public Shared Function Run(Of T)(func As Func(Of T)) As T
         EnsureThread()
-        Return CType(m_ctlHost.Invoke(func), T)
+        Return CType(m_ctlHost.Invoke(Function()
+                                          Dim ret = func()
+                                          NoteOpenForms()
+                                          Return ret
+                                      End Function), T)
     End Function
 
     ''' <summary>UIスレッドで条件が成り立つまで待つ</summary>
@@ -122,6 +152,7 @@ Public Class UiCleanup
     Implements IDisposable
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        Ui.DisposeSeenForms()
         GC.Collect()
         GC.WaitForPendingFinalizers()
         GC.Collect()
