@@ -191,7 +191,7 @@ Public Class MedicationListTests
             ClientDefines.c_strApiBaseUrl = strBase
         End Try
         Assert.True(Ui.WaitFor(Function() Not Application.OpenForms.OfType(Of DlgExceptionMsg).Any(Function(x) x.Visible)))
-        Assert.Same(frm, Session.Active())
+        Assert.True(Ui.WaitFor(Function() ClientDefines.c_frmParent.GetActiveForm() Is frm))
         Ui.Run(Sub() frm.btnBack.PerformClick())
         Assert.True(TypeOf Session.Active() Is PharmaAppY.FY0020)
     End Sub
