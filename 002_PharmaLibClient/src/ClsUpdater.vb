@@ -68,7 +68,7 @@ Public Class ClsUpdater
 
         '-- パッケージを起動する(Unix系ではシェルスクリプトのパッケージ)
         If Environment.OSVersion.Platform = PlatformID.Unix Then
-            Process.Start("sh", """" & strPackageFile & """")
+            Process.Start("sh", """" & strPackageFile.Replace("\"c, "/"c) & """")
         Else
             Process.Start(strPackageFile)
         End If
