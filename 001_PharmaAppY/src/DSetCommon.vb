@@ -5,192 +5,55 @@
 Public Class DSetCommon
     Inherits DataSet
 
-    Private m_dtbGetvaluesData As GetvaluesDataDataTable
-    Private m_dtbMT_利用者台帳 As MT_利用者台帳DataTable
-    Private m_dtbMT_利用者台帳_施設情報 As MT_利用者台帳_施設情報DataTable
-    Private m_dtbTT_処方箋情報 As TT_処方箋情報DataTable
-    Private m_dtbTT_処方箋情報詳細 As TT_処方箋情報詳細DataTable
-    Private m_dtbTT_服薬時点１情報 As TT_服薬時点１情報DataTable
-    Private m_dtbTT_服薬時点連絡事項 As TT_服薬時点連絡事項DataTable
-    Private m_dtbTT_バイタル情報 As TT_バイタル情報DataTable
-    Private m_dtbバイタル連絡事項 As バイタル連絡事項DataTable
-    Private m_dtbTT_処方薬剤情報 As TT_処方薬剤情報DataTable
-    Private m_dtbMM_居室マスタ As MM_居室マスタDataTable
-    Private m_dtbDTComboVal As DTComboValDataTable
-    Private m_dtbMT_医療機関マスタ As MT_医療機関マスタDataTable
-    Private m_dtbMT_ログイン情報マスタ As MT_ログイン情報マスタDataTable
-    Private m_dtbRiyousyaDaichoInfoData As RiyousyaDaichoInfoDataDataTable
-    Private m_dtbTT_処方箋収納日情報 As TT_処方箋収納日情報DataTable
-
     Public Sub New()
         MyBase.New("DSetCommon")
-        m_dtbGetvaluesData = New GetvaluesDataDataTable()
-        Me.Tables.Add(m_dtbGetvaluesData)
-        m_dtbMT_利用者台帳 = New MT_利用者台帳DataTable()
-        Me.Tables.Add(m_dtbMT_利用者台帳)
-        m_dtbMT_利用者台帳_施設情報 = New MT_利用者台帳_施設情報DataTable()
-        Me.Tables.Add(m_dtbMT_利用者台帳_施設情報)
-        m_dtbTT_処方箋情報 = New TT_処方箋情報DataTable()
-        Me.Tables.Add(m_dtbTT_処方箋情報)
-        m_dtbTT_処方箋情報詳細 = New TT_処方箋情報詳細DataTable()
-        Me.Tables.Add(m_dtbTT_処方箋情報詳細)
-        m_dtbTT_服薬時点１情報 = New TT_服薬時点１情報DataTable()
-        Me.Tables.Add(m_dtbTT_服薬時点１情報)
-        m_dtbTT_服薬時点連絡事項 = New TT_服薬時点連絡事項DataTable()
-        Me.Tables.Add(m_dtbTT_服薬時点連絡事項)
-        m_dtbTT_バイタル情報 = New TT_バイタル情報DataTable()
-        Me.Tables.Add(m_dtbTT_バイタル情報)
-        m_dtbバイタル連絡事項 = New バイタル連絡事項DataTable()
-        Me.Tables.Add(m_dtbバイタル連絡事項)
-        m_dtbTT_処方薬剤情報 = New TT_処方薬剤情報DataTable()
-        Me.Tables.Add(m_dtbTT_処方薬剤情報)
-        m_dtbMM_居室マスタ = New MM_居室マスタDataTable()
-        Me.Tables.Add(m_dtbMM_居室マスタ)
-        m_dtbDTComboVal = New DTComboValDataTable()
-        Me.Tables.Add(m_dtbDTComboVal)
-        m_dtbMT_医療機関マスタ = New MT_医療機関マスタDataTable()
-        Me.Tables.Add(m_dtbMT_医療機関マスタ)
-        m_dtbMT_ログイン情報マスタ = New MT_ログイン情報マスタDataTable()
-        Me.Tables.Add(m_dtbMT_ログイン情報マスタ)
-        m_dtbRiyousyaDaichoInfoData = New RiyousyaDaichoInfoDataDataTable()
-        Me.Tables.Add(m_dtbRiyousyaDaichoInfoData)
-        m_dtbTT_処方箋収納日情報 = New TT_処方箋収納日情報DataTable()
-        Me.Tables.Add(m_dtbTT_処方箋収納日情報)
+        Me.Tables.Add(GetvaluesData)
+        Me.Tables.Add(MT_利用者台帳)
+        Me.Tables.Add(MT_利用者台帳_施設情報)
+        Me.Tables.Add(TT_処方箋情報)
+        Me.Tables.Add(TT_処方箋情報詳細)
+        Me.Tables.Add(TT_服薬時点１情報)
+        Me.Tables.Add(TT_服薬時点連絡事項)
+        Me.Tables.Add(TT_バイタル情報)
+        Me.Tables.Add(バイタル連絡事項)
+        Me.Tables.Add(TT_処方薬剤情報)
+        Me.Tables.Add(MM_居室マスタ)
+        Me.Tables.Add(DTComboVal)
+        Me.Tables.Add(MT_医療機関マスタ)
+        Me.Tables.Add(MT_ログイン情報マスタ)
+        Me.Tables.Add(RiyousyaDaichoInfoData)
+        Me.Tables.Add(TT_処方箋収納日情報)
     End Sub
 
-    Public ReadOnly Property GetvaluesData As GetvaluesDataDataTable
-        Get
-            Return m_dtbGetvaluesData
-        End Get
-    End Property
-
-    Public ReadOnly Property MT_利用者台帳 As MT_利用者台帳DataTable
-        Get
-            Return m_dtbMT_利用者台帳
-        End Get
-    End Property
-
-    Public ReadOnly Property MT_利用者台帳_施設情報 As MT_利用者台帳_施設情報DataTable
-        Get
-            Return m_dtbMT_利用者台帳_施設情報
-        End Get
-    End Property
-
-    Public ReadOnly Property TT_処方箋情報 As TT_処方箋情報DataTable
-        Get
-            Return m_dtbTT_処方箋情報
-        End Get
-    End Property
-
-    Public ReadOnly Property TT_処方箋情報詳細 As TT_処方箋情報詳細DataTable
-        Get
-            Return m_dtbTT_処方箋情報詳細
-        End Get
-    End Property
-
-    Public ReadOnly Property TT_服薬時点１情報 As TT_服薬時点１情報DataTable
-        Get
-            Return m_dtbTT_服薬時点１情報
-        End Get
-    End Property
-
-    Public ReadOnly Property TT_服薬時点連絡事項 As TT_服薬時点連絡事項DataTable
-        Get
-            Return m_dtbTT_服薬時点連絡事項
-        End Get
-    End Property
-
-    Public ReadOnly Property TT_バイタル情報 As TT_バイタル情報DataTable
-        Get
-            Return m_dtbTT_バイタル情報
-        End Get
-    End Property
-
-    Public ReadOnly Property バイタル連絡事項 As バイタル連絡事項DataTable
-        Get
-            Return m_dtbバイタル連絡事項
-        End Get
-    End Property
-
-    Public ReadOnly Property TT_処方薬剤情報 As TT_処方薬剤情報DataTable
-        Get
-            Return m_dtbTT_処方薬剤情報
-        End Get
-    End Property
-
-    Public ReadOnly Property MM_居室マスタ As MM_居室マスタDataTable
-        Get
-            Return m_dtbMM_居室マスタ
-        End Get
-    End Property
-
-    Public ReadOnly Property DTComboVal As DTComboValDataTable
-        Get
-            Return m_dtbDTComboVal
-        End Get
-    End Property
-
-    Public ReadOnly Property MT_医療機関マスタ As MT_医療機関マスタDataTable
-        Get
-            Return m_dtbMT_医療機関マスタ
-        End Get
-    End Property
-
-    Public ReadOnly Property MT_ログイン情報マスタ As MT_ログイン情報マスタDataTable
-        Get
-            Return m_dtbMT_ログイン情報マスタ
-        End Get
-    End Property
-
-    Public ReadOnly Property RiyousyaDaichoInfoData As RiyousyaDaichoInfoDataDataTable
-        Get
-            Return m_dtbRiyousyaDaichoInfoData
-        End Get
-    End Property
-
-    Public ReadOnly Property TT_処方箋収納日情報 As TT_処方箋収納日情報DataTable
-        Get
-            Return m_dtbTT_処方箋収納日情報
-        End Get
-    End Property
+    Public ReadOnly Property GetvaluesData As New GetvaluesDataDataTable
+    Public ReadOnly Property MT_利用者台帳 As New MT_利用者台帳DataTable
+    Public ReadOnly Property MT_利用者台帳_施設情報 As New MT_利用者台帳_施設情報DataTable
+    Public ReadOnly Property TT_処方箋情報 As New TT_処方箋情報DataTable
+    Public ReadOnly Property TT_処方箋情報詳細 As New TT_処方箋情報詳細DataTable
+    Public ReadOnly Property TT_服薬時点１情報 As New TT_服薬時点１情報DataTable
+    Public ReadOnly Property TT_服薬時点連絡事項 As New TT_服薬時点連絡事項DataTable
+    Public ReadOnly Property TT_バイタル情報 As New TT_バイタル情報DataTable
+    Public ReadOnly Property バイタル連絡事項 As New バイタル連絡事項DataTable
+    Public ReadOnly Property TT_処方薬剤情報 As New TT_処方薬剤情報DataTable
+    Public ReadOnly Property MM_居室マスタ As New MM_居室マスタDataTable
+    Public ReadOnly Property DTComboVal As New DTComboValDataTable
+    Public ReadOnly Property MT_医療機関マスタ As New MT_医療機関マスタDataTable
+    Public ReadOnly Property MT_ログイン情報マスタ As New MT_ログイン情報マスタDataTable
+    Public ReadOnly Property RiyousyaDaichoInfoData As New RiyousyaDaichoInfoDataDataTable
+    Public ReadOnly Property TT_処方箋収納日情報 As New TT_処方箋収納日情報DataTable
 
     ''' <summary>汎用値取得（Value1～Value5）</summary>
     Public Class GetvaluesDataDataTable
-        Inherits DataTable
-        Implements IEnumerable(Of GetvaluesDataRow)
+        Inherits TypedDataTable(Of GetvaluesDataRow)
 
         Public Sub New()
-            MyBase.New("GetvaluesData")
+            MyBase.New("GetvaluesData", Function(b) New GetvaluesDataRow(b))
             Me.Columns.Add("Value1", GetType(String))
             Me.Columns.Add("Value2", GetType(String))
             Me.Columns.Add("Value3", GetType(String))
             Me.Columns.Add("Value4", GetType(String))
             Me.Columns.Add("Value5", GetType(String))
         End Sub
-
-        Public Function NewGetvaluesDataRow() As GetvaluesDataRow
-            Return CType(Me.NewRow(), GetvaluesDataRow)
-        End Function
-
-        Public Sub AddGetvaluesDataRow(ByVal row As GetvaluesDataRow)
-            Me.Rows.Add(row)
-        End Sub
-
-        Protected Overrides Function NewRowFromBuilder(ByVal builder As DataRowBuilder) As DataRow
-            Return New GetvaluesDataRow(builder)
-        End Function
-
-        Protected Overrides Function GetRowType() As Type
-            Return GetType(GetvaluesDataRow)
-        End Function
-
-        Public Function GetEnumerator() As IEnumerator(Of GetvaluesDataRow) Implements IEnumerable(Of GetvaluesDataRow).GetEnumerator
-            Return Me.Rows.Cast(Of GetvaluesDataRow)().GetEnumerator()
-        End Function
-
-        Private Function GetEnumeratorObj() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return Me.Rows.GetEnumerator()
-        End Function
     End Class
 
     ''' <summary>汎用値取得（Value1～Value5） の行</summary>
@@ -249,11 +112,10 @@ Public Class DSetCommon
 
     ''' <summary>利用者台帳</summary>
     Public Class MT_利用者台帳DataTable
-        Inherits DataTable
-        Implements IEnumerable(Of MT_利用者台帳Row)
+        Inherits TypedDataTable(Of MT_利用者台帳Row)
 
         Public Sub New()
-            MyBase.New("MT_利用者台帳")
+            MyBase.New("MT_利用者台帳", Function(b) New MT_利用者台帳Row(b))
             Me.Columns.Add("Key", GetType(Integer))
             Me.Columns.Add("施設コード", GetType(String))
             Me.Columns.Add("利用者コード", GetType(String))
@@ -262,30 +124,6 @@ Public Class DSetCommon
             Me.Columns.Add("利用者カナ", GetType(String))
             Me.Columns.Add("利用者性別", GetType(String))
         End Sub
-
-        Public Function NewMT_利用者台帳Row() As MT_利用者台帳Row
-            Return CType(Me.NewRow(), MT_利用者台帳Row)
-        End Function
-
-        Public Sub AddMT_利用者台帳Row(ByVal row As MT_利用者台帳Row)
-            Me.Rows.Add(row)
-        End Sub
-
-        Protected Overrides Function NewRowFromBuilder(ByVal builder As DataRowBuilder) As DataRow
-            Return New MT_利用者台帳Row(builder)
-        End Function
-
-        Protected Overrides Function GetRowType() As Type
-            Return GetType(MT_利用者台帳Row)
-        End Function
-
-        Public Function GetEnumerator() As IEnumerator(Of MT_利用者台帳Row) Implements IEnumerable(Of MT_利用者台帳Row).GetEnumerator
-            Return Me.Rows.Cast(Of MT_利用者台帳Row)().GetEnumerator()
-        End Function
-
-        Private Function GetEnumeratorObj() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return Me.Rows.GetEnumerator()
-        End Function
     End Class
 
     ''' <summary>利用者台帳 の行</summary>
@@ -362,11 +200,10 @@ Public Class DSetCommon
 
     ''' <summary>利用者台帳 施設情報</summary>
     Public Class MT_利用者台帳_施設情報DataTable
-        Inherits DataTable
-        Implements IEnumerable(Of MT_利用者台帳_施設情報Row)
+        Inherits TypedDataTable(Of MT_利用者台帳_施設情報Row)
 
         Public Sub New()
-            MyBase.New("MT_利用者台帳_施設情報")
+            MyBase.New("MT_利用者台帳_施設情報", Function(b) New MT_利用者台帳_施設情報Row(b))
             Me.Columns.Add("Key", GetType(Integer))
             Me.Columns.Add("施設コード", GetType(String))
             Me.Columns.Add("利用者コード", GetType(String))
@@ -374,30 +211,6 @@ Public Class DSetCommon
             Me.Columns.Add("部屋コード2", GetType(String))
             Me.Columns.Add("外_部屋名称1", GetType(String))
         End Sub
-
-        Public Function NewMT_利用者台帳_施設情報Row() As MT_利用者台帳_施設情報Row
-            Return CType(Me.NewRow(), MT_利用者台帳_施設情報Row)
-        End Function
-
-        Public Sub AddMT_利用者台帳_施設情報Row(ByVal row As MT_利用者台帳_施設情報Row)
-            Me.Rows.Add(row)
-        End Sub
-
-        Protected Overrides Function NewRowFromBuilder(ByVal builder As DataRowBuilder) As DataRow
-            Return New MT_利用者台帳_施設情報Row(builder)
-        End Function
-
-        Protected Overrides Function GetRowType() As Type
-            Return GetType(MT_利用者台帳_施設情報Row)
-        End Function
-
-        Public Function GetEnumerator() As IEnumerator(Of MT_利用者台帳_施設情報Row) Implements IEnumerable(Of MT_利用者台帳_施設情報Row).GetEnumerator
-            Return Me.Rows.Cast(Of MT_利用者台帳_施設情報Row)().GetEnumerator()
-        End Function
-
-        Private Function GetEnumeratorObj() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return Me.Rows.GetEnumerator()
-        End Function
     End Class
 
     ''' <summary>利用者台帳 施設情報 の行</summary>
@@ -465,11 +278,10 @@ Public Class DSetCommon
 
     ''' <summary>処方箋情報</summary>
     Public Class TT_処方箋情報DataTable
-        Inherits DataTable
-        Implements IEnumerable(Of TT_処方箋情報Row)
+        Inherits TypedDataTable(Of TT_処方箋情報Row)
 
         Public Sub New()
-            MyBase.New("TT_処方箋情報")
+            MyBase.New("TT_処方箋情報", Function(b) New TT_処方箋情報Row(b))
             Me.Columns.Add("Key", GetType(Integer))
             Me.Columns.Add("施設コード", GetType(String))
             Me.Columns.Add("利用者コード", GetType(String))
@@ -494,30 +306,6 @@ Public Class DSetCommon
             Me.Columns.Add("薬局名", GetType(String))
             Me.Columns.Add("フラグ", GetType(Integer))
         End Sub
-
-        Public Function NewTT_処方箋情報Row() As TT_処方箋情報Row
-            Return CType(Me.NewRow(), TT_処方箋情報Row)
-        End Function
-
-        Public Sub AddTT_処方箋情報Row(ByVal row As TT_処方箋情報Row)
-            Me.Rows.Add(row)
-        End Sub
-
-        Protected Overrides Function NewRowFromBuilder(ByVal builder As DataRowBuilder) As DataRow
-            Return New TT_処方箋情報Row(builder)
-        End Function
-
-        Protected Overrides Function GetRowType() As Type
-            Return GetType(TT_処方箋情報Row)
-        End Function
-
-        Public Function GetEnumerator() As IEnumerator(Of TT_処方箋情報Row) Implements IEnumerable(Of TT_処方箋情報Row).GetEnumerator
-            Return Me.Rows.Cast(Of TT_処方箋情報Row)().GetEnumerator()
-        End Function
-
-        Private Function GetEnumeratorObj() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return Me.Rows.GetEnumerator()
-        End Function
     End Class
 
     ''' <summary>処方箋情報 の行</summary>
@@ -738,11 +526,10 @@ Public Class DSetCommon
 
     ''' <summary>処方箋情報詳細（外用薬）</summary>
     Public Class TT_処方箋情報詳細DataTable
-        Inherits DataTable
-        Implements IEnumerable(Of TT_処方箋情報詳細Row)
+        Inherits TypedDataTable(Of TT_処方箋情報詳細Row)
 
         Public Sub New()
-            MyBase.New("TT_処方箋情報詳細")
+            MyBase.New("TT_処方箋情報詳細", Function(b) New TT_処方箋情報詳細Row(b))
             Me.Columns.Add("Key", GetType(Integer))
             Me.Columns.Add("施設コード", GetType(String))
             Me.Columns.Add("利用者コード", GetType(String))
@@ -755,30 +542,6 @@ Public Class DSetCommon
             Me.Columns.Add("量", GetType(String))
             Me.Columns.Add("頻度", GetType(String))
         End Sub
-
-        Public Function NewTT_処方箋情報詳細Row() As TT_処方箋情報詳細Row
-            Return CType(Me.NewRow(), TT_処方箋情報詳細Row)
-        End Function
-
-        Public Sub AddTT_処方箋情報詳細Row(ByVal row As TT_処方箋情報詳細Row)
-            Me.Rows.Add(row)
-        End Sub
-
-        Protected Overrides Function NewRowFromBuilder(ByVal builder As DataRowBuilder) As DataRow
-            Return New TT_処方箋情報詳細Row(builder)
-        End Function
-
-        Protected Overrides Function GetRowType() As Type
-            Return GetType(TT_処方箋情報詳細Row)
-        End Function
-
-        Public Function GetEnumerator() As IEnumerator(Of TT_処方箋情報詳細Row) Implements IEnumerable(Of TT_処方箋情報詳細Row).GetEnumerator
-            Return Me.Rows.Cast(Of TT_処方箋情報詳細Row)().GetEnumerator()
-        End Function
-
-        Private Function GetEnumeratorObj() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return Me.Rows.GetEnumerator()
-        End Function
     End Class
 
     ''' <summary>処方箋情報詳細（外用薬） の行</summary>
@@ -891,11 +654,10 @@ Public Class DSetCommon
 
     ''' <summary>服薬時点１情報</summary>
     Public Class TT_服薬時点１情報DataTable
-        Inherits DataTable
-        Implements IEnumerable(Of TT_服薬時点１情報Row)
+        Inherits TypedDataTable(Of TT_服薬時点１情報Row)
 
         Public Sub New()
-            MyBase.New("TT_服薬時点１情報")
+            MyBase.New("TT_服薬時点１情報", Function(b) New TT_服薬時点１情報Row(b))
             Me.Columns.Add("Key", GetType(Integer))
             Me.Columns.Add("施設コード", GetType(String))
             Me.Columns.Add("処方コード", GetType(String))
@@ -911,30 +673,6 @@ Public Class DSetCommon
             Me.Columns.Add("頓服記述", GetType(String))
             Me.Columns.Add("フラグ", GetType(Integer))
         End Sub
-
-        Public Function NewTT_服薬時点１情報Row() As TT_服薬時点１情報Row
-            Return CType(Me.NewRow(), TT_服薬時点１情報Row)
-        End Function
-
-        Public Sub AddTT_服薬時点１情報Row(ByVal row As TT_服薬時点１情報Row)
-            Me.Rows.Add(row)
-        End Sub
-
-        Protected Overrides Function NewRowFromBuilder(ByVal builder As DataRowBuilder) As DataRow
-            Return New TT_服薬時点１情報Row(builder)
-        End Function
-
-        Protected Overrides Function GetRowType() As Type
-            Return GetType(TT_服薬時点１情報Row)
-        End Function
-
-        Public Function GetEnumerator() As IEnumerator(Of TT_服薬時点１情報Row) Implements IEnumerable(Of TT_服薬時点１情報Row).GetEnumerator
-            Return Me.Rows.Cast(Of TT_服薬時点１情報Row)().GetEnumerator()
-        End Function
-
-        Private Function GetEnumeratorObj() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return Me.Rows.GetEnumerator()
-        End Function
     End Class
 
     ''' <summary>服薬時点１情報 の行</summary>
@@ -1074,11 +812,10 @@ Public Class DSetCommon
 
     ''' <summary>服薬時点連絡事項</summary>
     Public Class TT_服薬時点連絡事項DataTable
-        Inherits DataTable
-        Implements IEnumerable(Of TT_服薬時点連絡事項Row)
+        Inherits TypedDataTable(Of TT_服薬時点連絡事項Row)
 
         Public Sub New()
-            MyBase.New("TT_服薬時点連絡事項")
+            MyBase.New("TT_服薬時点連絡事項", Function(b) New TT_服薬時点連絡事項Row(b))
             Me.Columns.Add("Key", GetType(Integer))
             Me.Columns.Add("施設コード", GetType(String))
             Me.Columns.Add("処方コード", GetType(String))
@@ -1090,30 +827,6 @@ Public Class DSetCommon
             Me.Columns.Add("その他連絡情報", GetType(String))
             Me.Columns.Add("薬局連絡情報", GetType(String))
         End Sub
-
-        Public Function NewTT_服薬時点連絡事項Row() As TT_服薬時点連絡事項Row
-            Return CType(Me.NewRow(), TT_服薬時点連絡事項Row)
-        End Function
-
-        Public Sub AddTT_服薬時点連絡事項Row(ByVal row As TT_服薬時点連絡事項Row)
-            Me.Rows.Add(row)
-        End Sub
-
-        Protected Overrides Function NewRowFromBuilder(ByVal builder As DataRowBuilder) As DataRow
-            Return New TT_服薬時点連絡事項Row(builder)
-        End Function
-
-        Protected Overrides Function GetRowType() As Type
-            Return GetType(TT_服薬時点連絡事項Row)
-        End Function
-
-        Public Function GetEnumerator() As IEnumerator(Of TT_服薬時点連絡事項Row) Implements IEnumerable(Of TT_服薬時点連絡事項Row).GetEnumerator
-            Return Me.Rows.Cast(Of TT_服薬時点連絡事項Row)().GetEnumerator()
-        End Function
-
-        Private Function GetEnumeratorObj() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return Me.Rows.GetEnumerator()
-        End Function
     End Class
 
     ''' <summary>服薬時点連絡事項 の行</summary>
@@ -1217,11 +930,10 @@ Public Class DSetCommon
 
     ''' <summary>バイタル情報</summary>
     Public Class TT_バイタル情報DataTable
-        Inherits DataTable
-        Implements IEnumerable(Of TT_バイタル情報Row)
+        Inherits TypedDataTable(Of TT_バイタル情報Row)
 
         Public Sub New()
-            MyBase.New("TT_バイタル情報")
+            MyBase.New("TT_バイタル情報", Function(b) New TT_バイタル情報Row(b))
             Me.Columns.Add("Key", GetType(Integer))
             Me.Columns.Add("施設コード", GetType(String))
             Me.Columns.Add("利用者コード", GetType(String))
@@ -1243,30 +955,6 @@ Public Class DSetCommon
             Me.Columns.Add("コメント内容", GetType(String))
             Me.Columns.Add("連絡情報", GetType(String))
         End Sub
-
-        Public Function NewTT_バイタル情報Row() As TT_バイタル情報Row
-            Return CType(Me.NewRow(), TT_バイタル情報Row)
-        End Function
-
-        Public Sub AddTT_バイタル情報Row(ByVal row As TT_バイタル情報Row)
-            Me.Rows.Add(row)
-        End Sub
-
-        Protected Overrides Function NewRowFromBuilder(ByVal builder As DataRowBuilder) As DataRow
-            Return New TT_バイタル情報Row(builder)
-        End Function
-
-        Protected Overrides Function GetRowType() As Type
-            Return GetType(TT_バイタル情報Row)
-        End Function
-
-        Public Function GetEnumerator() As IEnumerator(Of TT_バイタル情報Row) Implements IEnumerable(Of TT_バイタル情報Row).GetEnumerator
-            Return Me.Rows.Cast(Of TT_バイタル情報Row)().GetEnumerator()
-        End Function
-
-        Private Function GetEnumeratorObj() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return Me.Rows.GetEnumerator()
-        End Function
     End Class
 
     ''' <summary>バイタル情報 の行</summary>
@@ -1460,11 +1148,10 @@ Public Class DSetCommon
 
     ''' <summary>バイタル連絡事項</summary>
     Public Class バイタル連絡事項DataTable
-        Inherits DataTable
-        Implements IEnumerable(Of バイタル連絡事項Row)
+        Inherits TypedDataTable(Of バイタル連絡事項Row)
 
         Public Sub New()
-            MyBase.New("バイタル連絡事項")
+            MyBase.New("バイタル連絡事項", Function(b) New バイタル連絡事項Row(b))
             Me.Columns.Add("No", GetType(Integer))
             Me.Columns.Add("SistuCD", GetType(String))
             Me.Columns.Add("RiyouCD", GetType(String))
@@ -1473,30 +1160,6 @@ Public Class DSetCommon
             Me.Columns.Add("Nengappi", GetType(String))
             Me.Columns.Add("NReJikou", GetType(String))
         End Sub
-
-        Public Function Newバイタル連絡事項Row() As バイタル連絡事項Row
-            Return CType(Me.NewRow(), バイタル連絡事項Row)
-        End Function
-
-        Public Sub Addバイタル連絡事項Row(ByVal row As バイタル連絡事項Row)
-            Me.Rows.Add(row)
-        End Sub
-
-        Protected Overrides Function NewRowFromBuilder(ByVal builder As DataRowBuilder) As DataRow
-            Return New バイタル連絡事項Row(builder)
-        End Function
-
-        Protected Overrides Function GetRowType() As Type
-            Return GetType(バイタル連絡事項Row)
-        End Function
-
-        Public Function GetEnumerator() As IEnumerator(Of バイタル連絡事項Row) Implements IEnumerable(Of バイタル連絡事項Row).GetEnumerator
-            Return Me.Rows.Cast(Of バイタル連絡事項Row)().GetEnumerator()
-        End Function
-
-        Private Function GetEnumeratorObj() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return Me.Rows.GetEnumerator()
-        End Function
     End Class
 
     ''' <summary>バイタル連絡事項 の行</summary>
@@ -1573,11 +1236,10 @@ Public Class DSetCommon
 
     ''' <summary>処方薬剤情報</summary>
     Public Class TT_処方薬剤情報DataTable
-        Inherits DataTable
-        Implements IEnumerable(Of TT_処方薬剤情報Row)
+        Inherits TypedDataTable(Of TT_処方薬剤情報Row)
 
         Public Sub New()
-            MyBase.New("TT_処方薬剤情報")
+            MyBase.New("TT_処方薬剤情報", Function(b) New TT_処方薬剤情報Row(b))
             Me.Columns.Add("利用者コード", GetType(String))
             Me.Columns.Add("施設コード", GetType(String))
             Me.Columns.Add("処方コード", GetType(String))
@@ -1619,30 +1281,6 @@ Public Class DSetCommon
             Me.Columns.Add("副作用", GetType(String))
             Me.Columns.Add("フラグ", GetType(Integer)).DefaultValue = 0     '追加行は読込(1)・削除(4)以外
         End Sub
-
-        Public Function NewTT_処方薬剤情報Row() As TT_処方薬剤情報Row
-            Return CType(Me.NewRow(), TT_処方薬剤情報Row)
-        End Function
-
-        Public Sub AddTT_処方薬剤情報Row(ByVal row As TT_処方薬剤情報Row)
-            Me.Rows.Add(row)
-        End Sub
-
-        Protected Overrides Function NewRowFromBuilder(ByVal builder As DataRowBuilder) As DataRow
-            Return New TT_処方薬剤情報Row(builder)
-        End Function
-
-        Protected Overrides Function GetRowType() As Type
-            Return GetType(TT_処方薬剤情報Row)
-        End Function
-
-        Public Function GetEnumerator() As IEnumerator(Of TT_処方薬剤情報Row) Implements IEnumerable(Of TT_処方薬剤情報Row).GetEnumerator
-            Return Me.Rows.Cast(Of TT_処方薬剤情報Row)().GetEnumerator()
-        End Function
-
-        Private Function GetEnumeratorObj() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return Me.Rows.GetEnumerator()
-        End Function
     End Class
 
     ''' <summary>処方薬剤情報 の行</summary>
@@ -2016,11 +1654,10 @@ Public Class DSetCommon
 
     ''' <summary>居室マスタ</summary>
     Public Class MM_居室マスタDataTable
-        Inherits DataTable
-        Implements IEnumerable(Of MM_居室マスタRow)
+        Inherits TypedDataTable(Of MM_居室マスタRow)
 
         Public Sub New()
-            MyBase.New("MM_居室マスタ")
+            MyBase.New("MM_居室マスタ", Function(b) New MM_居室マスタRow(b))
             Me.Columns.Add("施設コード", GetType(String))
             Me.Columns.Add("部屋コード", GetType(String))
             Me.Columns.Add("部屋名称", GetType(String))
@@ -2028,30 +1665,6 @@ Public Class DSetCommon
             Me.Columns.Add("定員", GetType(String))
             Me.Columns.Add("備考", GetType(String))
         End Sub
-
-        Public Function NewMM_居室マスタRow() As MM_居室マスタRow
-            Return CType(Me.NewRow(), MM_居室マスタRow)
-        End Function
-
-        Public Sub AddMM_居室マスタRow(ByVal row As MM_居室マスタRow)
-            Me.Rows.Add(row)
-        End Sub
-
-        Protected Overrides Function NewRowFromBuilder(ByVal builder As DataRowBuilder) As DataRow
-            Return New MM_居室マスタRow(builder)
-        End Function
-
-        Protected Overrides Function GetRowType() As Type
-            Return GetType(MM_居室マスタRow)
-        End Function
-
-        Public Function GetEnumerator() As IEnumerator(Of MM_居室マスタRow) Implements IEnumerable(Of MM_居室マスタRow).GetEnumerator
-            Return Me.Rows.Cast(Of MM_居室マスタRow)().GetEnumerator()
-        End Function
-
-        Private Function GetEnumeratorObj() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return Me.Rows.GetEnumerator()
-        End Function
     End Class
 
     ''' <summary>居室マスタ の行</summary>
@@ -2119,38 +1732,13 @@ Public Class DSetCommon
 
     ''' <summary>コンボボックス用（コード・名称）</summary>
     Public Class DTComboValDataTable
-        Inherits DataTable
-        Implements IEnumerable(Of DTComboValRow)
+        Inherits TypedDataTable(Of DTComboValRow)
 
         Public Sub New()
-            MyBase.New("DTComboVal")
+            MyBase.New("DTComboVal", Function(b) New DTComboValRow(b))
             Me.Columns.Add("Code", GetType(String))
             Me.Columns.Add("Name", GetType(String))
         End Sub
-
-        Public Function NewDTComboValRow() As DTComboValRow
-            Return CType(Me.NewRow(), DTComboValRow)
-        End Function
-
-        Public Sub AddDTComboValRow(ByVal row As DTComboValRow)
-            Me.Rows.Add(row)
-        End Sub
-
-        Protected Overrides Function NewRowFromBuilder(ByVal builder As DataRowBuilder) As DataRow
-            Return New DTComboValRow(builder)
-        End Function
-
-        Protected Overrides Function GetRowType() As Type
-            Return GetType(DTComboValRow)
-        End Function
-
-        Public Function GetEnumerator() As IEnumerator(Of DTComboValRow) Implements IEnumerable(Of DTComboValRow).GetEnumerator
-            Return Me.Rows.Cast(Of DTComboValRow)().GetEnumerator()
-        End Function
-
-        Private Function GetEnumeratorObj() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return Me.Rows.GetEnumerator()
-        End Function
     End Class
 
     ''' <summary>コンボボックス用（コード・名称） の行</summary>
@@ -2182,11 +1770,10 @@ Public Class DSetCommon
 
     ''' <summary>医療機関マスタ</summary>
     Public Class MT_医療機関マスタDataTable
-        Inherits DataTable
-        Implements IEnumerable(Of MT_医療機関マスタRow)
+        Inherits TypedDataTable(Of MT_医療機関マスタRow)
 
         Public Sub New()
-            MyBase.New("MT_医療機関マスタ")
+            MyBase.New("MT_医療機関マスタ", Function(b) New MT_医療機関マスタRow(b))
             Me.Columns.Add("処方箋発行医療機関コード", GetType(String))
             Me.Columns.Add("都道府県コード", GetType(String))
             Me.Columns.Add("保険区分コード", GetType(String))
@@ -2200,30 +1787,6 @@ Public Class DSetCommon
             Me.Columns.Add("開設者名", GetType(String))
             Me.Columns.Add("管理者名", GetType(String))
         End Sub
-
-        Public Function NewMT_医療機関マスタRow() As MT_医療機関マスタRow
-            Return CType(Me.NewRow(), MT_医療機関マスタRow)
-        End Function
-
-        Public Sub AddMT_医療機関マスタRow(ByVal row As MT_医療機関マスタRow)
-            Me.Rows.Add(row)
-        End Sub
-
-        Protected Overrides Function NewRowFromBuilder(ByVal builder As DataRowBuilder) As DataRow
-            Return New MT_医療機関マスタRow(builder)
-        End Function
-
-        Protected Overrides Function GetRowType() As Type
-            Return GetType(MT_医療機関マスタRow)
-        End Function
-
-        Public Function GetEnumerator() As IEnumerator(Of MT_医療機関マスタRow) Implements IEnumerable(Of MT_医療機関マスタRow).GetEnumerator
-            Return Me.Rows.Cast(Of MT_医療機関マスタRow)().GetEnumerator()
-        End Function
-
-        Private Function GetEnumeratorObj() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return Me.Rows.GetEnumerator()
-        End Function
     End Class
 
     ''' <summary>医療機関マスタ の行</summary>
@@ -2345,11 +1908,10 @@ Public Class DSetCommon
 
     ''' <summary>ログイン情報マスタ</summary>
     Public Class MT_ログイン情報マスタDataTable
-        Inherits DataTable
-        Implements IEnumerable(Of MT_ログイン情報マスタRow)
+        Inherits TypedDataTable(Of MT_ログイン情報マスタRow)
 
         Public Sub New()
-            MyBase.New("MT_ログイン情報マスタ")
+            MyBase.New("MT_ログイン情報マスタ", Function(b) New MT_ログイン情報マスタRow(b))
             Me.Columns.Add("ＵＩＤ", GetType(String))
             Me.Columns.Add("ＰＡＳＳ", GetType(String))
             Me.Columns.Add("オペレータ氏名", GetType(String))
@@ -2358,30 +1920,6 @@ Public Class DSetCommon
             Me.Columns.Add("ルート管理者フラグ", GetType(String))
             Me.Columns.Add("備考", GetType(String))
         End Sub
-
-        Public Function NewMT_ログイン情報マスタRow() As MT_ログイン情報マスタRow
-            Return CType(Me.NewRow(), MT_ログイン情報マスタRow)
-        End Function
-
-        Public Sub AddMT_ログイン情報マスタRow(ByVal row As MT_ログイン情報マスタRow)
-            Me.Rows.Add(row)
-        End Sub
-
-        Protected Overrides Function NewRowFromBuilder(ByVal builder As DataRowBuilder) As DataRow
-            Return New MT_ログイン情報マスタRow(builder)
-        End Function
-
-        Protected Overrides Function GetRowType() As Type
-            Return GetType(MT_ログイン情報マスタRow)
-        End Function
-
-        Public Function GetEnumerator() As IEnumerator(Of MT_ログイン情報マスタRow) Implements IEnumerable(Of MT_ログイン情報マスタRow).GetEnumerator
-            Return Me.Rows.Cast(Of MT_ログイン情報マスタRow)().GetEnumerator()
-        End Function
-
-        Private Function GetEnumeratorObj() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return Me.Rows.GetEnumerator()
-        End Function
     End Class
 
     ''' <summary>ログイン情報マスタ の行</summary>
@@ -2458,11 +1996,10 @@ Public Class DSetCommon
 
     ''' <summary>利用者台帳情報</summary>
     Public Class RiyousyaDaichoInfoDataDataTable
-        Inherits DataTable
-        Implements IEnumerable(Of RiyousyaDaichoInfoDataRow)
+        Inherits TypedDataTable(Of RiyousyaDaichoInfoDataRow)
 
         Public Sub New()
-            MyBase.New("RiyousyaDaichoInfoData")
+            MyBase.New("RiyousyaDaichoInfoData", Function(b) New RiyousyaDaichoInfoDataRow(b))
             Me.Columns.Add("SistuCD", GetType(String))
             Me.Columns.Add("RiyouCD", GetType(String))
             Me.Columns.Add("RiyouNm", GetType(String))
@@ -2477,30 +2014,6 @@ Public Class DSetCommon
             Me.Columns.Add("Pict", GetType(String))
             Me.Columns.Add("Biko", GetType(String))
         End Sub
-
-        Public Function NewRiyousyaDaichoInfoDataRow() As RiyousyaDaichoInfoDataRow
-            Return CType(Me.NewRow(), RiyousyaDaichoInfoDataRow)
-        End Function
-
-        Public Sub AddRiyousyaDaichoInfoDataRow(ByVal row As RiyousyaDaichoInfoDataRow)
-            Me.Rows.Add(row)
-        End Sub
-
-        Protected Overrides Function NewRowFromBuilder(ByVal builder As DataRowBuilder) As DataRow
-            Return New RiyousyaDaichoInfoDataRow(builder)
-        End Function
-
-        Protected Overrides Function GetRowType() As Type
-            Return GetType(RiyousyaDaichoInfoDataRow)
-        End Function
-
-        Public Function GetEnumerator() As IEnumerator(Of RiyousyaDaichoInfoDataRow) Implements IEnumerable(Of RiyousyaDaichoInfoDataRow).GetEnumerator
-            Return Me.Rows.Cast(Of RiyousyaDaichoInfoDataRow)().GetEnumerator()
-        End Function
-
-        Private Function GetEnumeratorObj() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return Me.Rows.GetEnumerator()
-        End Function
     End Class
 
     ''' <summary>利用者台帳情報 の行</summary>
@@ -2631,11 +2144,10 @@ Public Class DSetCommon
 
     ''' <summary>処方箋収納日情報</summary>
     Public Class TT_処方箋収納日情報DataTable
-        Inherits DataTable
-        Implements IEnumerable(Of TT_処方箋収納日情報Row)
+        Inherits TypedDataTable(Of TT_処方箋収納日情報Row)
 
         Public Sub New()
-            MyBase.New("TT_処方箋収納日情報")
+            MyBase.New("TT_処方箋収納日情報", Function(b) New TT_処方箋収納日情報Row(b))
             Me.Columns.Add("Key", GetType(Integer))
             Me.Columns.Add("施設コード", GetType(String))
             Me.Columns.Add("利用者コード", GetType(String))
@@ -2644,30 +2156,6 @@ Public Class DSetCommon
             Me.Columns.Add("日数", GetType(String))
             Me.Columns.Add("収納日表示", GetType(String))
         End Sub
-
-        Public Function NewTT_処方箋収納日情報Row() As TT_処方箋収納日情報Row
-            Return CType(Me.NewRow(), TT_処方箋収納日情報Row)
-        End Function
-
-        Public Sub AddTT_処方箋収納日情報Row(ByVal row As TT_処方箋収納日情報Row)
-            Me.Rows.Add(row)
-        End Sub
-
-        Protected Overrides Function NewRowFromBuilder(ByVal builder As DataRowBuilder) As DataRow
-            Return New TT_処方箋収納日情報Row(builder)
-        End Function
-
-        Protected Overrides Function GetRowType() As Type
-            Return GetType(TT_処方箋収納日情報Row)
-        End Function
-
-        Public Function GetEnumerator() As IEnumerator(Of TT_処方箋収納日情報Row) Implements IEnumerable(Of TT_処方箋収納日情報Row).GetEnumerator
-            Return Me.Rows.Cast(Of TT_処方箋収納日情報Row)().GetEnumerator()
-        End Function
-
-        Private Function GetEnumeratorObj() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return Me.Rows.GetEnumerator()
-        End Function
     End Class
 
     ''' <summary>処方箋収納日情報 の行</summary>

@@ -5,81 +5,31 @@
 Public Class DSetIchiran
     Inherits DataSet
 
-    Private m_dtbFY9020 As FY9020DataTable
-    Private m_dtbFY1100 As FY1100DataTable
-    Private m_dtbFY2100 As FY2100DataTable
-    Private m_dtbFY2300 As FY2300DataTable
-    Private m_dtbFY0210_S As FY0210_SDataTable
-    Private m_dtbFY0210_Y As FY0210_YDataTable
-    Private m_dtbDY0201 As DY0201DataTable
-
     Public Sub New()
         MyBase.New("DSetIchiran")
-        m_dtbFY9020 = New FY9020DataTable()
-        Me.Tables.Add(m_dtbFY9020)
-        m_dtbFY1100 = New FY1100DataTable()
-        Me.Tables.Add(m_dtbFY1100)
-        m_dtbFY2100 = New FY2100DataTable()
-        Me.Tables.Add(m_dtbFY2100)
-        m_dtbFY2300 = New FY2300DataTable()
-        Me.Tables.Add(m_dtbFY2300)
-        m_dtbFY0210_S = New FY0210_SDataTable()
-        Me.Tables.Add(m_dtbFY0210_S)
-        m_dtbFY0210_Y = New FY0210_YDataTable()
-        Me.Tables.Add(m_dtbFY0210_Y)
-        m_dtbDY0201 = New DY0201DataTable()
-        Me.Tables.Add(m_dtbDY0201)
+        Me.Tables.Add(FY9020)
+        Me.Tables.Add(FY1100)
+        Me.Tables.Add(FY2100)
+        Me.Tables.Add(FY2300)
+        Me.Tables.Add(FY0210_S)
+        Me.Tables.Add(FY0210_Y)
+        Me.Tables.Add(DY0201)
     End Sub
 
-    Public ReadOnly Property FY9020 As FY9020DataTable
-        Get
-            Return m_dtbFY9020
-        End Get
-    End Property
-
-    Public ReadOnly Property FY1100 As FY1100DataTable
-        Get
-            Return m_dtbFY1100
-        End Get
-    End Property
-
-    Public ReadOnly Property FY2100 As FY2100DataTable
-        Get
-            Return m_dtbFY2100
-        End Get
-    End Property
-
-    Public ReadOnly Property FY2300 As FY2300DataTable
-        Get
-            Return m_dtbFY2300
-        End Get
-    End Property
-
-    Public ReadOnly Property FY0210_S As FY0210_SDataTable
-        Get
-            Return m_dtbFY0210_S
-        End Get
-    End Property
-
-    Public ReadOnly Property FY0210_Y As FY0210_YDataTable
-        Get
-            Return m_dtbFY0210_Y
-        End Get
-    End Property
-
-    Public ReadOnly Property DY0201 As DY0201DataTable
-        Get
-            Return m_dtbDY0201
-        End Get
-    End Property
+    Public ReadOnly Property FY9020 As New FY9020DataTable
+    Public ReadOnly Property FY1100 As New FY1100DataTable
+    Public ReadOnly Property FY2100 As New FY2100DataTable
+    Public ReadOnly Property FY2300 As New FY2300DataTable
+    Public ReadOnly Property FY0210_S As New FY0210_SDataTable
+    Public ReadOnly Property FY0210_Y As New FY0210_YDataTable
+    Public ReadOnly Property DY0201 As New DY0201DataTable
 
     ''' <summary>ログイン情報マスタ一覧（FY9020）</summary>
     Public Class FY9020DataTable
-        Inherits DataTable
-        Implements IEnumerable(Of FY9020Row)
+        Inherits TypedDataTable(Of FY9020Row)
 
         Public Sub New()
-            MyBase.New("FY9020")
+            MyBase.New("FY9020", Function(b) New FY9020Row(b))
             Me.Columns.Add("No", GetType(String))
             Me.Columns.Add("ＵＩＤ", GetType(String))
             Me.Columns.Add("ＯＰＣＤ", GetType(String))
@@ -90,30 +40,6 @@ Public Class DSetIchiran
             Me.Columns.Add("ルート管理者フラグ", GetType(Boolean))
             Me.Columns.Add("備考", GetType(String))
         End Sub
-
-        Public Function NewFY9020Row() As FY9020Row
-            Return CType(Me.NewRow(), FY9020Row)
-        End Function
-
-        Public Sub AddFY9020Row(ByVal row As FY9020Row)
-            Me.Rows.Add(row)
-        End Sub
-
-        Protected Overrides Function NewRowFromBuilder(ByVal builder As DataRowBuilder) As DataRow
-            Return New FY9020Row(builder)
-        End Function
-
-        Protected Overrides Function GetRowType() As Type
-            Return GetType(FY9020Row)
-        End Function
-
-        Public Function GetEnumerator() As IEnumerator(Of FY9020Row) Implements IEnumerable(Of FY9020Row).GetEnumerator
-            Return Me.Rows.Cast(Of FY9020Row)().GetEnumerator()
-        End Function
-
-        Private Function GetEnumeratorObj() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return Me.Rows.GetEnumerator()
-        End Function
     End Class
 
     ''' <summary>ログイン情報マスタ一覧（FY9020） の行</summary>
@@ -208,11 +134,10 @@ Public Class DSetIchiran
 
     ''' <summary>服薬状況一覧（FY1100, RY1100）</summary>
     Public Class FY1100DataTable
-        Inherits DataTable
-        Implements IEnumerable(Of FY1100Row)
+        Inherits TypedDataTable(Of FY1100Row)
 
         Public Sub New()
-            MyBase.New("FY1100")
+            MyBase.New("FY1100", Function(b) New FY1100Row(b))
             Me.Columns.Add("No", GetType(String))
             Me.Columns.Add("利用者コード", GetType(String))
             Me.Columns.Add("利用者氏名", GetType(String))
@@ -250,30 +175,6 @@ Public Class DSetIchiran
             Me.Columns.Add("施設から薬局への連絡の有無", GetType(Boolean))
             Me.Columns.Add("薬局から施設への連絡の有無", GetType(Boolean))
         End Sub
-
-        Public Function NewFY1100Row() As FY1100Row
-            Return CType(Me.NewRow(), FY1100Row)
-        End Function
-
-        Public Sub AddFY1100Row(ByVal row As FY1100Row)
-            Me.Rows.Add(row)
-        End Sub
-
-        Protected Overrides Function NewRowFromBuilder(ByVal builder As DataRowBuilder) As DataRow
-            Return New FY1100Row(builder)
-        End Function
-
-        Protected Overrides Function GetRowType() As Type
-            Return GetType(FY1100Row)
-        End Function
-
-        Public Function GetEnumerator() As IEnumerator(Of FY1100Row) Implements IEnumerable(Of FY1100Row).GetEnumerator
-            Return Me.Rows.Cast(Of FY1100Row)().GetEnumerator()
-        End Function
-
-        Private Function GetEnumeratorObj() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return Me.Rows.GetEnumerator()
-        End Function
     End Class
 
     ''' <summary>服薬状況一覧（FY1100, RY1100） の行</summary>
@@ -575,11 +476,10 @@ Public Class DSetIchiran
 
     ''' <summary>バイタル一覧（FY2100, RY2100）</summary>
     Public Class FY2100DataTable
-        Inherits DataTable
-        Implements IEnumerable(Of FY2100Row)
+        Inherits TypedDataTable(Of FY2100Row)
 
         Public Sub New()
-            MyBase.New("FY2100")
+            MyBase.New("FY2100", Function(b) New FY2100Row(b))
             Me.Columns.Add("No", GetType(Integer))
             Me.Columns.Add("施設コード", GetType(String))
             Me.Columns.Add("利用者コード", GetType(String))
@@ -599,30 +499,6 @@ Public Class DSetIchiran
             Me.Columns.Add("測定項目5", GetType(String))
             Me.Columns.Add("連絡情報", GetType(String))
         End Sub
-
-        Public Function NewFY2100Row() As FY2100Row
-            Return CType(Me.NewRow(), FY2100Row)
-        End Function
-
-        Public Sub AddFY2100Row(ByVal row As FY2100Row)
-            Me.Rows.Add(row)
-        End Sub
-
-        Protected Overrides Function NewRowFromBuilder(ByVal builder As DataRowBuilder) As DataRow
-            Return New FY2100Row(builder)
-        End Function
-
-        Protected Overrides Function GetRowType() As Type
-            Return GetType(FY2100Row)
-        End Function
-
-        Public Function GetEnumerator() As IEnumerator(Of FY2100Row) Implements IEnumerable(Of FY2100Row).GetEnumerator
-            Return Me.Rows.Cast(Of FY2100Row)().GetEnumerator()
-        End Function
-
-        Private Function GetEnumeratorObj() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return Me.Rows.GetEnumerator()
-        End Function
     End Class
 
     ''' <summary>バイタル一覧（FY2100, RY2100） の行</summary>
@@ -798,11 +674,10 @@ Public Class DSetIchiran
 
     ''' <summary>バイタル履歴（FY2300, DY2301, RY2300）</summary>
     Public Class FY2300DataTable
-        Inherits DataTable
-        Implements IEnumerable(Of FY2300Row)
+        Inherits TypedDataTable(Of FY2300Row)
 
         Public Sub New()
-            MyBase.New("FY2300")
+            MyBase.New("FY2300", Function(b) New FY2300Row(b))
             With Me.Columns.Add("No", GetType(Integer))
                 ' 行追加時に連番を振る
                 .AutoIncrement = True
@@ -825,30 +700,6 @@ Public Class DSetIchiran
             Me.Columns.Add("コメント内容", GetType(String))
             Me.Columns.Add("グラフ表示日時", GetType(Date))
         End Sub
-
-        Public Function NewFY2300Row() As FY2300Row
-            Return CType(Me.NewRow(), FY2300Row)
-        End Function
-
-        Public Sub AddFY2300Row(ByVal row As FY2300Row)
-            Me.Rows.Add(row)
-        End Sub
-
-        Protected Overrides Function NewRowFromBuilder(ByVal builder As DataRowBuilder) As DataRow
-            Return New FY2300Row(builder)
-        End Function
-
-        Protected Overrides Function GetRowType() As Type
-            Return GetType(FY2300Row)
-        End Function
-
-        Public Function GetEnumerator() As IEnumerator(Of FY2300Row) Implements IEnumerable(Of FY2300Row).GetEnumerator
-            Return Me.Rows.Cast(Of FY2300Row)().GetEnumerator()
-        End Function
-
-        Private Function GetEnumeratorObj() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return Me.Rows.GetEnumerator()
-        End Function
     End Class
 
     ''' <summary>バイタル履歴（FY2300, DY2301, RY2300） の行</summary>
@@ -1006,11 +857,10 @@ Public Class DSetIchiran
 
     ''' <summary>処方一覧（DY1201, FY1500）</summary>
     Public Class FY0210_SDataTable
-        Inherits DataTable
-        Implements IEnumerable(Of FY0210_SRow)
+        Inherits TypedDataTable(Of FY0210_SRow)
 
         Public Sub New()
-            MyBase.New("FY0210_S")
+            MyBase.New("FY0210_S", Function(b) New FY0210_SRow(b))
             Me.Columns.Add("No", GetType(String))
             Me.Columns.Add("RowNo", GetType(String))
             Me.Columns.Add("利用者コード", GetType(String))
@@ -1026,30 +876,6 @@ Public Class DSetIchiran
                 Return Me.Rows.Count
             End Get
         End Property
-
-        Public Function NewFY0210_SRow() As FY0210_SRow
-            Return CType(Me.NewRow(), FY0210_SRow)
-        End Function
-
-        Public Sub AddFY0210_SRow(ByVal row As FY0210_SRow)
-            Me.Rows.Add(row)
-        End Sub
-
-        Protected Overrides Function NewRowFromBuilder(ByVal builder As DataRowBuilder) As DataRow
-            Return New FY0210_SRow(builder)
-        End Function
-
-        Protected Overrides Function GetRowType() As Type
-            Return GetType(FY0210_SRow)
-        End Function
-
-        Public Function GetEnumerator() As IEnumerator(Of FY0210_SRow) Implements IEnumerable(Of FY0210_SRow).GetEnumerator
-            Return Me.Rows.Cast(Of FY0210_SRow)().GetEnumerator()
-        End Function
-
-        Private Function GetEnumeratorObj() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return Me.Rows.GetEnumerator()
-        End Function
     End Class
 
     ''' <summary>処方一覧（DY1201, FY1500） の行</summary>
@@ -1126,11 +952,10 @@ Public Class DSetIchiran
 
     ''' <summary>処方薬剤一覧（FY1500, RY1500）</summary>
     Public Class FY0210_YDataTable
-        Inherits DataTable
-        Implements IEnumerable(Of FY0210_YRow)
+        Inherits TypedDataTable(Of FY0210_YRow)
 
         Public Sub New()
-            MyBase.New("FY0210_Y")
+            MyBase.New("FY0210_Y", Function(b) New FY0210_YRow(b))
             Me.Columns.Add("No", GetType(String))
             Me.Columns.Add("RowNo", GetType(String))
             Me.Columns.Add("選", GetType(Boolean)).DefaultValue = False
@@ -1149,30 +974,6 @@ Public Class DSetIchiran
             Me.Columns.Add("用法", GetType(String))
             Me.Columns.Add("日数", GetType(String))
         End Sub
-
-        Public Function NewFY0210_YRow() As FY0210_YRow
-            Return CType(Me.NewRow(), FY0210_YRow)
-        End Function
-
-        Public Sub AddFY0210_YRow(ByVal row As FY0210_YRow)
-            Me.Rows.Add(row)
-        End Sub
-
-        Protected Overrides Function NewRowFromBuilder(ByVal builder As DataRowBuilder) As DataRow
-            Return New FY0210_YRow(builder)
-        End Function
-
-        Protected Overrides Function GetRowType() As Type
-            Return GetType(FY0210_YRow)
-        End Function
-
-        Public Function GetEnumerator() As IEnumerator(Of FY0210_YRow) Implements IEnumerable(Of FY0210_YRow).GetEnumerator
-            Return Me.Rows.Cast(Of FY0210_YRow)().GetEnumerator()
-        End Function
-
-        Private Function GetEnumeratorObj() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return Me.Rows.GetEnumerator()
-        End Function
     End Class
 
     ''' <summary>処方薬剤一覧（FY1500, RY1500） の行</summary>
@@ -1330,38 +1131,13 @@ Public Class DSetIchiran
 
     ''' <summary>処方入力チェック用（DY1201）</summary>
     Public Class DY0201DataTable
-        Inherits DataTable
-        Implements IEnumerable(Of DY0201Row)
+        Inherits TypedDataTable(Of DY0201Row)
 
         Public Sub New()
-            MyBase.New("DY0201")
+            MyBase.New("DY0201", Function(b) New DY0201Row(b))
             Me.Columns.Add("処方日", GetType(String))
             Me.Columns.Add("処方開始日", GetType(String))
         End Sub
-
-        Public Function NewDY0201Row() As DY0201Row
-            Return CType(Me.NewRow(), DY0201Row)
-        End Function
-
-        Public Sub AddDY0201Row(ByVal row As DY0201Row)
-            Me.Rows.Add(row)
-        End Sub
-
-        Protected Overrides Function NewRowFromBuilder(ByVal builder As DataRowBuilder) As DataRow
-            Return New DY0201Row(builder)
-        End Function
-
-        Protected Overrides Function GetRowType() As Type
-            Return GetType(DY0201Row)
-        End Function
-
-        Public Function GetEnumerator() As IEnumerator(Of DY0201Row) Implements IEnumerable(Of DY0201Row).GetEnumerator
-            Return Me.Rows.Cast(Of DY0201Row)().GetEnumerator()
-        End Function
-
-        Private Function GetEnumeratorObj() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return Me.Rows.GetEnumerator()
-        End Function
     End Class
 
     ''' <summary>処方入力チェック用（DY1201） の行</summary>
