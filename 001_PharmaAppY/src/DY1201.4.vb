@@ -483,10 +483,10 @@ Partial Public Class DY1201
             End If
         End If
 
-        ' 内服・外用の記録で今回の入力に当たらなかったもの（外した時点・期間外の日）は削除する
+        ' 内服・外用の未記録の記録で今回の入力に当たらなかったもの（外した時点・期間外の日）は削除する
         For j As Integer = 0 To m_stuLstFukuyakuInfoData.Count - 1
             Dim wstuOld As StuFukuyakuInfoData = m_stuLstFukuyakuInfoData(j)
-            If wstuOld.SyohouCD = m_strYakujousyoNo AndAlso wstuOld.nFlg = 0 AndAlso (wstuOld.Kbn = "1" OrElse wstuOld.Kbn = "5") Then
+            If wstuOld.SyohouCD = m_strYakujousyoNo AndAlso wstuOld.nFlg = 0 AndAlso wstuOld.Sflg <> "1" AndAlso (wstuOld.Kbn = "1" OrElse wstuOld.Kbn = "5") Then
                 wstuOld.nFlg = 4
                 m_stuLstFukuyakuInfoData(j) = wstuOld
             End If

@@ -55,7 +55,7 @@ Partial Public Class DY1201
                     ' Everything from here to the matching Else needs SyohouDate. Without it, only
                     ' the two dosing dates are filled, from the target date.
                     If wkStr <> "" Then
-                        GdtSyohou.Value = ConvdateStringToDate(wkStr)
+                        SetLoadDataToControl(ConvdateStringToDate(wkStr), GdtSyohou, m_dctControl, ClientDefines.EnmControlPropetyType.enmValue)
 
                         wkStr = ConvStr(wkSyohou(0).SHdate)
                         SetLoadDataToControl(ConvdateStringToDate(wkStr), GdtSyohouHakko, m_dctControl, ClientDefines.EnmControlPropetyType.enmValue)

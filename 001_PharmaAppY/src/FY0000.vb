@@ -108,6 +108,7 @@ Public NotInheritable Class FY0000
                     Call ClientDefines.c_clsSetting.LoadSetting(strPrimaryUpdateUrl, strSecondaryUpdateUrl)
                 End Sub)
             ClientDefines.c_strApiBaseUrl = ClientDefines.c_clsSetting.ApiBaseUrl
+            ClientDefines.c_clsVersions.VersionPharmaWebApi = ClientDefines.c_clsSetting.WebApiVersion
 
 
             AddLogArea("Settingファイル読み込み完了")

@@ -117,8 +117,7 @@ Partial Public Class FY1100
         Dim intTakeRecords As Integer = UscPager1.RecordsPerPage
         'ページ内の位置までスキップしてからデータを抽出する
         ienQuery = ienQuery.Skip(intMoveRecords)
-        ' The last page can hold fewer than RecordsPerPage rows. An offset past the end gives an
-        ' empty page.
+        ' The last page can hold fewer than RecordsPerPage rows.
         ienQuery = ienQuery.Take(intTakeRecords)
         m_dtbNowPage = CopyToDtb(ienQuery)
     End Sub

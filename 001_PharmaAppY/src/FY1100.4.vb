@@ -53,7 +53,7 @@ Partial Public Class FY1100
 
             strName = "lblRiyousyaName" & rowNum
             byColumn += 1
-            m_objIchiranMgr.AddGcLabel(strName, byColumn, rowNum, ClsIchiranManager.EnmAlignType.LeftCenter, "", 9)
+            m_objIchiranMgr.AddGcLabel(strName, byColumn, rowNum, ClsIchiranManager.EnmAlignType.LeftCenter)
 
             strName = "lblYakujousyoNo" & rowNum
             byColumn += 1

@@ -24,7 +24,7 @@ Imports PharmaAppY.AppY_Functions
 ''' Screen for one resident's prescriptions: the upper grid lists prescriptions, the lower grid
 ''' lists the drugs of the selected one. Edits stay in local DataTables until the save button posts
 ''' them, and the フラグ column carries each row's edit state. Rows are accepted right after every
-''' change, so DataRowState is always Unchanged.
+''' change, except the drug rows DY1501 adds, which stay Added.
 ''' </summary>
 Public Class FY1500
 
@@ -827,7 +827,7 @@ Public Class FY1500
             For inti As Integer = 0 To CInt(m_clsArrSyohoYakuzaiInf.Length - 1)
                 ' The longest day count among the drugs sets how many days are expanded: drugs of
                 ' 7 and 14 days give 14 days.
-                If CDbl(m_clsArrSyohoYakuzaiInf(inti).nNissu) > intAcsNisuu Then
+                If m_clsArrSyohoYakuzaiInf(inti).nFlg <> EnmDBflg.KesiFlg AndAlso CDbl(m_clsArrSyohoYakuzaiInf(inti).nNissu) > intAcsNisuu Then
                     intAcsNisuu = CInt(m_clsArrSyohoYakuzaiInf(inti).nNissu)
                 End If
             Next
@@ -843,7 +843,7 @@ Public Class FY1500
                     ' A drug is due through start + its days - 1. With 7 days it covers day
                     ' indexes 0 to 6 and is skipped from index 7 on.
                     datSyoryoDate = DateAdd(DateInterval.Day, CDbl(m_clsArrSyohoYakuzaiInf(intj).nNissu) - 1, datInputDate)
-                    If datTekiDate <= datSyoryoDate Then
+                    If datTekiDate <= datSyoryoDate AndAlso m_clsArrSyohoYakuzaiInf(intj).nFlg <> EnmDBflg.KesiFlg Then
                         '' 服薬が必要な場合の処理
                         Dim sbtTeiruzai As String = m_clsArrSyohoYakuzaiInf(intj).strKbnCD
                         ' 起床
@@ -1145,18 +1145,20 @@ Public Class FY1500
     End Function
 
     ''' <summary>
-    ''' The dialog gets one past the drug table's row count as its number. That count includes rows
-    ''' flagged for deletion.
+    ''' The dialog gets one past the drug table's largest 行コード as its number, so a new drug never
+    ''' takes a code already in use.
     ''' </summary>
     Private Sub ShowAddDlg()
         ' 服薬時点情報編集画面を呼ぶ
-        Dim objForm As New DY1501(m_dtbTT_処方薬剤情報.Rows.Count + 1,
+        Dim objForm As New DY1501(m_dtbTT_処方薬剤情報.Select(Function(r) CInt(Val(r.行コード))).DefaultIfEmpty(0).Max() + 1,
                                   EnmGamenMode.NewMode)
         objForm.Owner = Me
         objForm.StartPosition = FormStartPosition.WindowsDefaultLocation
 
-        ' Only OK updates the drug buttons; the caller redraws the list either way.
+        ' Only OK updates the drug buttons, once the list holds the new drug; the caller redraws the
+        ' list either way.
         If objForm.ShowDialog() = DialogResult.OK Then
+            ReLoadDgvDatas(False)
             SetYakuControlEnable(True)
         End If
 
@@ -1384,14 +1386,14 @@ Public Class FY1500
                 row = r(0)
 
                 ' Same rule as for prescriptions: a row with フラグ 1 stays and is posted with 4, and
-                ' other rows are dropped.
+                ' other rows are dropped (a row added since the load is gone once deleted).
                 If row.フラグ = 1 Then
                     row.フラグ = 4
                 Else
                     row.Delete()
                 End If
 
-                row.AcceptChanges()
+                If row.RowState <> DataRowState.Detached Then row.AcceptChanges()
             End If
 
             ' 一覧を再表示する

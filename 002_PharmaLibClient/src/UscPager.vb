@@ -53,6 +53,8 @@ Public Class UscPager
         End Get
         Set(value As Integer)
             m_nRecordCount = value
+            '現在のページが最終ページを越えたら最終ページへ
+            If m_nNowPage > GetPageMax() Then m_nNowPage = GetPageMax()
             UpdateLabel()
         End Set
     End Property

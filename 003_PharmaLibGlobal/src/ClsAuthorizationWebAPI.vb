@@ -8,9 +8,6 @@ Public Class ClsAuthorizationWebAPI
     ''' <summary>トークン取得に使う認証キー</summary>
     Private m_stuApiKey As StuApiKeyInfo
 
-    ''' <summary>テストモード（呼び出し元の指定を保持する）</summary>
-    Private m_bTestMode As Boolean
-
     ''' <summary>
     ''' コンストラクタ
     ''' </summary>
@@ -18,7 +15,6 @@ Public Class ClsAuthorizationWebAPI
     ''' <param name="bTestMode">テストモード</param>
     Public Sub New(ByVal stuApiKey As StuApiKeyInfo, ByVal bTestMode As Boolean)
         m_stuApiKey = stuApiKey
-        m_bTestMode = bTestMode
     End Sub
 
     ''' <summary>

@@ -13,6 +13,9 @@ Public Class ClsSetting
     ''' <summary>アップデート情報のURL</summary>
     Public Property UpdateInfoUrl As String = ""
 
+    ''' <summary>Web APIのバージョン</summary>
+    Public Property WebApiVersion As String = ""
+
     ''' <summary>
     ''' 設定情報をサーバーから読み込み、このインスタンスに設定する
     ''' プライマリから読めなければセカンダリから読む。どちらも読めなければ ClsNetUnavailException

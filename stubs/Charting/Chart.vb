@@ -60,15 +60,6 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
                 Throw New ArgumentException(String.Format("'{0}' が見つかりません。", v_strName))
             End Get
         End Property
-
-        ''' <summary>名前で検索し、無ければ先頭要素（空なら Nothing）を返します</summary>
-        Friend Function FindOrFirst(v_strName As String) As T
-            For Each objItem As T In Me
-                If objItem.Name = v_strName Then Return objItem
-            Next
-            If Count = 0 Then Return Nothing
-            Return Me(0)
-        End Function
     End Class
 
     Public Class ChartNamedElement

@@ -97,7 +97,7 @@ Partial Public Class ApiServer
     ''' <summary>GET Setting/… 設定文書（ClsSetting のプロパティ名）</summary>
     Private Function GetSetting(ByVal r As ClsReq) As Object
         Return New JObject From {{"ApiBaseUrl", r.Base}, {"UpdaterEnable", ToBool(m_jobStore("Update")("UpdaterEnable"))},
-                                 {"UpdateInfoUrl", r.Base & "Update/Info"}}
+                                 {"UpdateInfoUrl", r.Base & "Update/Info"}, {"WebApiVersion", S(m_jobStore, "WebApiVersion")}}
     End Function
 
     ''' <summary>GET Update/Info</summary>
@@ -507,12 +507,14 @@ Partial Public Class ApiServer
         Return New JValue(lstRec.Count)
     End Function
 
-    ''' <summary>POST AC1000/PostFukuyaku1InfData[?bBefDelete]：服薬時点記録を nFlg 4 は削除、他は追加・更新</summary>
+    ''' <summary>POST AC1000/PostFukuyaku1InfData[?bBefDelete]：服薬時点記録を nFlg 4 は削除、他は追加・更新（bBefDelete が無いか真なら処方の前の記録を消してから）</summary>
     Private Function PostFukuyaku1InfData(ByVal r As ClsReq) As Object
         Const strCstKey As String = "SistuCD,RiyouCD,SyohouCD,Nengappi,JitenCD,Kbn"
         Dim lstRec As List(Of JObject) = ArrBody(r)
-        If ToBool(New JValue(r.Q("bBefDelete"))) Then
-            For Each strPres As String In lstRec.Select(Function(x) KeyOf(Map(x, m_strCstPresKey), m_strCstPresKey)).Distinct().ToList()
+        If r.Q("bBefDelete") = "" OrElse ToBool(New JValue(r.Q("bBefDelete"))) Then
+            For Each jobPres As JObject In lstRec.Select(Function(x) Map(x, m_strCstPresKey)).ToList()
+                ToPatientFacility(jobPres)
+                Dim strPres As String = KeyOf(jobPres, m_strCstPresKey)
                 RemoveWhere("Fukuyaku1", Function(f) KeyOf(f, m_strCstPresKey) = strPres)
             Next
         End If

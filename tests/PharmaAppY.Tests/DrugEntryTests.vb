@@ -75,6 +75,17 @@ Public Class DrugEntryTests
         Dim lstPres = Session.Table("Syohosen").Where(Function(x) CStr(x("SyohouCD")) = "20200110001").ToList()
         Assert.Single(lstPres)
         Assert.Equal("0002", CStr(lstPres(0)("SistuCD")))
+        '-- 3日×(朝食後 11, 夕食後 31)、1錠ずつ、内服(区分1)、利用者の施設
+        Dim lst = DoseRecords("20200110001")
+        Assert.Equal({"20200110 11", "20200110 31", "20200111 11", "20200111 31", "20200112 11", "20200112 31"},
+                     lst.Select(Function(x) CStr(x("Nengappi")) & " " & CStr(x("JitenCD"))).ToArray())
+        Assert.All(lst, Sub(x)
+                            Assert.Equal(1.0, CDbl(x("Josu")))
+                            Assert.Equal("1", CStr(x("Kbn")))
+                            Assert.Equal("0002", CStr(x("SistuCD")))
+                        End Sub)
+        '-- 新規は開き直すまで押せない
+        Assert.False(Ui.Run(Function() frm.btnYakujoAdd.Enabled))
 
         '-- 開き直すと出る（コードの小さい処方が先頭で、その薬剤が下の一覧に出る）
         Dim frm2 = OpenFY1500("000005", "20200110")
@@ -92,31 +103,10 @@ Public Class DrugEntryTests
         Assert.True(Ui.WaitFor(Function() Not dlgReport.Visible))
         Ui.Run(Sub() dlgReport.Dispose())
         Assert.Same(frm2, Session.Active())
-    End Sub
 
-    <Fact>
-    Public Sub Save_ExpandsMorningAndEveningOverThreeDays_AndNextCodeOfTheDayIs002()
-        Dim frm = OpenFY1500("000004", "20200120")
-        Ui.Run(Sub() frm.btnYakujoAdd.PerformClick())
-        Assert.Equal("20200120001", Ui.Run(Function() frm.GetSyohoCD))
-        AddDrug(frm, "ランソプラゾール", "", "1", "1", "3")
-        Ui.Run(Sub() frm.btnSave.PerformClick())
-
-        '-- 3日×(朝食後 11, 夕食後 31)、1錠ずつ、内服(区分1)、利用者の施設
-        Dim lst = DoseRecords("20200120001")
-        Assert.Equal({"20200120 11", "20200120 31", "20200121 11", "20200121 31", "20200122 11", "20200122 31"},
-                     lst.Select(Function(x) CStr(x("Nengappi")) & " " & CStr(x("JitenCD"))).ToArray())
-        Assert.All(lst, Sub(x)
-                            Assert.Equal(1.0, CDbl(x("Josu")))
-                            Assert.Equal("1", CStr(x("Kbn")))
-                            Assert.Equal("0002", CStr(x("SistuCD")))
-                        End Sub)
-
-        '-- 同じ日の次の処方は 002（11桁の最大コードの末尾3桁＋1）。新規は開き直すまで押せない
-        Assert.False(Ui.Run(Function() frm.btnYakujoAdd.Enabled))
-        Dim frm2 = OpenFY1500("000004", "20200120")
+        '-- 同じ日の次の処方は 002（11桁の最大コードの末尾3桁＋1）
         Ui.Run(Sub() frm2.btnYakujoAdd.PerformClick())
-        Assert.Equal("20200120002", Ui.Run(Function() frm2.GetSyohoCD))
+        Assert.Equal("20200110002", Ui.Run(Function() frm2.GetSyohoCD))
     End Sub
 
     <Fact>
@@ -125,6 +115,7 @@ Public Class DrugEntryTests
         Ui.Run(Sub() frm.btnYakujoAdd.PerformClick())
         AddDrug(frm, "薬A", "", "1", "", "5")
         AddDrug(frm, "薬B", "2", "", "", "5")
+        Assert.True(Ui.Run(Function() frm.btnEdit.Enabled AndAlso frm.btnDelete.Enabled))
         '-- 起の列は起床の量
         Assert.Equal({"", "2"}, Cells(frm.dgvIchiran, "起").ToArray())
 
@@ -155,6 +146,39 @@ Public Class DrugEntryTests
         Ui.Run(Sub() frm2.btnSave.PerformClick())
         Assert.Contains("保存が完了しました", Ui.TakeMessages())
         Assert.Equal(10, DoseRecords("20200130001").Count)
+
+        '-- 開き直し、読み込んだ薬Aと加えたばかりの薬Cを削除し、薬D（朝夕1、2日）を加えて保存
+        Dim frmRemove = OpenFY1500("000003", "20200130")
+        RemoveDrug(frmRemove, "薬A")
+        AddDrug(frmRemove, "薬C", "", "1", "", "5")
+        RemoveDrug(frmRemove, "薬C")
+        Assert.Same(frmRemove, Session.Active())
+        Assert.Equal({"薬B"}, Cells(frmRemove.dgvIchiran, "薬名").ToArray())
+        AddDrug(frmRemove, "薬D", "", "1", "1", "2")
+        Ui.Run(Sub() frmRemove.btnSave.PerformClick())
+        Assert.Equal({"薬B", "薬D"}, Session.Table("Yakuzai").Where(Function(x) CStr(x("SyohoCD")) = "20200130001").Select(Function(x) CStr(x("YakuNm"))).OrderBy(Function(n) n).ToArray())
+
+        '-- 開き直すと、服薬記録は残した薬の分だけ（薬Bの起床2×5日、薬Dの朝夕1×2日）
+        Dim frm3 = OpenFY1500("000003", "20200130")
+        Assert.Equal({"薬B", "薬D"}, Cells(frm3.dgvIchiran, "薬名").ToArray())
+        Dim lstDose = DoseRecords("20200130001")
+        Assert.Equal(9, lstDose.Count)
+        Assert.Equal({"20200130", "20200131"}, lstDose.Where(Function(x) CStr(x("JitenCD")) = "11").Select(Function(x) CStr(x("Nengappi"))).ToArray())
+        Assert.All(lstDose.Where(Function(x) CStr(x("JitenCD")) = "11"), Sub(x) Assert.Equal(1.0, CDbl(x("Josu"))))
+
+        '-- 次の薬は使われていない行コード（最大＋1）で、削除は選んだ行に効く
+        AddDrug(frm3, "薬E", "", "", "1", "1")
+        Assert.Equal({"2", "3", "4"}, Ui.Run(Function() frm3.GetTT_処方薬剤情報.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("行コード"))).OrderBy(Function(c) c).ToArray()))
+        RemoveDrug(frm3, "薬E")
+        Assert.Equal({"薬B", "薬D"}, Cells(frm3.dgvIchiran, "薬名").ToArray())
+    End Sub
+
+    ''' <summary>下の一覧で薬名の行を選んで削除を押す</summary>
+    Private Shared Sub RemoveDrug(frm As PharmaAppY.FY1500, strName As String)
+        Ui.Run(Sub()
+                   frm.dgvIchiran.CurrentCell = frm.dgvIchiran.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("薬名").FormattedValue) = strName).Cells("薬名")
+                   frm.btnDelete.PerformClick()
+               End Sub)
     End Sub
 
     <Fact>

@@ -70,10 +70,19 @@ Public Class MedicationListTests
         Ui.Run(Sub() frm.UscPager1.btnFirstPage.PerformClick())
         Assert.Equal("1", Cell(frm, "lblNumber", 0))
 
+        '-- 2頁目から前の日で1頁しかない3日前（9行）まで戻る：最終頁(1 / 1)の行が出る
+        Ui.Run(Sub() frm.UscPager1.btnNextPage.PerformClick())
+        For Each nDay In {-1, -2, -3}
+            Ui.Run(Sub() frm.uscDateChanger1.btnPrevDate.PerformClick())
+            Assert.True(Ui.WaitFor(Function() CStr(Ui.Field(frm, "m_strTaisyoDate")) = Today.AddDays(nDay).ToString("yyyyMMdd") AndAlso frm.Cursor Is Cursors.Default))
+        Next
+        Assert.Equal("1 / 1", Ui.Run(Function() frm.UscPager1.gccLblPage.Text))
+        Assert.Equal(9, Column(frm, "lblRiyousyaName").Count)
+
         '-- 次の日：対象日が進み、その日の一覧が読み直される（山田さんへの連絡は今日の分だけ）
         Ui.Run(Sub() frm.uscDateChanger1.btnNextDate.PerformClick())
-        Dim strTomorrow = Today.AddDays(1).ToString("yyyyMMdd")
-        Assert.True(Ui.WaitFor(Function() CStr(Ui.Field(frm, "m_strTaisyoDate")) = strTomorrow AndAlso
+        Dim strNextDay = Today.AddDays(-2).ToString("yyyyMMdd")
+        Assert.True(Ui.WaitFor(Function() CStr(Ui.Field(frm, "m_strTaisyoDate")) = strNextDay AndAlso frm.Cursor Is Cursors.Default AndAlso
                                            Not Rows(frm).Single(Function(r) r.処方コード = strYamada AndAlso r.利用者コード = "000001").施設から薬局への連絡の有無))
 
         '-- 戻るでメニューへ

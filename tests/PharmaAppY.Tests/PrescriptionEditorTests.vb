@@ -13,10 +13,10 @@ Public Class PrescriptionEditorTests
     End Function
 
     ''' <summary>臨時の内服処方（開始が2日前、7日分）と、その時点strJitenの服薬記録をストアに作る</summary>
-    Private Shared Sub AddPrescription(strSistuCD As String, strRiyouCD As String, strCode As String, strJiten As String, Optional bTaken As Boolean = False, Optional bTeiki As Boolean = False)
+    Private Shared Sub AddPrescription(strSistuCD As String, strRiyouCD As String, strCode As String, strJiten As String, Optional bTaken As Boolean = False, Optional bTeiki As Boolean = False, Optional nHakkoDay As Integer = -2)
         SyncLock Session.Server.SyncRoot
             CType(Session.Server.Store("Syohosen"), JArray).Add(New JObject From {
-                {"SistuCD", strSistuCD}, {"RiyouCD", strRiyouCD}, {"SyohouCD", strCode}, {"SyohouDate", D(-2)}, {"SHdate", D(-2)},
+                {"SistuCD", strSistuCD}, {"RiyouCD", strRiyouCD}, {"SyohouCD", strCode}, {"SyohouDate", D(-2)}, {"SHdate", D(nHakkoDay)},
                 {"SSdate", D(-2)}, {"SEdate", D(4)}, {"GSdate", ""}, {"GEdate", ""}, {"TSdate", ""}, {"TEdate", ""}, {"SYEdate", D(4)},
                 {"Nisuu", "7"}, {"Kaisu", ""}, {"FukuHindo", "1"}, {"TeikiyakuFlg", bTeiki}, {"IryouKCD", "1341000011"},
                 {"TokkiJiko", ""}, {"Yakuzaishi", "桜井 薫"}, {"nFlg", 0}})
@@ -87,7 +87,7 @@ Public Class PrescriptionEditorTests
     <Fact>
     Public Sub Edit_ChangeDaysAndTiming_Save_ComesBackOnReopenAndInList()
         Dim strCode = D(-2) & "101"
-        AddPrescription("0002", "000005", strCode, "12")
+        AddPrescription("0002", "000005", strCode, "12", nHakkoDay:=-3)
         Dim frmList = OpenFY1100()
 
         Dim frm = OpenEdit(frmList, strCode)
@@ -123,7 +123,22 @@ Public Class PrescriptionEditorTests
         Dim frm2 = OpenEdit(frmList, strCode)
         Assert.Equal("32", CheckedTimings(frm2))
         Assert.Equal("5", Ui.Run(Function() frm2.gccNumNissu.Text))
+
+        '-- 処方日だけを変えて保存：送られ、開き直しても一覧でも新しい日
+        Ui.TakeMessages()
+        Ui.Run(Sub()
+                   frm2.GdtSyohou.Value = Today.AddDays(-3)
+                   frm2.btnSave.PerformClick()
+               End Sub)
+        Assert.True(Ui.WaitFor(Function() Ui.Messages.Any(Function(m) m.Contains("保存しました"))), String.Join("|", Ui.Messages))
+        Assert.True(Ui.WaitFor(Function() frm2.btnYakujoAdd.Enabled))
+        Assert.Equal(D(-3), CStr(Session.Table("Syohosen").Cast(Of JObject).Single(Function(p) CStr(p("SyohouCD")) = strCode)("SyohouDate")))
         CloseDY1201(frm2)
+        Dim strWareki = PharmaLibUtility.ConvertFunctions.ConvWarekiYear(D(-3), True, False)
+        Assert.True(Ui.WaitFor(Function() RowLabel(frmList, strCode, "lblSyohouDate")?.Text = strWareki))
+        Dim frm3 = OpenEdit(frmList, strCode)
+        Assert.Equal(Today.AddDays(-3), Ui.Run(Function() frm3.GdtSyohou.Value.Value))
+        CloseDY1201(frm3)
     End Sub
 
     ''' <summary>画面のチェックボックスをユーザーのクリックと同じに切り替える（Checkedを変えてからClick）</summary>
@@ -249,6 +264,20 @@ Public Class PrescriptionEditorTests
     Public Sub Delete_RefusedForPlainOperatorWithRecords_AdminAsksAndDeletes()
         Dim strCode = D(-2) & "103"
         AddPrescription("0002", "000005", strCode, "32", bTaken:=True)
+
+        '-- 管理者が時点を夕食後から昼食後に移しても、記録済みの服薬は残る
+        Dim frmAdmin = OpenEdit(OpenFY1100(), strCode)
+        Ui.TakeMessages()
+        Ui.Run(Sub()
+                   CType(frmAdmin.gccTblJiten.Controls("chkTeiki32"), CheckBox).Checked = False
+                   CType(frmAdmin.gccTblJiten.Controls("chkTeiki22"), CheckBox).Checked = True
+                   frmAdmin.btnSave.PerformClick()
+               End Sub)
+        Assert.True(Ui.WaitFor(Function() Ui.Messages.Any(Function(m) m.Contains("保存しました"))))
+        Assert.True(Ui.WaitFor(Function() frmAdmin.btnYakujoAdd.Enabled))
+        Assert.Equal({D(-2), D(-1)}, Session.Table("Fukuyaku1").Cast(Of JObject).Where(Function(f) CStr(f("SyohouCD")) = strCode AndAlso CStr(f("Sflg")) = "1").
+                                         Select(Function(f) CStr(f("Nengappi"))).OrderBy(Function(s) s).ToArray())
+        CloseDY1201(frmAdmin)
 
         Dim frm = OpenEdit(OpenFY1100("yamada", "pass1234"), strCode)
         Ui.TakeMessages()

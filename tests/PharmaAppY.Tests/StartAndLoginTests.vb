@@ -21,11 +21,48 @@ Public Class StartAndLoginTests
         Assert.Contains("Settingファイル読み込み完了", strLog)
         Assert.Contains("最新のバージョン=(Ver1.00)", strLog)
         Assert.Contains("アップデート=不要", strLog)
+        '-- 設定文書のWeb APIのバージョン（バージョン情報のWebAPI欄）
+        Assert.Equal("1.0.0.0", ClientDefines.c_clsVersions.VersionPharmaWebApi)
         Ui.Run(Sub()
                    For Each frm In Application.OpenForms.OfType(Of PharmaAppY.FY0010).ToList()
                        frm.Hide()
                    Next
                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Start_NewerVersionOffered_UpdaterShowsIt_AndFetchesThePackage()
+        Dim s = Session.Server
+        Dim fldInfo = GetType(ClsUpdater).GetField("m_objUpdateInfo", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
+        SyncLock s.SyncRoot
+            s.Store("Update")("Version") = "1.01"
+        End SyncLock
+        fldInfo.SetValue(Nothing, Nothing)
+        Try
+            Ui.Run(Sub() Call New PharmaAppY.FY0000().Show())
+            Assert.True(Ui.WaitFor(Function() Application.OpenForms.OfType(Of FrmUpdater).Any(Function(f) f.Visible)))
+            Dim frmUpd = Ui.Run(Function() Application.OpenForms.OfType(Of FrmUpdater).Last(Function(f) f.Visible))
+            Assert.Equal("1.01", Ui.Run(Function() frmUpd.lblNewVer.Text))
+            Assert.Equal("1.00", Ui.Run(Function() frmUpd.lblOldVer.Text))
+            Assert.Equal("不具合の修正と動作の改善", Ui.Run(Function() frmUpd.gccTbxNewDescription.Text))
+
+            '-- アップデートボタンの処理（この後のExitApplicationはテストを終わらせるため呼ばない）
+            Dim strPackage = ClientDefines.c_strTempDir & "PharmaAppYSetup.sh"
+            IO.File.Delete(strPackage)
+            ClsUpdater.ExecuteUpdate()
+            Assert.Contains("PharmaAppY update package", IO.File.ReadAllText(strPackage))
+            Ui.Run(Sub()
+                       Ui.Invoke(frmUpd, "btnStartForDebug_Click", frmUpd.btnStartForDebug, EventArgs.Empty)
+                       For Each frm In Application.OpenForms.OfType(Of PharmaAppY.FY0010).ToList()
+                           frm.Hide()
+                       Next
+                   End Sub)
+        Finally
+            SyncLock s.SyncRoot
+                s.Store("Update")("Version") = "1.00"
+            End SyncLock
+            fldInfo.SetValue(Nothing, Nothing)
+        End Try
     End Sub
 
     <Fact>
@@ -63,6 +100,22 @@ Public Class StartAndLoginTests
     End Sub
 
     <Fact>
+    Public Sub SaveAccountTicked_AccountComesBackOnTheNextLoginForm_UntickedLeavesItEmpty()
+        Dim frmLogin = Session.OpenLogin()
+        Ui.Run(Sub() frmLogin.chkAcountIDSave.Checked = True)
+        Session.TypeAndCommit(frmLogin, "yamada", "pass1234")
+        Dim frmLogin2 = Session.OpenLogin()
+        Assert.Equal(Session.Account, Ui.Run(Function() frmLogin2.tbxSAccount.Text))
+        Assert.True(Ui.Run(Function() frmLogin2.chkAcountIDSave.Checked))
+
+        Ui.Run(Sub() frmLogin2.chkAcountIDSave.Checked = False)
+        Session.TypeAndCommit(frmLogin2, "yamada", "pass1234")
+        Dim frmLogin3 = Session.OpenLogin()
+        Assert.Equal("", Ui.Run(Function() frmLogin3.tbxSAccount.Text))
+        Assert.False(Ui.Run(Function() frmLogin3.chkAcountIDSave.Checked))
+    End Sub
+
+    <Fact>
     Public Sub Logout_ClearsSessionAndTokens_AndSecondLoginWorks()
         Dim frmMenu = Session.Login("yamada", "pass1234")
         Ui.Answers.Enqueue(DialogResult.Yes)
@@ -87,7 +140,7 @@ Public Class StartAndLoginTests
         Assert.Equal(strFirst, CStr(Ui.Field(objGet, "m_strAccessToken")))
         ClsGetByWebApi.DisposeAccessToken()
         Assert.Null(Ui.Field(objGet, "m_strAccessToken"))
-        Assert.Contains("さくら", ClsWebApi.GetStrData(strUrl) & ClientDefines.c_strKikanName)
+        Assert.Contains("yamada", ClsWebApi.GetStrData(strUrl))
         Assert.NotEqual(strFirst, CStr(Ui.Field(objGet, "m_strAccessToken")))
     End Sub
 
