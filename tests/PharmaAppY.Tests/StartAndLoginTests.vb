@@ -22,7 +22,7 @@ Public Class StartAndLoginTests
         Assert.Contains("最新のバージョン=(Ver1.00)", strLog)
         Assert.Contains("アップデート=不要", strLog)
         '-- 設定文書のWeb APIのバージョン（バージョン情報のWebAPI欄）
-        Assert.Equal("1.0.0.0", ClientDefines.c_clsVersions.VersionPharmaWebApi)
+        Assert.Equal("1.1.0.0", ClientDefines.c_clsVersions.VersionPharmaWebApi)
         Ui.Run(Sub()
                    For Each frm In Application.OpenForms.OfType(Of PharmaAppY.FY0010).ToList()
                        frm.Hide()
