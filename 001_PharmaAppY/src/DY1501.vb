@@ -232,7 +232,9 @@ Public Class DY1501
             ' days; for example 3 per day over 7 days gives 21.
             wDR.処方量 = CSng(wDR._1日服用量) * CSng(IIf(wDR.区分 = "9", wDR.回数, wDR.日数))
 
-            ' The edited table is handed back to the owner.
+            ' The row is accepted like every other change of the owner's tables, then the edited table
+            ' is handed back to the owner.
+            wDR.AcceptChanges()
             wfrmOwner.SetTT_処方薬剤情報 = m_dtbTT_処方薬剤情報
 
             Return True

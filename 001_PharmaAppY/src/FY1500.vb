@@ -24,7 +24,7 @@ Imports PharmaAppY.AppY_Functions
 ''' Screen for one resident's prescriptions: the upper grid lists prescriptions, the lower grid
 ''' lists the drugs of the selected one. Edits stay in local DataTables until the save button posts
 ''' them, and the フラグ column carries each row's edit state. Rows are accepted right after every
-''' change, except the drug rows DY1501 adds, which stay Added.
+''' change, so DataRowState is always Unchanged.
 ''' </summary>
 Public Class FY1500
 
@@ -1386,14 +1386,14 @@ Public Class FY1500
                 row = r(0)
 
                 ' Same rule as for prescriptions: a row with フラグ 1 stays and is posted with 4, and
-                ' other rows are dropped (a row added since the load is gone once deleted).
+                ' other rows are dropped.
                 If row.フラグ = 1 Then
                     row.フラグ = 4
                 Else
                     row.Delete()
                 End If
 
-                If row.RowState <> DataRowState.Detached Then row.AcceptChanges()
+                row.AcceptChanges()
             End If
 
             ' 一覧を再表示する

@@ -54,7 +54,7 @@ Public Class UscPager
         Set(value As Integer)
             m_nRecordCount = value
             '現在のページが最終ページを越えたら最終ページへ
-            If m_nNowPage > GetPageMax() Then m_nNowPage = GetPageMax()
+            m_nNowPage = Math.Min(m_nNowPage, GetPageMax())
             UpdateLabel()
         End Set
     End Property

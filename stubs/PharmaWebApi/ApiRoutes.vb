@@ -512,9 +512,12 @@ Partial Public Class ApiServer
         Const strCstKey As String = "SistuCD,RiyouCD,SyohouCD,Nengappi,JitenCD,Kbn"
         Dim lstRec As List(Of JObject) = ArrBody(r)
         If r.Q("bBefDelete") = "" OrElse ToBool(New JValue(r.Q("bBefDelete"))) Then
-            For Each jobPres As JObject In lstRec.Select(Function(x) Map(x, m_strCstPresKey)).ToList()
-                ToPatientFacility(jobPres)
-                Dim strPres As String = KeyOf(jobPres, m_strCstPresKey)
+            Dim lstPres As List(Of String) = lstRec.Select(Function(x)
+                                                               Dim jobPres As JObject = Map(x, m_strCstPresKey)
+                                                               ToPatientFacility(jobPres)
+                                                               Return KeyOf(jobPres, m_strCstPresKey)
+                                                           End Function).Distinct().ToList()
+            For Each strPres As String In lstPres
                 RemoveWhere("Fukuyaku1", Function(f) KeyOf(f, m_strCstPresKey) = strPres)
             Next
         End If
