@@ -146,6 +146,7 @@ Public Class DY1101
                 Sub()
                     ClsWebApiOfT(Of ClsInFukuyakuContactData).PostLstData(CreateApiUrl(m_strCstApiUrlPostContact), lstInData)
                 End Sub)
+            m_bIsSaved = True
             CustomMsgBox(My.Resources.CM_I_Saved)
 
         Catch ex As Exception
@@ -170,7 +171,6 @@ Public Class DY1101
             End If
             'WEBコール
             Await PostDataAsync()
-            m_bIsSaved = True
             Me.Close()
 
         Catch ex As Exception

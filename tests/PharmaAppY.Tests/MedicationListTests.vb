@@ -199,6 +199,8 @@ Public Class MedicationListTests
         Finally
             ClientDefines.c_strApiBaseUrl = strBase
         End Try
+        '-- 送れなかった連絡は保存済みにならない（呼び元は一覧を読み直さない）
+        Assert.False(Ui.Run(Function() dlg2.m_bIsSaved))
         Assert.True(Ui.WaitFor(Function() Not Application.OpenForms.OfType(Of DlgExceptionMsg).Any(Function(x) x.Visible)))
         Assert.True(Ui.WaitFor(Function() ClientDefines.c_frmParent.GetActiveForm() Is frm))
         Ui.Run(Sub() frm.btnBack.PerformClick())
