@@ -142,7 +142,7 @@ Partial Public Class DY1201
         End If
 
         ' 処方箋一覧の一覧を再作成
-        MakeIchiranDataFromDataTable(True)
+        MakeIchiranDataFromDataTable(False)
 
         ' 選択処方データ取得、部分的一覧データ再作成
         GetSelectSyohoCD()
