@@ -81,8 +81,11 @@ Partial Public Class DY1201
         '最も古い収納日を取得
         Dim strRtnSyunouDate = "99991231"
 
-        ' With no matching record the sentinel stays, and the result is a large negative count
-        ' instead of 0.
+        ' With no matching record there is no oldest date, so the count is 0.
+        If lstStuSyunoInfoData.Count = 0 Then
+            Return 0
+        End If
+
         If lstStuSyunoInfoData.Count > 0 Then
             For intCnt As Integer = 0 To lstStuSyunoInfoData.Count - 1
                 ' Dates are compared as strings, which orders them correctly only while all of
