@@ -37,7 +37,7 @@ Partial Public Class DY1201
 
             ' Controls are filled only when the selected code is in the displayed table. Otherwise
             ' they stay as cleared above.
-            If m_dtbDispSyohou.Select("処方コード ='" & m_strYakujousyoNo & "'").Length > 0 Then
+            If m_dtbDispSyohou IsNot Nothing AndAlso m_dtbDispSyohou.Select("処方コード ='" & m_strYakujousyoNo & "'").Length > 0 Then
                 ''処方基本情報
                 Dim wkSyohou = From m_stuLstSyohosenInfData In Me.m_stuLstSyohosenInfData
                                Where m_stuLstSyohosenInfData.SyohouCD = m_strYakujousyoNo
@@ -153,7 +153,7 @@ Partial Public Class DY1201
                                         GtbSyunoNissu.Maximum = 0
                                     End If
 
-                                    If GtbSyunoNissu.Value <= GtbSyunoNissu.Maximum Then
+                                    If gccNumSyunoNissu.Value <= GtbSyunoNissu.Maximum Then
                                         GtbSyunoNissu.Value = gccNumSyunoNissu.Value
                                         gccNumKeikaNissu.Value = GetSyunosumiDays(False)
 
@@ -332,7 +332,7 @@ Partial Public Class DY1201
                             SetLoadDataToControl(ConvStr(wkGaiyo.strHindo), cbxGKukanType, m_dctControl, ClientDefines.EnmControlPropetyType.enmValue)
 
                             gccNumGVal = gccTblGaiyo.Controls("gccNumGKaisu" & nRow.ToString.PadLeft(2, "0"))
-                            SetLoadDataToControl(CInt(wkGaiyo.strKaisu), gccNumGVal, m_dctControl, ClientDefines.EnmControlPropetyType.enmValue)
+                            SetLoadDataToControl(CInt(ConvNum(wkGaiyo.strKaisu, 0D)), gccNumGVal, m_dctControl, ClientDefines.EnmControlPropetyType.enmValue)
                         End If
                     Next
 
