@@ -239,8 +239,11 @@ Public Class DY1501
 
             Return True
         Catch ex As Exception
-            ' Any exception while filling the row also ends up here as False.
-            Return False
+            ' A row added here is removed again, and the exception is passed on to the caller.
+            If m_enGamenMode = EnmGamenMode.emAdd AndAlso wDR IsNot Nothing Then
+                m_dtbTT_処方薬剤情報.Rows.Remove(wDR)
+            End If
+            Throw
 
         End Try
     End Function
@@ -275,6 +278,7 @@ Public Class DY1501
             GtxEtc.Text = CSng(ConvertFunctions.ConvNum(wDR.その他, 0D))
             If wDR.区分 = "9" Then
                 GtxSyohoRyo.Text = CInt(wDR.回数)
+                lblSyohoTanni.Text = "回分"
             Else
                 GtxSyohoRyo.Text = CInt(wDR.日数)
             End If
@@ -397,6 +401,9 @@ Public Class DY1501
                 ' its end.
                 stm.Save(strm, System.Drawing.Imaging.ImageFormat.Jpeg)
                 FileAttr = StreamToBytes(strm)
+                stm.Dispose()
+                img.Dispose()
+                wtm.Dispose()
                 ' The Base64 text of the thumbnail, not the picked file, is what MakeCommitData
                 ' stores in 写真.
                 m_FileData = Convert.ToBase64String(FileAttr)
@@ -406,7 +413,9 @@ Public Class DY1501
                 FileAttr = Convert.FromBase64String(m_FileData)
 
 
+                Dim oldImage As Image = pctYakuhin.Image
                 pctYakuhin.Image = CType(ImageConvert.ConvertFrom(FileAttr), Image)
+                If oldImage IsNot Nothing Then oldImage.Dispose()
                 pctYakuhin.SizeMode = PictureBoxSizeMode.Zoom
 
             End If
