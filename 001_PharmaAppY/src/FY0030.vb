@@ -105,6 +105,9 @@ Public Class FY0030
         ' the array. An empty response or a failed decrypt gives an empty string, and
         ' strAcountPASS is left unset.
         strPassward = SetCmnDtbsFromJson().Result
+        If strPassward = "" Then
+            Throw New Exception(String.Format(My.Resources.Resources.CM_X_Exception, "サーバーからパスワード取得"))
+        End If
         registOAuthInf.strEmail = m_clsArrAcountInf(0).strAcountID
         registOAuthInf.strPassword = strPassward
         registOAuthInf.strConfirmPassword = strPassward
@@ -119,6 +122,8 @@ Public Class FY0030
         If strErrorMessage = "" Then
             strUrl = CreateApiUrl(m_strCstApiUrlMakeAccountData)
             ClsWebApi.PostArrData(strUrl, m_clsArrAcountInf)
+        Else
+            Throw New Exception(strErrorMessage)
         End If
     End Sub
 
