@@ -181,7 +181,7 @@ Partial Public Class FY2100
     Private Async Sub btnCalender_Click(sender As System.Object, e As System.EventArgs) Handles btnCalender.Click
         Try
 
-            Dim dlg As DlgCalendar = New DlgCalendar
+            Using dlg As DlgCalendar = New DlgCalendar
             'カレンダーの選択が表示日付と異なるだけで再表示する必要はないので、装飾がちらつかないかたちでカレンダー表示
             dlg.MonthCalendar1.SetDate(uscDateChanger1.CurrentDate)
             ' A cancelled dialog leaves the date and the list unchanged.
@@ -202,6 +202,7 @@ Partial Public Class FY2100
             Finally
                 ChangeDefaultCursor(Me)
             End Try
+            End Using
 
         Catch ex As Exception
             AddExceptionInfo(ex)
