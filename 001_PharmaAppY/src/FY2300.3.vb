@@ -114,7 +114,7 @@ Partial Public Class FY2300
     Private Async Sub btnCalender_Click(sender As Object, e As System.EventArgs) Handles btnCalender.Click
         Try
 
-            Dim cld = New DlgCalendar()
+            Using cld = New DlgCalendar()
             cld.MonthCalendar1.SetDate(uscDateChanger1.CurrentDate)
 
             ' Cancel leaves the date and list unchanged; the wait cursor is not set yet, so
@@ -150,6 +150,7 @@ Partial Public Class FY2300
                 ' Also runs on the early Exit Sub above, so the cursor is always restored.
                 ChangeDefaultCursor(Me)
             End Try
+            End Using
         Catch ex As Exception
             Me.AddExceptionInfo(ex)
             OutputException(Me, ex)
