@@ -26,6 +26,8 @@ Public Class FY9020
     Private m_dtbIchiran As New DSetIchiran.FY9020DataTable
     Private m_objDgvColSort As DataGridViewColumn
     Private m_objSortOrder As SortOrder
+    '削除対象のオペレータコード
+    Private m_strDelOPCD As String
 
 #End Region
 
@@ -83,7 +85,7 @@ Public Class FY9020
         strTdate = DateTime.Now.ToString("yyyyMMdd")
 
         'オペレータコード
-        strKousin = CStr(dgvMaster.CurrentRow.Cells("colOpCD").Value)
+        strKousin = m_strDelOPCD
 
         'apiのURL
         strUrl = CreateApiUrl(m_strCstApiUrlDelLoginUser, {strTdate, c_strKikanCode, strKousin, c_stuOperator.strOPCD})
@@ -285,6 +287,8 @@ Public Class FY9020
     Public Async Function DeleteDataAsync() As Task
         Try
 
+            m_strDelOPCD = CStr(dgvMaster.CurrentRow.Cells("colOpCD").Value)
+
             ShowLoading(Me)
 
             '削除処理を行う 
@@ -405,7 +409,7 @@ Public Class FY9020
     Private Sub dgvMaster_DataError(sender As Object, e As DataGridViewDataErrorEventArgs) Handles dgvMaster.DataError
 
         If e.Exception Is Nothing = False Then
-            Dim ex As New Exception()
+            Dim ex As New Exception(e.Exception.Message, e.Exception)
             AddExceptionInfo(ex)
 
             ex.Data.Add("行", e.RowIndex.ToString())
