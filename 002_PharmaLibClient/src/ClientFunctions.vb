@@ -260,6 +260,7 @@ Public Module ClientFunctions
                 drow.etc1 = ConvStr(objJsonRtnData(i).item("Value3"))   '住所
                 drow.etc2 = ConvStr(objJsonRtnData(i).item("Value2"))   '名前
                 CodeArr = Split((ConvStr(objJsonRtnData(i).item("Value5"))), "|")   'Value5にエンティティコードを含める
+                strtmp = ""
                 If CodeArr.Length = 2 Then
                     If ConvKbnCDToString(CodeArr(0)) <> ConvKbnCDToString(CodeArr(1)) Then
                         strtmp = ConvKbnCDToString(CodeArr(0)) & ConvKbnCDToString(CodeArr(1))
@@ -270,6 +271,7 @@ Public Module ClientFunctions
                         strtmp = " (" & strtmp & ") "
                     End If
                 End If
+                drow.Name = strtmp
             Next
             Dim drows() As DsetEtc.ETC2Row
             drows = CType(dtbRtn.Select(Nothing, "Code Asc").Clone, DsetEtc.ETC2Row())
@@ -287,7 +289,7 @@ Public Module ClientFunctions
                 If strName = "" Then
                     strName = "処方薬局指定なし"
                 End If
-                drowTaisyo.Name = nRowNo & ":" & ConvStr(drowTaisyo.Code) & "(" & strName & ")"
+                drowTaisyo.Name = nRowNo & ":" & ConvStr(drowTaisyo.Code) & "(" & strName & ")" & drowTaisyo.Name
                 dtbRtnEnable.ImportRow(drowTaisyo)
             Next
         ElseIf bAllEnableFlg Then
@@ -437,9 +439,11 @@ Public Module ClientFunctions
 
 
         strUri = v_strAPIUri
-        For i As Integer = 0 To (v_strArrParams.Length / 2) - 1 Step 1
-            strUri = Replace(strUri, v_strArrParams(i, 0), v_strArrParams(i, 1))
-        Next
+        If v_strArrParams IsNot Nothing Then
+            For i As Integer = 0 To (v_strArrParams.Length / 2) - 1 Step 1
+                strUri = Replace(strUri, v_strArrParams(i, 0), v_strArrParams(i, 1))
+            Next
+        End If
         objWebApi.GetDataFromWebAPI(strUri, strAuthUrl, r_strGetdata, strErr1)
 
         r_objJson = JsonConvert.DeserializeObject(r_strGetdata)
