@@ -350,9 +350,11 @@ Public Module ClientModules
 
         End If
 
-        Dim dlg As New DlgExceptionMsg(ex, strDispMsg, frmTarget, strCapture, strHistory)
+        Using dlg As New DlgExceptionMsg(ex, strDispMsg, frmTarget, strCapture, strHistory)
 
-        dlg.ShowDialog()
+            dlg.ShowDialog()
+
+        End Using
 
     End Sub
 
