@@ -303,12 +303,12 @@ Public Class ClsConvFukuCode
     Public Shared Function ConvYakuTypeCodeToName(ByVal strCode As String) As String
         Dim byLen As Byte, strText As String
 
-        ' This reads m_strArrTonpukuSbt, so "3" gives "塗布" and "5" gives "坐薬".
-        byLen = (m_strArrTonpukuSbt.Length / 2) - 1
+        ' This reads m_strArrYakuType, so "2" gives "個別医薬品(YJ)コード" and "5" gives "ＪＡＮコード".
+        byLen = (m_strArrYakuType.Length / 2) - 1
         strText = ""
         For i As Byte = 0 To byLen
-            If m_strArrTonpukuSbt(i, 0) = strCode Then
-                strText = strText & m_strArrTonpukuSbt(i, 1)
+            If m_strArrYakuType(i, 0) = strCode Then
+                strText = strText & m_strArrYakuType(i, 1)
                 Return strText
             End If
         Next
