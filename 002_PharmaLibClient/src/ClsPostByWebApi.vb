@@ -82,6 +82,7 @@ Public Class ClsPostByWebApi
 
             'WebAPIの取得＋ヘッダーに認証キー（トークン）設定
             objClsAuthorizationWebAPI.PostDataToWebAPI(strUrl, m_strAccessToken, strJson, r_strError, strGetData)
+            r_strPostData = strGetData
 
             Return True
 
