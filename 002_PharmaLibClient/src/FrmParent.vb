@@ -303,8 +303,9 @@ Public Class FrmParent
     Private Sub tsiMenuItemVersion_Click(sender As Object, e As EventArgs) Handles tsiMenuItemVersion.Click
 
         Try
-            Dim dlgVer As New DlgVersion
-            dlgVer.ShowDialog(Me)
+            Using dlgVer As New DlgVersion
+                dlgVer.ShowDialog(Me)
+            End Using
         Catch ex As Exception
             AddExceptionInfo(ex)
             ClientModules.OutputException(Me, ex)
