@@ -84,7 +84,7 @@ Public Class UscDateChanger
         ' "20180302" > "18680908" steps back, but a value of 1868-09-08 stays put.
         If Format(Me.CurrentDate, "yyyyMMdd") > Mid(CStr(18680908000000), 1, 8) Then
             Me.gccDteDisp.Value = Me.CurrentDate.AddDays(-1)
-            RaiseEvent NextButtonClick(Me, e)
+            RaiseEvent PrevButtonClick(Me, e)
         End If
     End Sub
     ''' <summary>
