@@ -20,18 +20,22 @@ Public Class UscKanjaInfo
 
         Me.lblNyukyosyaNm.Text = m_stuDispRiyousyaInfo.strRiyouKana & vbCrLf & m_stuDispRiyousyaInfo.strRiyouNm
 
-        ' With an empty birth date the label keeps its earlier text, so a reload keeps the last
+        ' With an empty birth date the label is cleared, so a reload never keeps the last
         ' patient's date.
         If m_stuDispRiyousyaInfo.strBirthDate <> "" Then
             Me.lblBirthDate.Text = m_stuDispRiyousyaInfo.strBirthDate & "(" & m_stuDispRiyousyaInfo.nAge & "歳" & ")"
+        Else
+            Me.lblBirthDate.Text = ""
         End If
 
         Me.lblShisetsuNm.Text = m_stuDispRiyousyaInfo.strSistuNm
         Me.lblGender.Text = m_stuDispRiyousyaInfo.strGender
 
-        ' With no image, the earlier photo stays.
+        ' With no image, the earlier photo is cleared.
         If Not m_stuDispRiyousyaInfo.imgFace Is Nothing Then
             pctFace.Image = m_stuDispRiyousyaInfo.imgFace
+        Else
+            pctFace.Image = Nothing
         End If
 
         ' Every child starts hidden in the designer, so show them only after the fields above are
