@@ -16,9 +16,11 @@ Public Class UscRiyousyaInfo
         m_stuDispRiyousyaInfo = Await ClientFunctions.GetRiyousyaInfoAsync(strTaisyoDate, strRiyousyaCode)
         ' Reading above name; this row is twice the others' height to hold both lines.
         Me.lblNyukyosyaNm.Text = m_stuDispRiyousyaInfo.strRiyouKana & vbCrLf & m_stuDispRiyousyaInfo.strRiyouNm
-        ' An empty birth date keeps the label's earlier text.
+        ' An empty birth date clears the label.
         If m_stuDispRiyousyaInfo.strBirthDate <> "" Then
             Me.lblBirthDate.Text = m_stuDispRiyousyaInfo.strBirthDate & "(" & m_stuDispRiyousyaInfo.nAge & "歳)"
+        Else
+            Me.lblBirthDate.Text = ""
         End If
 
         Me.lblKyositsu.Text = m_stuDispRiyousyaInfo.strRoomNm
@@ -26,6 +28,8 @@ Public Class UscRiyousyaInfo
 
         If m_stuDispRiyousyaInfo.imgFace IsNot Nothing Then
             pctFace.Image = m_stuDispRiyousyaInfo.imgFace
+        Else
+            pctFace.Image = Nothing
         End If
 
         ' The designer starts the container and every child hidden, so the panel stays blank until

@@ -71,7 +71,18 @@ Public Class LibraryPartsTests
             Assert.Equal("101号室", Ui.Run(Function() usc.lblKyositsu.Text))
             Assert.Equal("女", Ui.Run(Function() usc.lblGender.Text))
             Assert.StartsWith("昭和15年", Ui.Run(Function() usc.lblBirthDate.Text))
+
+            '-- 生年月日のない利用者を続けて読むと、前の人の生年月日は消える
+            SyncLock Session.Server.SyncRoot
+                CType(Session.Server.Store("Patients"), Newtonsoft.Json.Linq.JArray).Cast(Of Newtonsoft.Json.Linq.JObject).Single(Function(p) CStr(p("RiyouCD")) = "000003")("BirthDate") = ""
+            End SyncLock
+            Ui.Run(Sub() usc.LoadRiyousyaInfoAsync(Today.ToString("yyyyMMdd"), "000003"))
+            Assert.True(Ui.WaitFor(Function() usc.lblNyukyosyaNm.Text.EndsWith("田中 ヨシ")))
+            Assert.Equal("", Ui.Run(Function() usc.lblBirthDate.Text))
         Finally
+            SyncLock Session.Server.SyncRoot
+                CType(Session.Server.Store("Patients"), Newtonsoft.Json.Linq.JArray).Cast(Of Newtonsoft.Json.Linq.JObject).Single(Function(p) CStr(p("RiyouCD")) = "000003")("BirthDate") = "19351120"
+            End SyncLock
             Ui.Run(Sub() frm.Close())
         End Try
     End Sub
