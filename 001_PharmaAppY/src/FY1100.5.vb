@@ -293,7 +293,7 @@ Partial Public Class FY1100
     Private Async Sub btnCalender_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalender.Click
 
         Try
-            Dim dlgCal As New DlgCalendar
+            Using dlgCal As New DlgCalendar
             'カレンダーに現在の日付をセットする
             dlgCal.MonthCalendar1.SetDate(uscDateChanger1.CurrentDate)
 
@@ -313,6 +313,7 @@ Partial Public Class FY1100
                 ' Restores the cursor before the outer Catch reports any error.
                 ChangeDefaultCursor(Me)
             End Try
+            End Using
 
         Catch ex As Exception
             AddExceptionInfo(ex)
