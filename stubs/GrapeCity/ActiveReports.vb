@@ -301,8 +301,8 @@ Namespace GrapeCity.ActiveReports
             Using fnt As New Font(Font.FontFamily, Font.SizeInPoints * sDpi / 72.0F, Font.Style, GraphicsUnit.Pixel),
                   br As New SolidBrush(ForeColor),
                   sf As New StringFormat
-                sf.Alignment = CType(CInt(Alignment), StringAlignment)
-                sf.LineAlignment = CType(CInt(VerticalAlignment), StringAlignment)
+                sf.Alignment = CType(Alignment, StringAlignment)
+                sf.LineAlignment = CType(VerticalAlignment, StringAlignment)
                 sf.Trimming = StringTrimming.EllipsisCharacter
                 If Not WordWrap Then sf.FormatFlags = StringFormatFlags.NoWrap
                 g.DrawString(Text, fnt, br, rc, sf)

@@ -230,12 +230,12 @@ Namespace GrapeCity.Win.Containers
                     If r.SizeType = SizeType.Percent Then lstHeight.Add(r.Height)
                 Next
                 Dim lstPercent As List(Of Single) = NormalizePercent(lstHeight)
-                Dim nPercent As Integer = 0
+                Dim nPercentIdx As Integer = 0
                 For Each r As TableRow In m_colRows
                     Select Case r.SizeType
                         Case SizeType.Percent
-                            Me.RowStyles.Add(New RowStyle(SizeType.Percent, lstPercent(nPercent)))
-                            nPercent += 1
+                            Me.RowStyles.Add(New RowStyle(SizeType.Percent, lstPercent(nPercentIdx)))
+                            nPercentIdx += 1
                         Case SizeType.Absolute
                             Me.RowStyles.Add(New RowStyle(SizeType.Absolute, Math.Max(0, r.Height)))
                         Case Else
@@ -503,9 +503,8 @@ Namespace GrapeCity.Win.Containers
                 Dim rb As New RadioButton With {.Text = rbi.Text, .AutoSize = False, .AutoCheck = False, .Checked = rbi.Checked,
                                                 .Size = New Size(szText.Width + 22, Math.Max(szText.Height, 16) + 4),
                                                 .Location = New Point(ptOrigin.X + pt.X, ptOrigin.Y + pt.Y)}
-                Dim rbiTarget As RadioButtonItem = rbi
                 AddHandler rb.Click, Sub(sender As Object, e As EventArgs)
-                                         rbiTarget.Checked = True
+                                         rbi.Checked = True
                                          RaiseEvent ItemClick(Me, EventArgs.Empty)
                                      End Sub
                 m_lstButtons.Add(rb)

@@ -191,8 +191,7 @@ Namespace GrapeCity.Win.Editors
                                             .Font = New Font(SystemFonts.DefaultFont.FontFamily, 7.0F),
                                             .BackColor = SystemColors.Control}
                 btn.FlatAppearance.BorderSize = 0
-                Dim sbTarget As SideButtonBase = sb
-                AddHandler btn.Click, Sub(sender As Object, e As EventArgs) OnSideButtonClick(sbTarget)
+                AddHandler btn.Click, Sub(sender As Object, e As EventArgs) OnSideButtonClick(sb)
                 m_lstSideCtl.Add(btn)
                 Me.Controls.Add(btn)
             Next
@@ -971,7 +970,7 @@ Namespace GrapeCity.Win.Editors
             Dim bReadOnly As Boolean = TypeOf ctl Is TextBoxBase AndAlso CType(ctl, TextBoxBase).ReadOnly
             Select Case strAction
                 Case "NextControl"
-                    Dim ctlTop As Control = If(ctlSource.FindForm(), CType(ctlSource.TopLevelControl, Control))
+                    Dim ctlTop As Control = If(ctlSource.FindForm(), ctlSource.TopLevelControl)
                     If ctlTop Is Nothing Then Return False
                     ctlTop.SelectNextControl(ctlSource, True, True, True, True)
                     Return True

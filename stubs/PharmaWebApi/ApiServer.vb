@@ -272,13 +272,13 @@ Public Class ApiServer
             If jobG Is Nothing OrElse S(jobG, "strKuSbtCD") = "" Then Continue For
             Dim nHindo As Integer = Math.Max(1, CInt(Val(S(jobG, "strHindo"))))
             Dim dteDay As Date = ToDate(S(jobPres, "GSdate"))
-            Dim f As Integer = 0
+            Dim nDayNo As Integer = 0
             While DStr(dteDay) <= S(jobPres, "GEdate")
-                If f Mod nHindo = 0 Then
+                If nDayNo Mod nHindo = 0 Then
                     AddSeedDose(jobPres, DStr(dteDay), S(jobG, "strJitenCD"), CInt(Val(S(jobG, "nRowNo"))), "5", Val(S(jobG, "dRyo")), S(jobG, "strKuSbtCD"), strToday)
                 End If
                 dteDay = dteDay.AddDays(1)
-                f += 1
+                nDayNo += 1
             End While
         Next
     End Sub

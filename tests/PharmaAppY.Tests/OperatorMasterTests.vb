@@ -111,7 +111,7 @@ Public Class OperatorMasterTests
         Ui.Run(Sub() dlg.btnSave.PerformClick())
         Ui.Run(Sub() dlg.gccTbxName.Text = "追加 太郎")
         Ui.Run(Sub() dlg.btnSave.PerformClick())
-        Assert.Equal({"ID", "名称", "パスワード"}.Select(Function(s) "" & s & "を入力してください。"), Ui.TakeMessages())
+        Assert.Equal({"ID", "名称", "パスワード"}.Select(Function(s) s & "を入力してください。"), Ui.TakeMessages())
 
         '-- 使用中のIDは登録済みと言われ、ダイアログは開いたまま
         Ui.Run(Sub() dlg.gccTbxPassword.Text = "addpass")

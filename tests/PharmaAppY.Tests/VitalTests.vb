@@ -107,7 +107,7 @@ Public Class VitalTests
         '-- 施設0002だけ
         Ui.Run(Sub()
                    Dim cbx = CType(Ui.Field(frm, "cbxShisetsuFilter"), ComboBox)
-                   cbx.SelectedIndex = Enumerable.Range(0, cbx.Items.Count).First(Function(i) CStr(CType(cbx.Items(i), Object).Key) = "0002")
+                   cbx.SelectedIndex = Enumerable.Range(0, cbx.Items.Count).First(Function(i) CStr(cbx.Items(i).Key) = "0002")
                    Ui.Invoke(frm, "cbxShisetsuFilter_SelectionChangeCommitted", cbx, EventArgs.Empty)
                End Sub)
         Assert.Equal(jarPat.Where(Function(p) CStr(p("SistuCD")) = "0002").Select(Function(p) CStr(p("RiyouCD"))).OrderBy(Function(s) s),
