@@ -42,7 +42,7 @@ Public Class DY1101
 
             lblYakujousyoNo.Text = strYakujousyoNo
             ' The designer leaves this box ReadOnly, so this TextChanged skips the counter;
-            ' DY0101_Load fills the counter once the form loads.
+            ' DY1101_Load fills the counter once the form loads.
             gccTbxRenrakuJiko.Text = strRenraku
 
             ' The label shows the converted date, while m_strTaisyoDate keeps the raw string that
@@ -90,7 +90,7 @@ Public Class DY1101
     Private Sub AddExceptionInfo(ex As Exception)
     End Sub
 
-    Private Sub DY0101_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub DY1101_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
             ClientModules.UpdateLblWordCnt(gccTbxRenrakuJiko, gccLblRenrakuJikoCnt)
 
@@ -181,7 +181,7 @@ Public Class DY1101
         End Try
     End Sub
 
-    Private Sub tbxComment_TextChanged(sender As Object, e As EventArgs) Handles gccTbxRenrakuJiko.TextChanged
+    Private Sub gccTbxRenrakuJiko_TextChanged(sender As Object, e As EventArgs) Handles gccTbxRenrakuJiko.TextChanged
         Try
             ' The counter is refreshed only in edit mode; in reference mode its label is hidden.
             If gccTbxRenrakuJiko.ReadOnly = False Then

@@ -193,7 +193,7 @@ Partial Public Class DY1201
         Dim dtbWork As New DSetIchiran.FY0210_SDataTable
         Dim idx As Integer
         For Each stuData As PharmaLibGlobal.StuSyohosenInfData In ienQuery.AsEnumerable()
-            If stuData.nFlg <> 4 Then
+            If stuData.nFlg <> EnmDBflg.KesiFlg Then
                 'Delete以外
                 With DirectCast(dtbWork.Rows.Add(), DSetIchiran.FY0210_SRow)
                     ' No is renumbered over kept rows only, while RowNO keeps the source No. For

@@ -25,9 +25,9 @@ Partial Public Class DY1201
         End If
 
         '収納日取得
-        If (From m_strLstStuSyunoInfoData As StuSyunoInfoData In m_stuLstSyunoInfoData
-             Where m_strLstStuSyunoInfoData.SyohouCD = m_strYakujousyoNo And
-                 m_strLstStuSyunoInfoData.SyunoDate = m_strTaisyoDate).Count > 0 Then
+        If (From stuSyuno As StuSyunoInfoData In m_stuLstSyunoInfoData
+             Where stuSyuno.SyohouCD = m_strYakujousyoNo And
+                 stuSyuno.SyunoDate = m_strTaisyoDate).Count > 0 Then
 
             Return True
 
@@ -49,9 +49,9 @@ Partial Public Class DY1201
         End If
 
         '収納未来日取得
-        If (From m_strLstStuSyunoInfoData As StuSyunoInfoData In m_stuLstSyunoInfoData
-             Where m_strLstStuSyunoInfoData.SyohouCD = m_strYakujousyoNo And
-                 m_strLstStuSyunoInfoData.SyunoDate > m_strTaisyoDate).Count > 0 Then
+        If (From stuSyuno As StuSyunoInfoData In m_stuLstSyunoInfoData
+             Where stuSyuno.SyohouCD = m_strYakujousyoNo And
+                 stuSyuno.SyunoDate > m_strTaisyoDate).Count > 0 Then
 
             ' This uses the same string ordering as the oldest-date search, so a later date is
             ' found only while the formats match.
@@ -75,8 +75,8 @@ Partial Public Class DY1201
         End If
 
         '収納日に該当する収納情報を取得
-        Dim lstStuSyunoInfoData = From m_strLstStuSyunoInfoData As StuSyunoInfoData In
-            m_stuLstSyunoInfoData Where m_strLstStuSyunoInfoData.SyohouCD = m_strYakujousyoNo
+        Dim lstStuSyunoInfoData = From stuSyuno As StuSyunoInfoData In
+            m_stuLstSyunoInfoData Where stuSyuno.SyohouCD = m_strYakujousyoNo
 
         '最も古い収納日を取得
         Dim strRtnSyunouDate = "99991231"
@@ -115,7 +115,7 @@ Partial Public Class DY1201
         Dim strBfNouDay As String = ""
         Dim strBfFukuDay As String = ""
 
-        Dim lngMinnasumiNisu As Long
+        Dim lngNotFukuyouNisu As Long
 
         Dim lngNowFukuNisuu As Long
 
@@ -127,13 +127,13 @@ Partial Public Class DY1201
         End If
 
         '対象の薬城証の収納情報を取得する
-        Dim lstStuSyunoInfoData = From m_strLstStuSyunoInfoData As StuSyunoInfoData In
+        Dim lstStuSyunoInfoData = From stuSyuno As StuSyunoInfoData In
                 m_stuLstSyunoInfoData Where (
-                    m_strLstStuSyunoInfoData.SyohouCD = m_strYakujousyoNo _
-                    And m_strLstStuSyunoInfoData.SyunoDate <= m_strTaisyoDate)
+                    stuSyuno.SyohouCD = m_strYakujousyoNo _
+                    And stuSyuno.SyunoDate <= m_strTaisyoDate)
 
         '収納日を昇順にソート
-        lstStuSyunoInfoData = lstStuSyunoInfoData.OrderBy(Function(m_strLstStuSyunoInfoData As StuSyunoInfoData) m_strLstStuSyunoInfoData.SyunoDate, ic)
+        lstStuSyunoInfoData = lstStuSyunoInfoData.OrderBy(Function(stuSyuno As StuSyunoInfoData) stuSyuno.SyunoDate, ic)
 
         ' The medication start date acts as the cover end before the first dispensing, so a first
         ' dispensing later than it counts as a gap.
@@ -163,7 +163,7 @@ Partial Public Class DY1201
                     '服薬日が収納日より過去日の場合
 
                     '服薬日から収納日の間で求める
-                    lngMinnasumiNisu += DateDiff(DateInterval.Day, PharmaLibUtility.ConvertFunctions.ConvdateStringToDate(strBfFukuDay),
+                    lngNotFukuyouNisu += DateDiff(DateInterval.Day, PharmaLibUtility.ConvertFunctions.ConvdateStringToDate(strBfFukuDay),
                                                PharmaLibUtility.ConvertFunctions.ConvdateStringToDate(strTmpDay))
 
                 End If
@@ -186,13 +186,13 @@ Partial Public Class DY1201
                       PharmaLibUtility.ConvertFunctions.ConvdateStringToDate(strTmpDay)) > 0 Then
 
                 '最終の服薬記録日と対象日付の間で求める
-                lngMinnasumiNisu += DateDiff(DateInterval.Day, PharmaLibUtility.ConvertFunctions.ConvdateStringToDate(strBfFukuDay),
+                lngNotFukuyouNisu += DateDiff(DateInterval.Day, PharmaLibUtility.ConvertFunctions.ConvdateStringToDate(strBfFukuDay),
                                            PharmaLibUtility.ConvertFunctions.ConvdateStringToDate(strTmpDay))
 
             End If
         End If
 
-        Return lngMinnasumiNisu
+        Return lngNotFukuyouNisu
 
     End Function
 
@@ -208,7 +208,7 @@ Partial Public Class DY1201
         Dim strTmpDay As String = ""
 
         '収納もれ日数を取得
-        Dim lngMinnaFukuNisu As Long = GetNotFukuyouDays(False)
+        Dim lngNotFukuyouNisu As Long = GetNotFukuyouDays(False)
 
         '収納情報が無い場合
         If m_stuLstSyunoInfoData Is Nothing Then
@@ -217,13 +217,13 @@ Partial Public Class DY1201
         Dim ic As IComparer(Of String) = New ClsStringEmptyComparer
 
         '収納日に該当する収納情報を取得
-        Dim lstStuSyunoInfoData = From m_strLstStuSyunoInfoData As StuSyunoInfoData In
-            m_stuLstSyunoInfoData Where m_strLstStuSyunoInfoData.SyohouCD = m_strYakujousyoNo _
-            And m_strLstStuSyunoInfoData.SyunoDate <= m_strTaisyoDate
+        Dim lstStuSyunoInfoData = From stuSyuno As StuSyunoInfoData In
+            m_stuLstSyunoInfoData Where stuSyuno.SyohouCD = m_strYakujousyoNo _
+            And stuSyuno.SyunoDate <= m_strTaisyoDate
 
         ' Only dispensings up to the target date add supply; later ones are dropped by the filter
         ' above.
-        lstStuSyunoInfoData = lstStuSyunoInfoData.OrderBy(Function(m_strLstStuSyunoInfoData As StuSyunoInfoData) m_strLstStuSyunoInfoData.SyunoDate, ic)
+        lstStuSyunoInfoData = lstStuSyunoInfoData.OrderBy(Function(stuSyuno As StuSyunoInfoData) stuSyuno.SyunoDate, ic)
 
         '服薬開始日を取得
         strTmpDay = PharmaLibUtility.StringFunctions.LeftTrim(CStr(GdtFukuSt.Number), 8)
@@ -240,7 +240,7 @@ Partial Public Class DY1201
         End If
 
         '未服用日数を足して差分を求める
-        lngZanNissu = intSyunouNissu + lngMinnaFukuNisu - 1
+        lngZanNissu = intSyunouNissu + lngNotFukuyouNisu - 1
 
         '開始日から補填の終了日付を求める
         strSyunoDate = CStr(DateAdd(DateInterval.Day, lngZanNissu, PharmaLibUtility.ConvertFunctions.ConvdateStringToDate(strTmpDay)))

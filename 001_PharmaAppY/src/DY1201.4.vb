@@ -24,8 +24,8 @@ Partial Public Class DY1201
         ReDim m_clsArrSyohoInf(0)
 
         '署方選択情報データをデータテーブルにセット
-        Dim w_LstSyoho = From m_stuLstSyohosenInfData As StuSyohosenInfData In m_stuLstSyohosenInfData
-                         Where m_stuLstSyohosenInfData.SyohouCD = m_strYakujousyoNo
+        Dim w_LstSyoho = From stuSyohosen As StuSyohosenInfData In m_stuLstSyohosenInfData
+                         Where stuSyohosen.SyohouCD = m_strYakujousyoNo
         If w_LstSyoho.Count > 0 Then
             Dim wstuSyohosenInfo As StuSyohosenInfData = w_LstSyoho(0)
             With wstuSyohosenInfo
@@ -33,7 +33,7 @@ Partial Public Class DY1201
                 ' Each entry's No is its 1-based position in the list, so No - 1 is its index.
                 ' Entries appended elsewhere must keep No = position + 1 or this lookup lands on
                 ' the wrong item.
-                Dim wo As Integer = w_LstSyoho(0).No - 1
+                Dim wintIdx As Integer = w_LstSyoho(0).No - 1
 
                 .SyohouDate = LeftTrim(GdtSyohou.Number, 8)
                 .SHdate = LeftTrim(GdtSyohouHakko.Number, 8)
@@ -100,7 +100,7 @@ Partial Public Class DY1201
                 .Yakuzaishi = Me.tbxYakuzaishi.Text
 
                 '更新
-                m_stuLstSyohosenInfData(wo) = wstuSyohosenInfo
+                m_stuLstSyohosenInfData(wintIdx) = wstuSyohosenInfo
 
                 ' The header array always holds exactly one record.
                 m_clsArrSyohoInf(0) = New ClsSyohosenInfData
@@ -159,7 +159,7 @@ Partial Public Class DY1201
                 m_clsArrSyohoInf(0).clsGaiyoInf5 = New ClsSyohosenGaiyoYakuInfData
                 m_clsArrSyohoInf(0).clsGaiyoInf6 = New ClsSyohosenGaiyoYakuInfData
 
-                For b As Byte = 1 To 6
+                For b As Byte = 1 To m_ncstGaiyoMaxRow
                     Dim wclsGaiyoYaku As ClsSyohosenGaiyoYakuInfData = Nothing
                     Select Case b
                         Case 1
@@ -228,14 +228,14 @@ Partial Public Class DY1201
             End If
 
             ' Stock is matched by prescription and target date, and only the first match is used.
-            Dim w_LstSyuno = From m_stuLstSyunoInfoData As StuSyunoInfoData In m_stuLstSyunoInfoData
-                             Where m_stuLstSyunoInfoData.SyohouCD = m_strYakujousyoNo And m_stuLstSyunoInfoData.SyunoDate = m_strTaisyoDate
+            Dim w_LstSyuno = From stuSyuno As StuSyunoInfoData In m_stuLstSyunoInfoData
+                             Where stuSyuno.SyohouCD = m_strYakujousyoNo And stuSyuno.SyunoDate = m_strTaisyoDate
 
             If w_LstSyuno.Count > 0 Then
                 With w_LstSyuno(0)
 
-                    Dim wo As Integer = w_LstSyuno(0).No - 1
-                    wstuSyunoInfo = m_stuLstSyunoInfoData(wo)
+                    Dim wintIdx As Integer = w_LstSyuno(0).No - 1
+                    wstuSyunoInfo = m_stuLstSyunoInfoData(wintIdx)
 
                     wstuSyunoInfo.SistuCD = m_clsArrSyohoInf(0).strSistuCD
                     wstuSyunoInfo.RiyouCD = m_clsArrSyohoInf(0).strRiyouCD
@@ -248,7 +248,7 @@ Partial Public Class DY1201
                     End With
 
                     '更新
-                    m_stuLstSyunoInfoData(wo) = wstuSyunoInfo
+                    m_stuLstSyunoInfoData(wintIdx) = wstuSyunoInfo
 
                 End With
             Else
@@ -306,7 +306,7 @@ Partial Public Class DY1201
             Dim wintKoteiCount As Integer = CInt(ConvStr(gccNumNissu.Text, "0"))        '副作用シンボル間の日数
             ' This is the start date set above from GdtFukuSt.
             Dim wdatYMD As Date = ConvdateStringToDate(m_clsArrSyohoInf(0).strSSdate)
-            '副作用時点をDictionalyにセット
+            '副作用時点をDictionaryにセット
             wdicJiten = New Dictionary(Of String, Single)
             For Each wctl As Control In gccTblJiten.Controls
                 ' This is an exact type match, so controls derived from CheckBox are skipped.
@@ -334,16 +334,16 @@ Partial Public Class DY1201
                 For fi As Integer = 0 To wdicJiten.Count - 1
                     Dim w_strJitenCD = wdicJiten.Keys(fi)
                     '副作用区分インデックス取得
-                    Dim w_LstFukuyaku = From m_stuLstFukuyakuInfoData As StuFukuyakuInfoData In m_stuLstFukuyakuInfoData
-                                        Where m_stuLstFukuyakuInfoData.SyohouCD = m_strYakujousyoNo And
-                                        m_stuLstFukuyakuInfoData.Nengappi = wstrNengappi And
-                                        m_stuLstFukuyakuInfoData.JitenCD = w_strJitenCD And
-                                        m_stuLstFukuyakuInfoData.Kbn = "1"
+                    Dim w_LstFukuyaku = From stuFukuyaku As StuFukuyakuInfoData In m_stuLstFukuyakuInfoData
+                                        Where stuFukuyaku.SyohouCD = m_strYakujousyoNo And
+                                        stuFukuyaku.Nengappi = wstrNengappi And
+                                        stuFukuyaku.JitenCD = w_strJitenCD And
+                                        stuFukuyaku.Kbn = "1"
 
                     If w_LstFukuyaku.Count > 0 Then
                         With w_LstFukuyaku(0)
-                            Dim wo As Integer = w_LstFukuyaku(0).No - 1
-                            wstuFukuyakuInfoData = m_stuLstFukuyakuInfoData(wo)
+                            Dim wintIdx As Integer = w_LstFukuyaku(0).No - 1
+                            wstuFukuyakuInfoData = m_stuLstFukuyakuInfoData(wintIdx)
                             If w_LstFukuyaku(0).Josu <> wdicJiten(w_strJitenCD) Then
                                 wstuFukuyakuInfoData.sikiCD = fi + 1
                                 wstuFukuyakuInfoData.Kbn = "1"
@@ -353,7 +353,7 @@ Partial Public Class DY1201
                                 wstuFukuyakuInfoData.nFlg = 1
                             End If
                             '更新
-                            m_stuLstFukuyakuInfoData(wo) = wstuFukuyakuInfoData
+                            m_stuLstFukuyakuInfoData(wintIdx) = wstuFukuyakuInfoData
                         End With
                     Else
                         wstuFukuyakuInfoData.SistuCD = m_strShisetsuCD
@@ -382,7 +382,7 @@ Partial Public Class DY1201
         Dim wintYMD As Integer
         If Me.GcChkSub2.Checked Then
 
-            For b As Byte = 1 To 6
+            For b As Byte = 1 To m_ncstGaiyoMaxRow
                 Dim wcboKubunG = CType(gccTblGaiyo.Controls("cbxTypeG" & b.ToString.PadLeft(2, "0"c)), ComboBox)
                 ' When either date is empty, the day span is 0, so only the start day is
                 ' processed.
@@ -405,15 +405,15 @@ Partial Public Class DY1201
                             If f Mod wintHindoG = 0 Then            '頻度チェック（０の場合頻度発生日）
                                 wstrNengappi = RemvdateStringSep(Format(DateAdd(DateInterval.Day, f, Me.GdtSiyouSt.Value.Value), "yyyyMMdd"))  '年月日算出
                                 wstrJitenG = wcboJitenG.SelectedValue
-                                Dim w_LstFukuyaku = From m_stuLstFukuyakuInfoData As StuFukuyakuInfoData In m_stuLstFukuyakuInfoData
-                                                    Where m_stuLstFukuyakuInfoData.SyohouCD = m_strYakujousyoNo And
-                                                    m_stuLstFukuyakuInfoData.Nengappi = wstrNengappi And
-                                                    m_stuLstFukuyakuInfoData.JitenCD = wstrJitenG And
-                                                    m_stuLstFukuyakuInfoData.Kbn = "5"
+                                Dim w_LstFukuyaku = From stuFukuyaku As StuFukuyakuInfoData In m_stuLstFukuyakuInfoData
+                                                    Where stuFukuyaku.SyohouCD = m_strYakujousyoNo And
+                                                    stuFukuyaku.Nengappi = wstrNengappi And
+                                                    stuFukuyaku.JitenCD = wstrJitenG And
+                                                    stuFukuyaku.Kbn = "5"
                                 If w_LstFukuyaku.Count > 0 Then
                                     With w_LstFukuyaku(0)
-                                        Dim wo As Integer = w_LstFukuyaku(0).No - 1
-                                        wstuFukuyakuInfoData = m_stuLstFukuyakuInfoData(wo)
+                                        Dim wintIdx As Integer = w_LstFukuyaku(0).No - 1
+                                        wstuFukuyakuInfoData = m_stuLstFukuyakuInfoData(wintIdx)
                                         ' JitenCD always matches here because the query filtered
                                         ' on it, so only quantity and type can trigger the update.
                                         If w_LstFukuyaku(0).Josu <> wnum服用量 Or
@@ -432,7 +432,7 @@ Partial Public Class DY1201
                                             wstuFukuyakuInfoData.nFlg = 1
                                         End If
                                         '更新
-                                        m_stuLstFukuyakuInfoData(wo) = wstuFukuyakuInfoData
+                                        m_stuLstFukuyakuInfoData(wintIdx) = wstuFukuyakuInfoData
                                     End With
                                 Else
                                     wstuFukuyakuInfoData.SistuCD = m_strShisetsuCD
@@ -459,10 +459,10 @@ Partial Public Class DY1201
 
             ' Rows for this prescription with nFlg 0 and Kbn "9" are changed to nFlg 4. This only
             ' happens when the as-needed box is checked.
-            Dim w_LstDeleteFukuyaku = From m_stuLstFukuyakuInfoData As StuFukuyakuInfoData In m_stuLstFukuyakuInfoData
-                                      Where m_stuLstFukuyakuInfoData.SyohouCD = m_strYakujousyoNo And
-                                      m_stuLstFukuyakuInfoData.nFlg = 0 And
-                                      m_stuLstFukuyakuInfoData.Kbn = "9"
+            Dim w_LstDeleteFukuyaku = From stuFukuyaku As StuFukuyakuInfoData In m_stuLstFukuyakuInfoData
+                                      Where stuFukuyaku.SyohouCD = m_strYakujousyoNo And
+                                      stuFukuyaku.nFlg = 0 And
+                                      stuFukuyaku.Kbn = "9"
 
             ' The rows are gathered into an array first and written back afterwards, because
             ' assigning into m_stuLstFukuyakuInfoData while the query over it is still being
@@ -472,13 +472,13 @@ Partial Public Class DY1201
             For Each wstuFukuyakuInfoData In w_LstDeleteFukuyaku
                 ReDim Preserve wstuFukuyakuInfo(i)
                 wstuFukuyakuInfo(i) = wstuFukuyakuInfoData
-                wstuFukuyakuInfo(i).nFlg = 4
+                wstuFukuyakuInfo(i).nFlg = EnmDBflg.KesiFlg
                 i += 1
             Next
             If wstuFukuyakuInfo Is Nothing = False Then
                 For j = 0 To wstuFukuyakuInfo.Count - 1
-                    Dim wo As Integer = wstuFukuyakuInfo(j).No - 1
-                    m_stuLstFukuyakuInfoData(wo) = wstuFukuyakuInfo(j)
+                    Dim wintIdx As Integer = wstuFukuyakuInfo(j).No - 1
+                    m_stuLstFukuyakuInfoData(wintIdx) = wstuFukuyakuInfo(j)
                 Next
             End If
         End If
@@ -487,7 +487,7 @@ Partial Public Class DY1201
         For j As Integer = 0 To m_stuLstFukuyakuInfoData.Count - 1
             Dim wstuOld As StuFukuyakuInfoData = m_stuLstFukuyakuInfoData(j)
             If wstuOld.SyohouCD = m_strYakujousyoNo AndAlso wstuOld.nFlg = 0 AndAlso wstuOld.Sflg <> "1" AndAlso (wstuOld.Kbn = "1" OrElse wstuOld.Kbn = "5") Then
-                wstuOld.nFlg = 4
+                wstuOld.nFlg = EnmDBflg.KesiFlg
                 m_stuLstFukuyakuInfoData(j) = wstuOld
             End If
         Next

@@ -68,16 +68,16 @@ Partial Public Class DY1201
                     Else
                         strCtrlName = CStr(i) & "1"
                     End If
-                    Dim linqResultData = From m_stuLstFukuyakuInfoData In Me.m_stuLstFukuyakuInfoData
-                                         Where m_stuLstFukuyakuInfoData.SyohouCD = strSyohouCD AndAlso m_stuLstFukuyakuInfoData.Kbn = "1" AndAlso m_stuLstFukuyakuInfoData.JitenCD = strCtrlName
+                    Dim linqResultData = From stuFukuyaku In Me.m_stuLstFukuyakuInfoData
+                                         Where stuFukuyaku.SyohouCD = strSyohouCD AndAlso stuFukuyaku.Kbn = "1" AndAlso stuFukuyaku.JitenCD = strCtrlName
                     If linqResultData.Count > 0 Then
                         Call SaveValueToDictionaly(strCtrlName, CSng(ConvStr(linqResultData(0).Josu, "0")), m_dctJiten)
                     End If
                 Case 1, 2, 3
                     For j As Integer = 1 To 9
                         strCtrlName = CStr(i) & CStr(j)
-                        Dim linqResultData = From m_stuLstFukuyakuInfoData In Me.m_stuLstFukuyakuInfoData
-                                             Where m_stuLstFukuyakuInfoData.SyohouCD = strSyohouCD AndAlso m_stuLstFukuyakuInfoData.Kbn = "1" AndAlso m_stuLstFukuyakuInfoData.JitenCD = strCtrlName
+                        Dim linqResultData = From stuFukuyaku In Me.m_stuLstFukuyakuInfoData
+                                             Where stuFukuyaku.SyohouCD = strSyohouCD AndAlso stuFukuyaku.Kbn = "1" AndAlso stuFukuyaku.JitenCD = strCtrlName
                         If linqResultData.Count > 0 Then
                             Call SaveValueToDictionaly(strCtrlName, CSng(ConvStr(linqResultData(0).Josu, "0")), m_dctJiten)
                         End If
@@ -94,13 +94,12 @@ Partial Public Class DY1201
     ''' <remarks></remarks>
     Friend Function LoadIchiranRecAfterMakeDataTable() As Boolean
         Dim strApiUrl As String
-        Dim strKikanCode As String = c_strKikanCode
         Try
             ' The token header must be set before the GET below, or the request goes out without
             ' credentials.
             Call (New ClsGetByWebApi).SetauthInfo(c_strAccessID, c_strAccessPass) 'Tokenヘッダー情報をセット
 
-            strApiUrl = CreateApiUrl(m_strCstApiUrlGetSyohosen, New String() {m_strTaisyoDate, m_strShisetsuCD, m_strRiyousyaCD, strKikanCode, m_strYakujousyoNo})
+            strApiUrl = CreateApiUrl(m_strCstApiUrlGetSyohosen, New String() {m_strTaisyoDate, m_strShisetsuCD, m_strRiyousyaCD, c_strKikanCode, m_strYakujousyoNo})
             m_stuLstSyohosenInfData = ClsWebApiOfT(Of StuSyohosenInfData).GetLstData(strApiUrl)
 
             ' When no prescription code came from the caller, the first returned record supplies
@@ -126,7 +125,7 @@ Partial Public Class DY1201
         Dim stuSyohosenData As StuSyohosenInfData           '処方箋
         stuSyohosenData = New StuSyohosenInfData            '       〃
 
-        Dim m_strSyohouCdMax As String = ""
+        Dim strSyohouCdMax As String = ""
 
         GcChkSub1.Enabled = True
         GcChkSub2.Enabled = True
@@ -184,13 +183,13 @@ Partial Public Class DY1201
 
         ' By this point the new record is already appended to m_stuLstSyohosenInfData. An API
         ' failure throws from here, before the code and the grid row are set.
-        m_strSyohouCdMax = GetSyohoCodeMaxFromWebAPI()    ' 処方コード採番
+        strSyohouCdMax = GetSyohoCodeMaxFromWebAPI()    ' 処方コード採番
 
-        If m_strSyohouCdMax <> "" Then                  ' 取得したデータが空でないなら
+        If strSyohouCdMax <> "" Then                  ' 取得したデータが空でないなら
             ' The new code is the target date plus the last three digits of the current maximum,
             ' incremented and zero-padded. For example, a maximum ending in 041 gives the suffix
             ' "042". PadLeft never truncates, so a count past 999 yields four digits.
-            strSyohouCD = m_strTaisyoDate & CInt(RightTrim(ConvStr(m_strSyohouCdMax, ""), 3) + 1).ToString.PadLeft(3, CChar("0"))
+            strSyohouCD = m_strTaisyoDate & CInt(RightTrim(ConvStr(strSyohouCdMax, ""), 3) + 1).ToString.PadLeft(3, CChar("0"))
         Else                                            ' 取得したデータが空なら
             strSyohouCD = m_strTaisyoDate & "001"
         End If
@@ -410,15 +409,15 @@ Partial Public Class DY1201
     ''' <param name="r_ccNumVal">[in]設定するコントロール</param>
     ''' <remarks></remarks>
     Private Sub SetCtrlValidate(ByRef r_ccNumVal As GrapeCity.Win.Editors.GcNumber _
-                                , Optional ByVal nNinValue As Integer = 1 _
-                                , Optional ByVal nNaxValue As Integer = 99)
+                                , Optional ByVal nMinValue As Integer = 1 _
+                                , Optional ByVal nMaxValue As Integer = 99)
         Dim strFormat As String = GetMaxNumStrFormat(99, 0)
         Dim gccNumMain As GrapeCity.Win.Editors.GcNumber = r_ccNumVal
 
         gccNumMain.Fields.SetFields(strFormat & ",,,-,")
 
         ' The accepted range defaults to 1 to 99 unless the caller passes limits.
-        Call SetNumberValidateValAndInvalidMsg(gccNumValidator, gccNumMain, nNinValue, nNaxValue)
+        Call SetNumberValidateValAndInvalidMsg(gccNumValidator, gccNumMain, nMinValue, nMaxValue)
 
     End Sub
 

@@ -44,7 +44,7 @@ Partial Public Class DY1201
             oCbxAct.ValueMember = "Code"
 
 
-            For i = 1 To 6
+            For i = 1 To m_ncstGaiyoMaxRow
                 '登録データ
                 m_dtbArrYType(i) = New ETC2DataTable
                 ' The placeholder row sits at index 0. The checks treat SelectedIndex 0 as
@@ -82,10 +82,10 @@ Partial Public Class DY1201
                     newRow42.AcceptChanges()
                 Next
 
-                Dim oCbxMitu3 As ComboBox = DirectCast(gccTblGaiyo.Controls("cbxJitenG0" + CStr(i)), ComboBox)
-                oCbxMitu3.DataSource = m_dtbArrGJiten(i)
-                oCbxMitu3.DisplayMember = "name"
-                oCbxMitu3.ValueMember = "Code"
+                Dim oCbxJitenG As ComboBox = DirectCast(gccTblGaiyo.Controls("cbxJitenG0" + CStr(i)), ComboBox)
+                oCbxJitenG.DataSource = m_dtbArrGJiten(i)
+                oCbxJitenG.DisplayMember = "name"
+                oCbxJitenG.ValueMember = "Code"
 
                 '外用薬頻度==========================================
                 m_dtbArrGHindo(i) = New ETC2DataTable
@@ -99,10 +99,10 @@ Partial Public Class DY1201
                     newRow52.AcceptChanges()
                 Next
 
-                Dim oCbxMitu7 As ComboBox = DirectCast(gccTblGaiyo.Controls("cbxHindoG0" + CStr(i)), ComboBox)
-                oCbxMitu7.DataSource = m_dtbArrGHindo(i)
-                oCbxMitu7.DisplayMember = "name"
-                oCbxMitu7.ValueMember = "Code"
+                Dim oCbxHindoG As ComboBox = DirectCast(gccTblGaiyo.Controls("cbxHindoG0" + CStr(i)), ComboBox)
+                oCbxHindoG.DataSource = m_dtbArrGHindo(i)
+                oCbxHindoG.DisplayMember = "name"
+                oCbxHindoG.ValueMember = "Code"
                 '======================================================
             Next
 
@@ -202,7 +202,7 @@ Partial Public Class DY1201
                     GdtSiyouEd.Focus()
                     GdtSiyouEd.SelectAll()
                     Return False
-                ElseIf DateDiff(DateInterval.Day, GdtSiyouSt.Value.Value, GdtSiyouEd.Value.Value) > 100 Then
+                ElseIf DateDiff(DateInterval.Day, GdtSiyouSt.Value.Value, GdtSiyouEd.Value.Value) > m_cstMaxGaiyoKikan Then
                     ClientModules.CustomMsgBox(My.Resources.CM_W_AisEqualToOrLessThanB,
                                                New String() {"外用薬 使用開始日と使用終了日の期間", m_cstMaxGaiyoKikan & "日"})
                     GdtSiyouEd.Focus()
@@ -554,7 +554,7 @@ Partial Public Class DY1201
     ''-' <param name="sender"></param>
     ''-' <param name="e"></param>
     ''-' <remarks></remarks>
-    Private Sub dgvYakujo_Validated(sender As Object, e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles dgvYakujo.RowValidating
+    Private Sub dgvYakujo_RowValidating(sender As Object, e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles dgvYakujo.RowValidating
         Try
             ' The flag is reset here, so it blocks only one row change.
             If m_bSelDgvCancel = True Then

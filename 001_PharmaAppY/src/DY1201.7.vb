@@ -283,7 +283,7 @@ Partial Public Class DY1201
             ' The row number is the last two characters of the sender's name (cbxTypeG03 gives
             ' "03"). It is used to find that row's other controls by name, so every control in a
             ' row must share the same two-digit suffix.
-            Dim nRowNo As String = StringFunctions.RightTrim(sender.name, 2)
+            Dim strRowNo As String = StringFunctions.RightTrim(sender.name, 2)
             Dim bCheck As Boolean
             Dim strTemp As String
             ' Index 0 means no type, so that row's value, timing, frequency and count are
@@ -294,13 +294,13 @@ Partial Public Class DY1201
                 bCheck = True
             End If
 
-            strTemp = "gccNumGVal" & nRowNo
+            strTemp = "gccNumGVal" & strRowNo
             CType(gccTblGaiyo.Controls(strTemp), GcNumber).Enabled = bCheck
-            strTemp = "cbxJitenG" & nRowNo
+            strTemp = "cbxJitenG" & strRowNo
             CType(gccTblGaiyo.Controls(strTemp), ComboBox).Enabled = bCheck
-            strTemp = "cbxHindoG" & nRowNo
+            strTemp = "cbxHindoG" & strRowNo
             CType(gccTblGaiyo.Controls(strTemp), ComboBox).Enabled = bCheck
-            strTemp = "gccNumGKaisu" & nRowNo
+            strTemp = "gccNumGKaisu" & strRowNo
             CType(gccTblGaiyo.Controls(strTemp), GcNumber).Enabled = bCheck
         Catch ex As Exception
             'エラーが発生した場合にエラーログを出力し、エラーメッセージを出力し、画面を閉じる
@@ -315,7 +315,7 @@ Partial Public Class DY1201
             Dim nRowNo As String = StringFunctions.RightTrim(sender.name, 2)
             ' This keeps the index from before the list opens, so a declined clear can put it
             ' back.
-            m_nSelectedNo = sender.SelectedIndex
+            m_nBefTypeGIndex = sender.SelectedIndex
         Catch ex As Exception
             'エラーが発生した場合にエラーログを出力し、エラーメッセージを出力し、画面を閉じる
             AddExceptionInfo(ex)
@@ -333,7 +333,7 @@ Partial Public Class DY1201
                     ' Setting SelectedIndex in code raises SelectedIndexChanged but not
                     ' SelectionChangeCommitted. Declining therefore re-enables the row's inputs
                     ' without asking again.
-                    sender.SelectedIndex = m_nSelectedNo
+                    sender.SelectedIndex = m_nBefTypeGIndex
                     Exit Sub
                 End If
                 ' The row is cleared only after the user confirms.
@@ -452,11 +452,11 @@ Partial Public Class DY1201
     Private Sub cbxHindo_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles cbxHindo.SelectionChangeCommitted
         Try
             Dim nHindo As Integer = Me.cbxHindo.SelectedValue
-            Dim dateStDate As String '指定日入力用:変換後
+            Dim strFukuEdDate As String '指定日入力用:変換後
 
-            dateStDate = CalcFunctions.CalcAddDate((StringFunctions.LeftTrim(GdtFukuSt.Number, 8)), (gccNumNissu.Text - 1) * (nHindo))
+            strFukuEdDate = CalcFunctions.CalcAddDate((StringFunctions.LeftTrim(GdtFukuSt.Number, 8)), (gccNumNissu.Text - 1) * (nHindo))
 
-            If dateStDate < m_strTaisyoDate Then
+            If strFukuEdDate < m_strTaisyoDate Then
                 ' A frequency that would move the end date before the target date is undone.
                 ' Setting SelectedValue in code does not raise SelectionChangeCommitted again.
                 cbxHindo.SelectedValue = CStr(m_nHindo)

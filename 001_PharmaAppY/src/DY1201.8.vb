@@ -26,7 +26,7 @@ Partial Public Class DY1201
         End Try
     End Sub
 
-    Private Sub CheckBox6_CheckedChanged(sender As Object, e As EventArgs) Handles chkTeiki26.CheckedChanged
+    Private Sub chkTeiki26_CheckedChanged(sender As Object, e As EventArgs) Handles chkTeiki26.CheckedChanged
 
     End Sub
 

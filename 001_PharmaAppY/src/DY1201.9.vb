@@ -21,7 +21,7 @@ Partial Public Class DY1201
     End Enum
 
 #Region "フォーム Loadイベント"
-    Private Async Sub DV1201_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Async Sub DY1201_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ' This flag stays True for the whole load and is reset only when loading finishes. On
             ' failure the form closes instead.
@@ -137,7 +137,7 @@ Partial Public Class DY1201
 
             ' Below access level 5, deletion is refused once transaction records exist for this
             ' facility, user and prescription. Level 5 and above skip this check.
-            If c_stuOperator.nAccessLevel < 5 Then
+            If c_stuOperator.nAccessLevel < enuAccessLevel.admin Then
                 If Await PharmaLibClient.ClientModules.IsExistTranRecForTrans(m_strCstApiUrlCheckTrans, New String() {"", m_strShisetsuCD, m_strRiyousyaCD, m_strYakujousyoNo, "", ""}) Then
                     ' トランザクションテーブルに、
                     ' ・旧：システム情報テーブルのシステム日付（更新前のため、現在の業務年月と同等）
@@ -162,7 +162,7 @@ Partial Public Class DY1201
                 m_stuLstSyunoInfoData.Clear()
             End If
             'H2613 処方箋削除DBアクセス 
-            If c_stuOperator.nAccessLevel < 5 Then
+            If c_stuOperator.nAccessLevel < enuAccessLevel.admin Then
                 Await DeleteDataAsync()
             Else
                 Await DeleteWithTranDataAsync()

@@ -91,7 +91,7 @@ Partial Public Class DY1201
     ''' Only two placeholders here. Passing extra arguments to String.Format is allowed and they are
     ''' silently ignored, but passing fewer than two throws.
     ''' </summary>
-    Const cGetWebAPIAdd5 As String = "/AC1000/GetSyohoIryoukikanIchiranInfData?Tdate={0}&SCode={1}" '所属機関表示対象今日が含まれる格納場所　名称マスタより取得
+    Const m_strCstApiUrlGetSyohoIryoukikan As String = "/AC1000/GetSyohoIryoukikanIchiranInfData?Tdate={0}&SCode={1}" '所属機関表示対象今日が含まれる格納場所　名称マスタより取得
     Private Const m_strCstApiUrlGetSyuno As String = "AC1000/GetSyunoInfo?Tdate={0}&SCode={1}&RCode={2}&ShCode={3}" '処方箋コード内に、含まれる薬品情報を取得する
     ''' <summary>
     ''' bNewMode is fixed to True inside the URL itself, so every call through this constant posts
@@ -168,7 +168,7 @@ Partial Public Class DY1201
     ''' <summary>
     ''' Integer fields start at 0, so 0 is what is read before any selection is stored.
     ''' </summary>
-    Private m_nSelectedNo As Integer '選択中の処方の順番(tag)
+    Private m_nBefTypeGIndex As Integer '外用種類コンボ(cbxTypeGxx)の変更前のSelectedIndex
     Private m_strYakujousyoNo As String
     Private m_strShisetsuCD As String
     Private m_isAddMode As Boolean '追加モード

@@ -12,7 +12,7 @@ Partial Public Class DY1201
     Friend Sub SetIchiranControlDataFromDataTable(ByVal v_nStartRowNo As Integer)
         ' Set only when a record exists for the target date. It then keeps pnlSyunoInfo hidden
         ' even when the remaining days are not negative.
-        Dim rb As Boolean = False
+        Dim bTodaySyunoExists As Boolean = False
         Try
 
             dgvYakujo.AutoGenerateColumns = False
@@ -39,8 +39,8 @@ Partial Public Class DY1201
             ' they stay as cleared above.
             If m_dtbDispSyohou IsNot Nothing AndAlso m_dtbDispSyohou.Select("処方コード ='" & m_strYakujousyoNo & "'").Length > 0 Then
                 ''処方基本情報
-                Dim wkSyohou = From m_stuLstSyohosenInfData In Me.m_stuLstSyohosenInfData
-                               Where m_stuLstSyohosenInfData.SyohouCD = m_strYakujousyoNo
+                Dim wkSyohou = From stuSyohosen In Me.m_stuLstSyohosenInfData
+                               Where stuSyohosen.SyohouCD = m_strYakujousyoNo
 
                 If wkSyohou.Count > 0 Then
                     Dim wkStr As String = ConvStr(wkSyohou(0).SYEdate)
@@ -134,8 +134,8 @@ Partial Public Class DY1201
                             ' Cleared first so the box is ticked only when a record matches both
                             ' this prescription and the target date.
                             GccChkSyuno.Checked = False
-                            Dim wkSyuno = From m_strLstStuSyunoInfoData In m_stuLstSyunoInfoData
-                                          Where m_strLstStuSyunoInfoData.SyohouCD = m_strYakujousyoNo And m_strLstStuSyunoInfoData.SyunoDate = m_strTaisyoDate
+                            Dim wkSyuno = From stuSyuno In m_stuLstSyunoInfoData
+                                          Where stuSyuno.SyohouCD = m_strYakujousyoNo And stuSyuno.SyunoDate = m_strTaisyoDate
                             If wkSyuno.Count > 0 Then
                                 If wkSyuno(0).SyunoDate = m_strTaisyoDate Then
                                     GccChkSyuno.Checked = True
@@ -163,7 +163,7 @@ Partial Public Class DY1201
                                     End If
                                     m_bSyunoReadFlg = True
                                 End If
-                                rb = True
+                                bTodaySyunoExists = True
                             End If
                             ' A future date that is not today hides the checkbox and disables the
                             ' related controls, whatever was loaded above.
@@ -172,8 +172,8 @@ Partial Public Class DY1201
                                 GccChkSyuno.Visible = False
                             End If
                             pnlSyuno.Visible = GccChkSyuno.Checked
-                            Dim wkSYBefore = From m_strLstStuSyunoInfoData In m_stuLstSyunoInfoData
-                                             Where m_strLstStuSyunoInfoData.SyohouCD = m_strYakujousyoNo And m_strLstStuSyunoInfoData.SyunoDate < m_strTaisyoDate
+                            Dim wkSYBefore = From stuSyuno In m_stuLstSyunoInfoData
+                                             Where stuSyuno.SyohouCD = m_strYakujousyoNo And stuSyuno.SyunoDate < m_strTaisyoDate
                             ' Lowest possible yyyyMMdd string, so the first earlier record always
                             ' replaces it. Plain string comparison finds the latest date because
                             ' yyyyMMdd sorts in date order.
@@ -195,7 +195,7 @@ Partial Public Class DY1201
                                 Else
                                     ' A record already exists for the target date, so the summary
                                     ' panel stays hidden.
-                                    If rb = True Then
+                                    If bTodaySyunoExists = True Then
                                         pnlSyunoInfo.Visible = False
                                     Else
                                         pnlSyunoInfo.Visible = True
@@ -210,8 +210,8 @@ Partial Public Class DY1201
                                     ' Worked example: GtbNissu 28, gccNumKeikaSNissu 10 and
                                     ' gccNumSZanNissu 16 give 28 - (10 + 16) = 2. Each of these
                                     ' three values is clamped at 0 rather than shown negative.
-                                    Dim Norisibi As Integer = GtbNissu.Value - (gccNumKeikaSNissu.Value + gccNumSZanNissu.Value)
-                                    gccNumSyunoZanNissu.Value = CInt(IIf(Norisibi < 0, 0, Norisibi))
+                                    Dim nSyunoZanNissu As Integer = GtbNissu.Value - (gccNumKeikaSNissu.Value + gccNumSZanNissu.Value)
+                                    gccNumSyunoZanNissu.Value = CInt(IIf(nSyunoZanNissu < 0, 0, nSyunoZanNissu))
                                 End If
 
                             End If
@@ -293,7 +293,7 @@ Partial Public Class DY1201
                     Dim cbxGKukanType As ComboBox
                     Dim gccNumGVal As GcNumber
 
-                    For i As Integer = 1 To 6
+                    For i As Integer = 1 To m_ncstGaiyoMaxRow
                         Select Case i
                             Case 1
                                 wkGaiyo = wkSyohou(0).GaiyoInf1
@@ -313,7 +313,7 @@ Partial Public Class DY1201
                         ' an empty strKuSbtCD or nRow above 6 are skipped. Control names use a
                         ' two-digit row, e.g. nRow 3 finds "cbxTypeG03".
                         nRow = wkGaiyo.nRowNo
-                        If Not wkGaiyo.strKuSbtCD = "" AndAlso nRow <= 6 Then
+                        If Not wkGaiyo.strKuSbtCD = "" AndAlso nRow <= m_ncstGaiyoMaxRow Then
                             cbxGKukanType = gccTblGaiyo.Controls("cbxTypeG" & nRow.ToString.PadLeft(2, "0"))
 
                             SetLoadDataToControl(ConvStr(wkGaiyo.strKuSbtCD), cbxGKukanType, m_dctControl, ClientDefines.EnmControlPropetyType.enmValue)

@@ -106,19 +106,19 @@ Public Class DY1211
         Try
 
             'データビューを取得
-            Dim dataView = From stuTgtData As StuRiyousyaIchiranData In m_stuLstKanjaInf
+            Dim ienKanja = From stuTgtData As StuRiyousyaIchiranData In m_stuLstKanjaInf
 
             If Trim(gccTbxShisetsuName.Text) <> "" Then
                 ' Only the emptiness check trims; the match uses the text as typed, so leading or
                 ' trailing spaces must appear in the name. A row whose name is Nothing raises an
                 ' exception, which closes the dialog.
-                dataView = dataView.Where(Function(x) x.SistuNm.IndexOf(gccTbxShisetsuName.Text) > -1)
+                ienKanja = ienKanja.Where(Function(x) x.SistuNm.IndexOf(gccTbxShisetsuName.Text) > -1)
             End If
             If Trim(gccTbxKanjaName.Text) <> "" Then
-                dataView = dataView.Where(Function(x) x.RiyouNm.IndexOf(gccTbxKanjaName.Text) > -1)
+                ienKanja = ienKanja.Where(Function(x) x.RiyouNm.IndexOf(gccTbxKanjaName.Text) > -1)
             End If
             'データグリッドビューにデータをセット
-            dgvKanja.DataSource = dataView.ToList
+            dgvKanja.DataSource = ienKanja.ToList
 
         Catch ex As Exception
             AddExceptionInfo(ex)

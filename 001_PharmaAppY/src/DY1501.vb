@@ -160,13 +160,13 @@ Public Class DY1501
         '服薬方法ComboBox 20230208 STR
         ' 服薬方法コンボボックスバインド
         m_dtbFukuHou = New ETC2DataTable
-        Dim wk As ETC2Row = m_dtbFukuHou.Rows.Add()
-        wk.Code = ""
-        wk.Name = "－選択－"
+        Dim wkBlankRow4 As ETC2Row = m_dtbFukuHou.Rows.Add()
+        wkBlankRow4.Code = ""
+        wkBlankRow4.Name = "－選択－"
         For wIdx As Byte = 0 To CByte(m_strArrFukuhou.Length / 2 - 1)
-            Dim wl As ETC2Row = m_dtbFukuHou.Rows.Add()
-            wl.Code = m_strArrFukuhou(wIdx, 0)
-            wl.Name = m_strArrFukuhou(wIdx, 1)
+            Dim wkETC2Row As ETC2Row = m_dtbFukuHou.Rows.Add()
+            wkETC2Row.Code = m_strArrFukuhou(wIdx, 0)
+            wkETC2Row.Name = m_strArrFukuhou(wIdx, 1)
         Next wIdx
         CbxFukuHou1.DataSource = m_dtbFukuHou
         CbxFukuHou1.DisplayMember = NameOf(ETC2Row.name)
@@ -301,9 +301,8 @@ Public Class DY1501
             ' 適用
             Dim wfrmOwner As FY1500 = DirectCast(Owner, FY1500)
 
-            ' Integer division by 1 just copies the owner's size onto the dialog.
-            Me.Width = Owner.Width \ 1L
-            Me.Height = Owner.Height \ 1L
+            Me.Width = Owner.Width
+            Me.Height = Owner.Height
 
 
             ' While this flag is set, cbxFukuSbt_SelectedIndexChanged returns at once, so binding
@@ -355,11 +354,11 @@ Public Class DY1501
     End Sub
 
     Private Sub btnReadFile_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        Dim wtm As Image
+        Dim wimgSource As Image
         Try
             Dim wOFD As New OpenFileDialog()
             Dim ImageConvert As New System.Drawing.ImageConverter
-            Dim FileAttr As Byte() = Nothing
+            Dim bytImage As Byte() = Nothing
             Dim thumbWidth As Integer
             Dim thumbHeight As Integer
             Dim strm As New MemoryStream
@@ -388,33 +387,33 @@ Public Class DY1501
 
             'ダイアログを表示する
             If wOFD.ShowDialog() = DialogResult.OK Then
-                FileAttr = GetByteFromFile(wOFD.FileName)
-                wtm = CType(ImageConvert.ConvertFrom(FileAttr), Image)
+                bytImage = GetByteFromFile(wOFD.FileName)
+                wimgSource = CType(ImageConvert.ConvertFrom(bytImage), Image)
 
                 '  サムネイル画像を作成する
-                Dim img As New Bitmap(wtm)
+                Dim img As New Bitmap(wimgSource)
                 '  サムネイルのサイズを計算する
-                CalculateThumbnailSize(90, wtm, thumbWidth, thumbHeight)
+                CalculateThumbnailSize(90, wimgSource, thumbWidth, thumbHeight)
                 '  サムネイル画像を生成する
-                Dim stm = img.GetThumbnailImage(thumbWidth, thumbHeight, Function() False, IntPtr.Zero)
+                Dim imgThumb = img.GetThumbnailImage(thumbWidth, thumbHeight, Function() False, IntPtr.Zero)
                 ' The thumbnail is saved as JPEG into strm, which leaves the stream position at
                 ' its end.
-                stm.Save(strm, System.Drawing.Imaging.ImageFormat.Jpeg)
-                FileAttr = StreamToBytes(strm)
-                stm.Dispose()
+                imgThumb.Save(strm, System.Drawing.Imaging.ImageFormat.Jpeg)
+                bytImage = StreamToBytes(strm)
+                imgThumb.Dispose()
                 img.Dispose()
-                wtm.Dispose()
+                wimgSource.Dispose()
                 ' The Base64 text of the thumbnail, not the picked file, is what MakeCommitData
                 ' stores in 写真.
-                m_FileData = Convert.ToBase64String(FileAttr)
+                m_FileData = Convert.ToBase64String(bytImage)
 
 
                 ' The preview is decoded from the same Base64 string that will be saved.
-                FileAttr = Convert.FromBase64String(m_FileData)
+                bytImage = Convert.FromBase64String(m_FileData)
 
 
                 Dim oldImage As Image = pctYakuhin.Image
-                pctYakuhin.Image = CType(ImageConvert.ConvertFrom(FileAttr), Image)
+                pctYakuhin.Image = CType(ImageConvert.ConvertFrom(bytImage), Image)
                 If oldImage IsNot Nothing Then oldImage.Dispose()
                 pctYakuhin.SizeMode = PictureBoxSizeMode.Zoom
 
@@ -430,7 +429,7 @@ Public Class DY1501
     ''' SelectionChangeCommitted fires only when the user picks an item, not when SelectedValue is
     ''' set in code.
     ''' </summary>
-    Private Sub cbxCodeType_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbxCodeType.SelectionChangeCommitted
+    Private Sub cbxCodeType_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles cbxCodeType.SelectionChangeCommitted
         Try
             ' Index 0 is the blank "select" row, so code entry stays disabled until a real type is
             ' chosen.

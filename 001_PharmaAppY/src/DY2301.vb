@@ -126,7 +126,7 @@ Partial Public Class DY2301
         Return GetStuPeriod(gccRdoPeriodDay.Checked, gccRdoPeriodWeek.Checked, gccRdoPeriodMonth.Checked, m_strTaisyoDate)
     End Function
 
-    Friend Shared Function GetStuPeriod(bDay As Boolean, bWeek As Boolean, bMonth As Boolean, m_strTaisyoDate As String) As StuPeriod
+    Friend Shared Function GetStuPeriod(bDay As Boolean, bWeek As Boolean, bMonth As Boolean, strTaisyoDate As String) As StuPeriod
         Dim retStuPeriod As New StuPeriod With {
             .dteStart = New DateTime,
             .dteEnd = New DateTime
@@ -134,16 +134,16 @@ Partial Public Class DY2301
         Dim dteWk As DateTime
         Select Case True
             Case bDay
-                retStuPeriod.dteStart = ConvertDateTime(m_strTaisyoDate, "000000")
-                retStuPeriod.dteEnd = ConvertDateTime(m_strTaisyoDate, "235959")
+                retStuPeriod.dteStart = ConvertDateTime(strTaisyoDate, "000000")
+                retStuPeriod.dteEnd = ConvertDateTime(strTaisyoDate, "235959")
             Case bWeek
-                dteWk = ConvertDateTime(m_strTaisyoDate, "000000")
+                dteWk = ConvertDateTime(strTaisyoDate, "000000")
                 retStuPeriod.dteStart = dteWk.AddDays(-6)
-                retStuPeriod.dteEnd = ConvertDateTime(m_strTaisyoDate, "235959")
+                retStuPeriod.dteEnd = ConvertDateTime(strTaisyoDate, "235959")
             Case bMonth
-                Dim dteMnthStt As DateTime = ConvertDateTime(m_strTaisyoDate, "000000")
+                Dim dteMnthStt As DateTime = ConvertDateTime(strTaisyoDate, "000000")
                 retStuPeriod.dteStart = New DateTime(dteMnthStt.Year, dteMnthStt.Month, 1, dteMnthStt.Hour, dteMnthStt.Minute, dteMnthStt.Second)
-                dteMnthStt = ConvertDateTime(m_strTaisyoDate, "235959")
+                dteMnthStt = ConvertDateTime(strTaisyoDate, "235959")
                 dteWk = New DateTime(dteMnthStt.Year, dteMnthStt.Month, 1, dteMnthStt.Hour, dteMnthStt.Minute, dteMnthStt.Second)
                 dteWk = dteWk.AddMonths(1)
                 retStuPeriod.dteEnd = dteWk.AddDays(-1)
@@ -172,8 +172,7 @@ Partial Public Class DY2301
     ''' <param name="objChart">対象チャート</param>
     ''' <remarks>cmbFieldの選択項目を見てチャートのタイトルを設定します</remarks>
     Private Sub SetChartTitle(objChart As Windows.Forms.DataVisualization.Charting.Chart)
-        Dim objChartTitle = cmbField.SelectedItem.Key
-        objChart.Titles(0).Text = objChartTitle
+        objChart.Titles(0).Text = cmbField.SelectedItem.Key
 
     End Sub
     ''' <summary>
@@ -355,12 +354,12 @@ Partial Public Class DY2301
                 Select Case m_enmShrinkMode
                     Case EnmShrinkMode.Latest
 
-                        Dim strWkYmd As String = Mid(drwItem.測定時刻, 1, 2) & "0000"
-                        drwNew.グラフ表示日時 = ConvertDateTime(drwItem.測定年月日, strWkYmd)
+                        Dim strWkHms As String = Mid(drwItem.測定時刻, 1, 2) & "0000"
+                        drwNew.グラフ表示日時 = ConvertDateTime(drwItem.測定年月日, strWkHms)
                     Case EnmShrinkMode.Average
 
-                        Dim strWkYmd As String = Mid(drwItem.測定時刻, 1, 2) & "0000"
-                        drwNew.グラフ表示日時 = ConvertDateTime(drwItem.測定年月日, strWkYmd)
+                        Dim strWkHms As String = Mid(drwItem.測定時刻, 1, 2) & "0000"
+                        drwNew.グラフ表示日時 = ConvertDateTime(drwItem.測定年月日, strWkHms)
                     Case EnmShrinkMode.None
                         drwNew.グラフ表示日時 = ConvertDateTime(drwItem.測定年月日, drwItem.測定時刻)
                 End Select
@@ -404,15 +403,15 @@ Partial Public Class DY2301
         Dim objAxis = objChart.ChartAreas(0).AxisY
         ' For blood pressure the field is 血圧高, so both the high and low lines share that item's
         ' range.
-        Dim decY_Min As Single = m_stuDicVitalKmk(strFieldName).MinVal
-        Dim decY_Max As Single = m_stuDicVitalKmk(strFieldName).MaxVal
+        Dim sngY_Min As Single = m_stuDicVitalKmk(strFieldName).MinVal
+        Dim sngY_Max As Single = m_stuDicVitalKmk(strFieldName).MaxVal
         ' Maximum is raised first and Minimum is set before Maximum, so the new Minimum never
         ' exceeds the old Maximum; keep this order. The interval is a tenth of the range, e.g. 30
         ' to 130 gives steps of 10.
         objAxis.Maximum = Double.MaxValue
         ' 最大を解除しないとエラー発生
-        objAxis.Minimum = decY_Min
-        objAxis.Maximum = decY_Max
+        objAxis.Minimum = sngY_Min
+        objAxis.Maximum = sngY_Max
         objAxis.Interval = (objAxis.Maximum - objAxis.Minimum) / 10
         objAxis.IntervalType = DataVisualization.Charting.DateTimeIntervalType.Number
     End Sub
@@ -499,7 +498,7 @@ Partial Public Class DY2301
             ' Key is the text shown and used as the chart title; Value is the column name. The
             ' blood pressure entry points at 血圧高, which SetSeriesByField expands into the high and
             ' low pair.
-            Dim bszFieldList = New ArrayList From {
+            Dim arlFieldList = New ArrayList From {
                 New DictionaryEntry("脈拍", "脈拍"),
                 New DictionaryEntry("血圧", "血圧高"),
                 New DictionaryEntry("体温", "体温"),
@@ -514,7 +513,7 @@ Partial Public Class DY2301
             ' Binding replaces the designer's placeholder items and selects the first entry,
             ' pulse. SelectionChangeCommitted does not fire for this programmatic change, so the
             ' chart is drawn explicitly below.
-            cmbField.DataSource = bszFieldList
+            cmbField.DataSource = arlFieldList
             cmbField.DisplayMember = "Key"
             cmbField.ValueMember = "Value"
 
@@ -572,7 +571,7 @@ Partial Public Class DY2301
 
     Private Sub gccRdoPeriod_Click(sender As Object, e As EventArgs) Handles gccRgpPeriod.ItemClick
         Try
-            If LeftTrim(m_strTaisyoDate, 6) <= LeftTrim(CStr(18680908000000L), 6) Then
+            If LeftTrim(m_strTaisyoDate, 6) <= LeftTrim(CStr(m_nCstMinDate), 6) Then
 
                 ' If 対象日付が開始日付と同じ以前であれば
                 gccRdoPeriodWeek.Checked = True

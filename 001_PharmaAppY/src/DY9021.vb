@@ -181,7 +181,7 @@ Public Class DY9021
 
             m_clsArrPostMasterData(0).nSecNo = 1                       '処理通番
             ' The server treats the record as new only in add mode; edit mode sends False.
-            m_clsArrPostMasterData(0).bIsNew = CType(m_enmMode = EnmMode.Add, Boolean) '新規フラグ
+            m_clsArrPostMasterData(0).bIsNew = m_enmMode = EnmMode.Add '新規フラグ
             m_clsArrPostMasterData(0).strKiSbtCD = "1"                 '機関種別コード
             m_clsArrPostMasterData(0).strKikanCD = c_strKikanCode      '機関コード
             m_clsArrPostMasterData(0).strUserID = Me.gccTbxId.Text    'ユーザーID
