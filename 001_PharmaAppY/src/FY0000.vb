@@ -2,7 +2,7 @@ Imports PharmaLibClient
 
 Public NotInheritable Class FY0000
 
-    Private m_nCstWaitMilliseconds As Integer = 1500
+    Private m_nWaitMilliseconds As Integer = 1500
     Private m_objStopWatch As Stopwatch
 
     Private Sub ClearLogArea()
@@ -54,12 +54,12 @@ Public NotInheritable Class FY0000
 
     End Sub
 
-    Private Sub lblInitLog_Click(sender As Object, e As EventArgs) Handles lblLogArea.Click
+    Private Sub lblLogArea_Click(sender As Object, e As EventArgs) Handles lblLogArea.Click
         Try
 
             ' This is read on every tick, so a click made before the wait runs out keeps the
             ' splash up for 5000 ms in total.
-            m_nCstWaitMilliseconds = 5000
+            m_nWaitMilliseconds = 5000
 
         Catch ex As Exception
             AddExceptionInfo(ex)
@@ -147,7 +147,7 @@ Public NotInheritable Class FY0000
                         ' With the default 1500 ms, that is about 1600 ms after Shown. If the
                         ' settings load alone takes 3000 ms, it closes on the first tick, near
                         ' 3100 ms.
-                        If Me.m_objStopWatch.ElapsedMilliseconds > Me.m_nCstWaitMilliseconds Then
+                        If Me.m_objStopWatch.ElapsedMilliseconds > Me.m_nWaitMilliseconds Then
                             objTimer.Stop()
                             Me.m_objStopWatch.Stop()
                             Me.m_objStopWatch = Nothing

@@ -86,13 +86,13 @@ Public Class FY0010
 
             'メインフォームのインスタンスを作る
             c_frmParent = New FrmParent(Me)
-            DirectCast(c_frmParent, Form).Icon = My.Resources.SystemIcon
+            c_frmParent.Icon = My.Resources.SystemIcon
             ' The main form is built during Load so that btnCommit_Click can show it. Its
             ' ApplicationExit event ends the whole application.
             AddHandler c_frmParent.ApplicationExit, Sub() ClientModules.ExitApplication()
 
             'フォームのタイトルをセットする
-            DirectCast(c_frmParent, Form).Text = c_strSystemName
+            c_frmParent.Text = c_strSystemName
 
         Catch ex As Exception
             'エラー情報を作成する

@@ -72,7 +72,7 @@ Public Class FY0030
         Return True
     End Function
 
-    Private Function ControlDataToDataTable() As Boolean
+    Private Function ControlDataToAccountInf() As Boolean
         ' The array always holds exactly one record with nSecNo 1, and it is rebuilt on every
         ' save.
         ReDim m_clsArrAcountInf(0)
@@ -80,7 +80,7 @@ Public Class FY0030
         m_clsArrAcountInf(0).nSecNo = 1
         m_clsArrAcountInf(0).strIryoKCD = gccTbxCode.Text
         ' Only the encrypted admin password is stored in the record. The login password is added
-        ' later by SetCmnDtbsFromJson.
+        ' later by GetServerPasswordAsync.
         Dim strEncPass As String = EncryptModule.EncryptPassword(Me.GcTbxPassword.Text)
         m_clsArrAcountInf(0).strAdminPASS = strEncPass
         EncryptModule.DecryptPassword(strEncPass)
@@ -101,10 +101,10 @@ Public Class FY0030
         strTokenApi = ClientDefines.c_strApiBaseUrl & "Token"
 
         ' This waits on the server-generated password. It also stores the encrypted response in
-        ' m_clsArrAcountInf(0).strAcountPASS, so ControlDataToDataTable must already have filled
+        ' m_clsArrAcountInf(0).strAcountPASS, so ControlDataToAccountInf must already have filled
         ' the array. An empty response or a failed decrypt gives an empty string, and
         ' strAcountPASS is left unset.
-        strPassward = SetCmnDtbsFromJson().Result
+        strPassward = GetServerPasswordAsync().Result
         If strPassward = "" Then
             Throw New Exception(String.Format(My.Resources.Resources.CM_X_Exception, "サーバーからパスワード取得"))
         End If
@@ -196,53 +196,54 @@ Public Class FY0030
 
     Private Sub GccTbxAddress_TextChanged(sender As Object, e As EventArgs) Handles GccTbxAddress.TextChanged
         Try
-            Dim spchPos1 As Integer
-            Dim spchPos2 As Integer
+            Dim nPosAfterTodofuken As Integer
+            Dim nPosAfterShikuchoson As Integer
             If Not GccTbxAddress.Text = "" Then
-                ' spchPos1 is the 1-based position just after the first prefecture marker found,
-                ' tried in the order 県, 都, 府, 道. InStr returns 0 when the marker is absent, so 1
-                ' means not found. Example: for "大阪府大阪市北区", 府 is at 3, so spchPos1 is 4.
-                spchPos1 = InStr(Me.GccTbxAddress.Text, m_CstArrTodofuken(3)) + 1
-                If spchPos1 = 1 Then
-                    spchPos1 = InStr(Me.GccTbxAddress.Text, m_CstArrTodofuken(0)) + 1
+                ' nPosAfterTodofuken is the 1-based position just after the first prefecture marker
+                ' found, tried in the order 県, 都, 府, 道. InStr returns 0 when the marker is absent, so
+                ' 1 means not found. Example: for "大阪府大阪市北区", 府 is at 3, so nPosAfterTodofuken
+                ' is 4.
+                nPosAfterTodofuken = InStr(Me.GccTbxAddress.Text, m_CstArrTodofuken(3)) + 1
+                If nPosAfterTodofuken = 1 Then
+                    nPosAfterTodofuken = InStr(Me.GccTbxAddress.Text, m_CstArrTodofuken(0)) + 1
                 End If
-                If spchPos1 = 1 Then
-                    spchPos1 = InStr(Me.GccTbxAddress.Text, m_CstArrTodofuken(2)) + 1
+                If nPosAfterTodofuken = 1 Then
+                    nPosAfterTodofuken = InStr(Me.GccTbxAddress.Text, m_CstArrTodofuken(2)) + 1
                 End If
-                If spchPos1 = 1 Then
-                    spchPos1 = InStr(Me.GccTbxAddress.Text, m_CstArrTodofuken(1)) + 1
+                If nPosAfterTodofuken = 1 Then
+                    nPosAfterTodofuken = InStr(Me.GccTbxAddress.Text, m_CstArrTodofuken(1)) + 1
                 End If
             End If
 
-            ' With empty text, spchPos1 stays 0 and no further search is made.
-            If spchPos1 > 1 Then
-                LeftTrim(Me.GccTbxAddress.Text, spchPos1 - 1)
+            ' With empty text, nPosAfterTodofuken stays 0 and no further search is made.
+            If nPosAfterTodofuken > 1 Then
+                LeftTrim(Me.GccTbxAddress.Text, nPosAfterTodofuken - 1)
                 If Not GccTbxAddress.Text = "" Then
-                    ' 市 is searched from spchPos1. When both 市 and 区 are found, the position after
-                    ' 区 is used. Example: 市 at 6 and 区 at 8 give spchPos2 = 9.
-                    spchPos2 = InStr(spchPos1, Me.GccTbxAddress.Text, m_CstArrShikuchosonn(0)) + 1
-                    If spchPos2 <> 1 Then
-                        Dim spchPosWork As Integer = InStr(spchPos1, Me.GccTbxAddress.Text, m_CstArrShikuchosonn(1)) + 1
+                    ' 市 is searched from nPosAfterTodofuken. When both 市 and 区 are found, the position
+                    ' after 区 is used. Example: 市 at 6 and 区 at 8 give nPosAfterShikuchoson = 9.
+                    nPosAfterShikuchoson = InStr(nPosAfterTodofuken, Me.GccTbxAddress.Text, m_CstArrShikuchosonn(0)) + 1
+                    If nPosAfterShikuchoson <> 1 Then
+                        Dim spchPosWork As Integer = InStr(nPosAfterTodofuken, Me.GccTbxAddress.Text, m_CstArrShikuchosonn(1)) + 1
                         If spchPosWork <> 1 Then
-                            spchPos2 = spchPosWork
+                            nPosAfterShikuchoson = spchPosWork
                         End If
                     End If
-                    If spchPos2 = 1 Then
-                        spchPos2 = InStr(spchPos1, Me.GccTbxAddress.Text, m_CstArrShikuchosonn(1)) + 1
+                    If nPosAfterShikuchoson = 1 Then
+                        nPosAfterShikuchoson = InStr(nPosAfterTodofuken, Me.GccTbxAddress.Text, m_CstArrShikuchosonn(1)) + 1
                     End If
-                    If spchPos2 = 1 Then
-                        spchPos2 = InStr(spchPos1, Me.GccTbxAddress.Text, m_CstArrShikuchosonn(2)) + 1
+                    If nPosAfterShikuchoson = 1 Then
+                        nPosAfterShikuchoson = InStr(nPosAfterTodofuken, Me.GccTbxAddress.Text, m_CstArrShikuchosonn(2)) + 1
                     End If
-                    If spchPos2 = 1 Then
-                        spchPos2 = InStr(spchPos1, Me.GccTbxAddress.Text, m_CstArrShikuchosonn(3)) + 1
+                    If nPosAfterShikuchoson = 1 Then
+                        nPosAfterShikuchoson = InStr(nPosAfterTodofuken, Me.GccTbxAddress.Text, m_CstArrShikuchosonn(3)) + 1
                     End If
                 End If
             End If
 
-            If spchPos2 > 1 Then
-                ' The span from spchPos1 with length spchPos2 - spchPos1 covers the city part.
-                ' Example: Mid(text, 4, 5) is "大阪市北区".
-                Strings.Mid(Me.GccTbxAddress.Text, spchPos1, spchPos2 - spchPos1)
+            If nPosAfterShikuchoson > 1 Then
+                ' The span from nPosAfterTodofuken with length nPosAfterShikuchoson -
+                ' nPosAfterTodofuken covers the city part. Example: Mid(text, 4, 5) is "大阪市北区".
+                Strings.Mid(Me.GccTbxAddress.Text, nPosAfterTodofuken, nPosAfterShikuchoson - nPosAfterTodofuken)
 
             End If
 
@@ -321,7 +322,7 @@ Public Class FY0030
             ShowLoading(Me)
             ' Runs on the UI thread before Task.Run because it reads the controls. CommitByWebApi
             ' then uses only m_clsArrAcountInf.
-            ControlDataToDataTable()
+            ControlDataToAccountInf()
             Await Task.Run(Sub() CommitByWebApi())
 
             CustomMsgBox(My.Resources.Resources.CM_I_Saved)
@@ -341,10 +342,10 @@ Public Class FY0030
     End Function
 
     '''<summary>
-    '''▼SetCmnDtbsFromJson（サーバーからパスワードを取得する――非同期）
+    '''▼GetServerPasswordAsync（サーバーからパスワードを取得する――非同期）
     ''' </summary>
-    Friend Async Function SetCmnDtbsFromJson() As Task(Of String)
-        Dim strErrorMessage As String = ""
+    Friend Async Function GetServerPasswordAsync() As Task(Of String)
+        Dim strEncPass As String = ""
         Dim strUrl As String = ""
         Dim strPassward As String = ""
         Dim strTokenApi As String
@@ -357,16 +358,16 @@ Public Class FY0030
             Await Task.Run(Sub()
 
                                strUrl = CreateApiUrl(m_strCstApiUrlMakeOAuthPass)
-                               strErrorMessage = ClsWebApi.GetStrData(strUrl)
+                               strEncPass = ClsWebApi.GetStrData(strUrl)
 
                            End Sub)
 
-            If strErrorMessage <> "" Then
+            If strEncPass <> "" Then
                 Dim retClsPass As New ClsMdbPass
-                If retClsPass.Decrypt(strErrorMessage, "パスワード") = False Then
+                If retClsPass.Decrypt(strEncPass, "パスワード") = False Then
                     strPassward = ""
                 Else
-                    m_clsArrAcountInf(0).strAcountPASS = strErrorMessage
+                    m_clsArrAcountInf(0).strAcountPASS = strEncPass
                     strPassward = retClsPass.DecPassword
                 End If
                 retClsPass = Nothing

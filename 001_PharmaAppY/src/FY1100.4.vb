@@ -13,7 +13,7 @@ Partial Public Class FY1100
     Private Sub MakeIchiranCtrl()
 
         Dim strName As String = ""
-        Dim byColumn As Integer = 0
+        Dim intColumn As Integer = 0
 
         '一覧をリサイズ対象とする場合（別にしてよかったな）
         Try
@@ -30,110 +30,110 @@ Partial Public Class FY1100
             ' Each control name is the column prefix plus the row index. SetCtlFromNowPageDtb
             ' finds controls by these exact names, so a rename must be made in both places.
             strName = "lblRiyousyaCd" & rowNum
-            ' byColumn sets the grid column, so the order of these blocks is the column order on
+            ' intColumn sets the grid column, so the order of these blocks is the column order on
             ' screen.
-            byColumn = 0
-            m_objIchiranMgr.AddGcLabel(strName, byColumn, rowNum)
+            intColumn = 0
+            m_objIchiranMgr.AddGcLabel(strName, intColumn, rowNum)
 
             strName = "lblShisetsuCd" & rowNum
-            byColumn += 1
-            m_objIchiranMgr.AddGcLabel(strName, byColumn, rowNum)
+            intColumn += 1
+            m_objIchiranMgr.AddGcLabel(strName, intColumn, rowNum)
 
             strName = "lblNumber" & rowNum
-            byColumn += 1
-            m_objIchiranMgr.AddGcLabel(strName, byColumn, rowNum, ClsIchiranManager.EnmAlignType.LeftCenter)
+            intColumn += 1
+            m_objIchiranMgr.AddGcLabel(strName, intColumn, rowNum, ClsIchiranManager.EnmAlignType.LeftCenter)
 
             strName = "btnYakujoEdit" & rowNum
-            byColumn += 1
-            AddHandler m_objIchiranMgr.AddGcButton(strName, byColumn, rowNum, "編集").Click, AddressOf btnYakujoEdit_Click
+            intColumn += 1
+            AddHandler m_objIchiranMgr.AddGcButton(strName, intColumn, rowNum, "編集").Click, AddressOf btnYakujoEdit_Click
 
             strName = "lblShisetsuName" & rowNum
-            byColumn += 1
-            m_objIchiranMgr.AddGcLabel(strName, byColumn, rowNum, ClsIchiranManager.EnmAlignType.LeftCenter)
+            intColumn += 1
+            m_objIchiranMgr.AddGcLabel(strName, intColumn, rowNum, ClsIchiranManager.EnmAlignType.LeftCenter)
 
             strName = "lblRiyousyaName" & rowNum
-            byColumn += 1
-            m_objIchiranMgr.AddGcLabel(strName, byColumn, rowNum, ClsIchiranManager.EnmAlignType.LeftCenter)
+            intColumn += 1
+            m_objIchiranMgr.AddGcLabel(strName, intColumn, rowNum, ClsIchiranManager.EnmAlignType.LeftCenter)
 
             strName = "lblYakujousyoNo" & rowNum
-            byColumn += 1
-            m_objIchiranMgr.AddGcLabel(strName, byColumn, rowNum)
+            intColumn += 1
+            m_objIchiranMgr.AddGcLabel(strName, intColumn, rowNum)
 
             strName = "lblSyohouDate" & rowNum
-            byColumn += 1
-            m_objIchiranMgr.AddGcLabel(strName, byColumn, rowNum)
+            intColumn += 1
+            m_objIchiranMgr.AddGcLabel(strName, intColumn, rowNum)
 
             strName = "lblZanNissuS" & rowNum
-            byColumn += 1
-            m_objIchiranMgr.AddGcLabel(strName, byColumn, rowNum)
+            intColumn += 1
+            m_objIchiranMgr.AddGcLabel(strName, intColumn, rowNum)
 
             strName = "lblZanNissuY" & rowNum
-            byColumn += 1
-            m_objIchiranMgr.AddGcLabel(strName, byColumn, rowNum)
+            intColumn += 1
+            m_objIchiranMgr.AddGcLabel(strName, intColumn, rowNum)
 
             strName = "lblZanNissuTotal" & rowNum
-            byColumn += 1
-            m_objIchiranMgr.AddGcLabel(strName, byColumn, rowNum)
+            intColumn += 1
+            m_objIchiranMgr.AddGcLabel(strName, intColumn, rowNum)
 
             strName = "btnRenrakuStoY" & rowNum
-            byColumn += 1
-            AddHandler m_objIchiranMgr.AddGcButton(strName, byColumn, rowNum, "参照").Click, AddressOf btnRenrakuStoY_Click
+            intColumn += 1
+            AddHandler m_objIchiranMgr.AddGcButton(strName, intColumn, rowNum, "参照").Click, AddressOf btnRenrakuStoY_Click
 
             strName = "btnRenrakuYtoS" & rowNum
-            byColumn += 1
-            AddHandler m_objIchiranMgr.AddGcButton(strName, byColumn, rowNum, "入力").Click, AddressOf btnRenrakuYtoS_Click
+            intColumn += 1
+            AddHandler m_objIchiranMgr.AddGcButton(strName, intColumn, rowNum, "入力").Click, AddressOf btnRenrakuYtoS_Click
 
             strName = "lblTeikiyaku1" & rowNum
-            byColumn += 1
-            m_objIchiranMgr.AddGcLabel(strName, byColumn, rowNum)
+            intColumn += 1
+            m_objIchiranMgr.AddGcLabel(strName, intColumn, rowNum)
 
             strName = "lblTeikiyaku2" & rowNum
-            byColumn += 1
-            m_objIchiranMgr.AddGcLabel(strName, byColumn, rowNum)
+            intColumn += 1
+            m_objIchiranMgr.AddGcLabel(strName, intColumn, rowNum)
 
             strName = "lblTeikiyaku3" & rowNum
-            byColumn += 1
-            m_objIchiranMgr.AddGcLabel(strName, byColumn, rowNum)
+            intColumn += 1
+            m_objIchiranMgr.AddGcLabel(strName, intColumn, rowNum)
 
             strName = "lblTeikiyaku4" & rowNum
-            byColumn += 1
-            m_objIchiranMgr.AddGcLabel(strName, byColumn, rowNum)
+            intColumn += 1
+            m_objIchiranMgr.AddGcLabel(strName, intColumn, rowNum)
 
             strName = "lblTeikiyaku5" & rowNum
-            byColumn += 1
-            m_objIchiranMgr.AddGcLabel(strName, byColumn, rowNum)
+            intColumn += 1
+            m_objIchiranMgr.AddGcLabel(strName, intColumn, rowNum)
 
             strName = "lblTeikiyaku6" & rowNum
-            byColumn += 1
-            m_objIchiranMgr.AddGcLabel(strName, byColumn, rowNum)
+            intColumn += 1
+            m_objIchiranMgr.AddGcLabel(strName, intColumn, rowNum)
 
             strName = "lblEtcYaku1" & rowNum
-            byColumn += 1
-            m_objIchiranMgr.AddGcLabel(strName, byColumn, rowNum)
+            intColumn += 1
+            m_objIchiranMgr.AddGcLabel(strName, intColumn, rowNum)
 
             strName = "lblEtcYaku2" & rowNum
-            byColumn += 1
-            m_objIchiranMgr.AddGcLabel(strName, byColumn, rowNum)
+            intColumn += 1
+            m_objIchiranMgr.AddGcLabel(strName, intColumn, rowNum)
 
             strName = "lblEtcYaku3" & rowNum
-            byColumn += 1
-            m_objIchiranMgr.AddGcLabel(strName, byColumn, rowNum)
+            intColumn += 1
+            m_objIchiranMgr.AddGcLabel(strName, intColumn, rowNum)
 
             strName = "lblEtcYaku4" & rowNum
-            byColumn += 1
-            m_objIchiranMgr.AddGcLabel(strName, byColumn, rowNum)
+            intColumn += 1
+            m_objIchiranMgr.AddGcLabel(strName, intColumn, rowNum)
 
             strName = "lblEtcYaku5" & rowNum
-            byColumn += 1
-            m_objIchiranMgr.AddGcLabel(strName, byColumn, rowNum)
+            intColumn += 1
+            m_objIchiranMgr.AddGcLabel(strName, intColumn, rowNum)
 
             strName = "lblEtcYaku6" & rowNum
-            byColumn += 1
-            m_objIchiranMgr.AddGcLabel(strName, byColumn, rowNum)
+            intColumn += 1
+            m_objIchiranMgr.AddGcLabel(strName, intColumn, rowNum)
 
             strName = "lblTonpuku" & rowNum
-            byColumn += 1
-            m_objIchiranMgr.AddGcLabel(strName, byColumn, rowNum)
+            intColumn += 1
+            m_objIchiranMgr.AddGcLabel(strName, intColumn, rowNum)
 
         Next
 
@@ -154,11 +154,11 @@ Partial Public Class FY1100
         Dim lblCtl As GcLabel = Nothing
         Dim btnCtl As GcButton = Nothing
         Dim rowDtb As DSetIchiran.FY1100Row
-        Dim intNish As Integer
+        Dim intStartNo As Integer
 
         ' NowPage counts from zero, so this is the list number of the first row on the page. For
         ' example, NowPage 2 with 10 records per page gives 21, and the rows read 21 to 30.
-        intNish = UscPager1.NowPage * UscPager1.RecordsPerPage + 1
+        intStartNo = UscPager1.NowPage * UscPager1.RecordsPerPage + 1
 
         'ラベル等の内容と見た目をクリア
         m_objIchiranMgr.ClearLabelsText()
@@ -176,7 +176,7 @@ Partial Public Class FY1100
             lblCtl.Text = rowDtb.施設コード
 
             lblCtl = gccTblIchiran.Controls("lblNumber" & i)
-            lblCtl.Text = CStr(intNish + i)
+            lblCtl.Text = CStr(intStartNo + i)
 
             btnCtl = gccTblIchiran.Controls("btnYakujoEdit" & i)
             btnCtl.Visible = True

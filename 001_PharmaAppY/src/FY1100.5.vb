@@ -107,8 +107,8 @@ Partial Public Class FY1100
     Public Async Sub ShowDlgRenraku(ByVal enmRenraku As EnmRenrakuType, ByVal sender As Object)
         ' sender must be a control that sits in a cell of the table managed by m_objIchiranMgr.
         ' The cast throws for any other object.
-        Dim objLinkLabel As Windows.Forms.Control = CType(sender, Windows.Forms.Control)
-        Dim objcell As GrapeCity.Win.Containers.CellPosition = m_objIchiranMgr.GetCellPosition(objLinkLabel) 'リンクラベルのあるセルを取得
+        Dim ctlSender As Windows.Forms.Control = CType(sender, Windows.Forms.Control)
+        Dim objcell As GrapeCity.Win.Containers.CellPosition = m_objIchiranMgr.GetCellPosition(ctlSender) 'リンクラベルのあるセルを取得
         Dim intRow As Integer = objcell.Row 'リンクラベルが押されたセルの行番号を取得
         ' Row controls are named with the row number as a suffix. For example, row 3 reads
         ' "lblRiyousyaCd3".

@@ -64,12 +64,12 @@ Partial Public Class FY1100
     Private Async Sub btnYakujoEdit_Click(sender As Object, e As EventArgs)
 
         Try
-            Dim grid As GrapeCity.Win.Containers.CellPosition = Nothing
+            Dim objCell As GrapeCity.Win.Containers.CellPosition = Nothing
             ' The row comes from the grid cell holding the clicked control, so one handler serves
             ' every row's edit button.
-            grid = m_objIchiranMgr.GetCellPosition(CType(sender, Control))
+            objCell = m_objIchiranMgr.GetCellPosition(CType(sender, Control))
             Dim row As Integer = 0
-            row = grid.Row
+            row = objCell.Row
             ' Row labels are named with the row number as a suffix, so each key below is read from
             ' the same row.
             Dim riyousyaCd As String = gccTblIchiran.Controls.Item("lblRiyousyaCd" & row).Text

@@ -34,7 +34,7 @@ Public Class FY1500
     Private Const cMaxRows As Byte = 9
 
     '取得するデータ種別
-    Private Enum EnmSQLNum
+    Private Enum EnmGetDataSbt
         Name = 1            '利用者名
         RoomNo = 2          '部屋番号
         Syohousen = 3       '処方箋情報
@@ -44,21 +44,21 @@ Public Class FY1500
     End Enum
 
     ' WebApiの取得データ
-    Const cGetWebAPIAdd1 As String =
+    Const cGetWebAPIRiyousya As String =
                   "AC0100/GetRiyousyaIchiran?Tdate={0}&SCode={1}&RCode={2}"
-    Const cGetWebAPIAdd2 As String =
+    Const cGetWebAPISyohosen As String =
                   "AC1000/GetSyohosenInfo?Tdate={0}&SCode={1}&RCode={2}&ICode={3}"
-    Const cGetWebAPIAdd3 As String =
+    Const cGetWebAPIFukuyaku As String =
                   "AC1000/GetFukuyakuInfo?Tdate={0}&SCode={1}&RCode={2}&ShCode={3}"
-    Const cGetWebAPIAdd4 As String =
+    Const cGetWebAPIYakuzai As String =
                   "AC1000/GetSyohoYakuzaiInfData?Tdate={0}&SCode={1}&RCode={2}&ShCode={3}"
-    Const cGetWebAPIAdd5 As String =
+    Const cGetWebAPIIryoukikan As String =
                   "AC1000/GetSyohoIryoukikanIchiranInfData?Tdate={0}&SCode={1}"
     Const cGetSyohoCDMax As String =
                   "AC1000/GetSyohouCodeMaxNo?Tdate={0}&SCode={1}&RCode={2}"
-    Const strCstFY1500PostAPI1 As String = "AC1000/PostSyohosenInfo"
-    Const strCstFY1500PostAPI2 As String = "AC1000/PostSyohoYakuzaiInfData"
-    Const strCstFY1500PostAPI3 As String = "AC1000/PostFukuyaku1InfData"
+    Const strCstPostSyohosen As String = "AC1000/PostSyohosenInfo"
+    Const strCstPostYakuzai As String = "AC1000/PostSyohoYakuzaiInfData"
+    Const strCstPostFukuyaku As String = "AC1000/PostFukuyaku1InfData"
 
     Private m_TaisyoMonth As String
     ''' <summary>対象月プロパティ</summary>
@@ -354,15 +354,15 @@ Public Class FY1500
     Private Function GetSyohoYakuzaiDataFromDatabase(ByRef r_strError As String) As Boolean
 
         ' クライアント用
-        Dim jsonConverter As PharmaLibClient.ClsGetByWebApi
+        Dim objGetByWebApi As PharmaLibClient.ClsGetByWebApi
         Dim strjson As String = ""      ' 取得データ(json形式)
 
         Try
 
-            jsonConverter = New PharmaLibClient.ClsGetByWebApi()
+            objGetByWebApi = New PharmaLibClient.ClsGetByWebApi()
 
             ' 認証情報をセット
-            jsonConverter.SetauthInfo(PharmaLibClient.ClientDefines.c_strAccessID, PharmaLibClient.ClientDefines.c_strAccessPass)
+            objGetByWebApi.SetauthInfo(PharmaLibClient.ClientDefines.c_strAccessID, PharmaLibClient.ClientDefines.c_strAccessPass)
 
             ' 処方薬剤情報の取得
 
@@ -376,7 +376,7 @@ Public Class FY1500
             strjson = ""
 
             ' データ取得
-            Dim strGetPath As String = PharmaLibClient.ClientDefines.c_strApiBaseUrl + cGetWebAPIAdd4   ' 取得PATHの設定
+            Dim strGetPath As String = PharmaLibClient.ClientDefines.c_strApiBaseUrl + cGetWebAPIYakuzai   ' 取得PATHの設定
 
             strGetPath = Replace(strGetPath, "{0}", m_TaisyoDate)                                        ' パスに取得する値を埋める
             strGetPath = Replace(strGetPath, "{1}", c_strKikanCode)
@@ -385,14 +385,14 @@ Public Class FY1500
 
             ' A failure returns before the next table is recreated. The drug table is then already
             ' empty, while the dose-time table still holds its earlier rows.
-            If jsonConverter.GetDataFromWebAPI(strGetPath,
+            If objGetByWebApi.GetDataFromWebAPI(strGetPath,
                                                strURI,
                                                strjson, r_strError) = False Then
                 Return False
             End If
 
             ' テーブルに読込
-            SetReadDataToDataTable(strjson, EnmSQLNum.Yakuzai)
+            SetReadDataToDataTable(strjson, EnmGetDataSbt.Yakuzai)
 
             ' 服薬時点１情報をデータベースから読み込む
             ' データ取得
@@ -402,21 +402,21 @@ Public Class FY1500
             m_dtbTT_服薬時点１情報.Clear()
             strjson = ""
 
-            strGetPath = PharmaLibClient.ClientDefines.c_strApiBaseUrl + cGetWebAPIAdd3   ' 取得PATHの設定
+            strGetPath = PharmaLibClient.ClientDefines.c_strApiBaseUrl + cGetWebAPIFukuyaku   ' 取得PATHの設定
 
             strGetPath = Replace(strGetPath, "{0}", m_TaisyoDate)                                        ' パスに取得する値を埋める
             strGetPath = Replace(strGetPath, "{1}", c_strKikanCode)
             strGetPath = Replace(strGetPath, "{2}", m_strRiyousyaCD)
             strGetPath = Replace(strGetPath, "{3}", m_strSyohoCD)
 
-            If jsonConverter.GetDataFromWebAPI(strGetPath,
+            If objGetByWebApi.GetDataFromWebAPI(strGetPath,
                                                strURI,
                                                strjson, r_strError) = False Then
                 Return False
             End If
 
             ' テーブルに読込
-            SetReadDataToDataTable(strjson, EnmSQLNum.Fukuyaku1)
+            SetReadDataToDataTable(strjson, EnmGetDataSbt.Fukuyaku1)
 
             Return True
 
@@ -424,7 +424,7 @@ Public Class FY1500
             Return False
 
         Finally
-            jsonConverter = Nothing
+            objGetByWebApi = Nothing
         End Try
 
     End Function
@@ -438,15 +438,15 @@ Public Class FY1500
     Friend Function LoadIchiranRecAfterMakeDataTable(ByRef r_strError As String) As Boolean
 
         ' クライアント用
-        Dim jsonConverter As PharmaLibClient.ClsGetByWebApi
+        Dim objGetByWebApi As PharmaLibClient.ClsGetByWebApi
         Dim strjson As String = ""      ' 取得データ(json形式)
 
         Try
 
-            jsonConverter = New PharmaLibClient.ClsGetByWebApi()
+            objGetByWebApi = New PharmaLibClient.ClsGetByWebApi()
 
             ' 認証情報をセット
-            jsonConverter.SetauthInfo(PharmaLibClient.ClientDefines.c_strAccessID, PharmaLibClient.ClientDefines.c_strAccessPass)
+            objGetByWebApi.SetauthInfo(PharmaLibClient.ClientDefines.c_strAccessID, PharmaLibClient.ClientDefines.c_strAccessPass)
 
             ' 利用者台帳を取得して情報をセットする
 
@@ -459,25 +459,25 @@ Public Class FY1500
             dstMT_利用者台帳.Clear()
 
             ' データ取得
-            Dim strGetPath As String = c_strApiBaseUrl + cGetWebAPIAdd1   ' 取得PATHの設定
+            Dim strGetPath As String = c_strApiBaseUrl + cGetWebAPIRiyousya   ' 取得PATHの設定
 
             strGetPath = Replace(strGetPath, "{0}", m_TaisyoDate)                                      ' パスに取得する値を埋める
             strGetPath = Replace(strGetPath, "{1}", c_strKikanCode)
             strGetPath = Replace(strGetPath, "{2}", m_strRiyousyaCD)
 
-            If jsonConverter.GetDataFromWebAPI(strGetPath, strURI, strjson, r_strError) = False Then
+            If objGetByWebApi.GetDataFromWebAPI(strGetPath, strURI, strjson, r_strError) = False Then
                 Return False
             End If
 
             ' テーブルに読込
-            SetReadDataToDataTable(strjson, EnmSQLNum.Name)
+            SetReadDataToDataTable(strjson, EnmGetDataSbt.Name)
 
             ' 処方箋情報を取得して情報をセットする
             m_dtbTT_処方箋情報 = New DSetCommon.TT_処方箋情報DataTable()
             m_dtbTT_処方箋情報.Clear()
 
             ' データ取得
-            strGetPath = PharmaLibClient.ClientDefines.c_strApiBaseUrl + cGetWebAPIAdd2   ' 取得PATHの設定
+            strGetPath = PharmaLibClient.ClientDefines.c_strApiBaseUrl + cGetWebAPISyohosen   ' 取得PATHの設定
 
             strGetPath = Replace(strGetPath, "{0}", m_TaisyoDate)                                        ' パスに取得する値を埋める
             strGetPath = Replace(strGetPath, "{1}", c_strKikanCode)
@@ -487,12 +487,12 @@ Public Class FY1500
             ' MakeComboboxData runs after this method.
             strGetPath = Replace(strGetPath, "{3}", IIf(cbxSyohoYak.SelectedValue = "99999999999", "", cbxSyohoYak.SelectedValue))
 
-            If jsonConverter.GetDataFromWebAPI(strGetPath, strURI, strjson, r_strError) = False Then
+            If objGetByWebApi.GetDataFromWebAPI(strGetPath, strURI, strjson, r_strError) = False Then
                 Return False
             End If
 
             ' テーブルに読込
-            SetReadDataToDataTable(strjson, EnmSQLNum.Syohousen)
+            SetReadDataToDataTable(strjson, EnmGetDataSbt.Syohousen)
 
             ' With no prescriptions, m_strSyohoCD keeps its previous value (Nothing on first
             ' load), and the drug fetch sends that value.
@@ -507,19 +507,19 @@ Public Class FY1500
             m_dtbMT_医療機関マスタ.Clear()
 
             ' データ取得
-            strGetPath = PharmaLibClient.ClientDefines.c_strApiBaseUrl + cGetWebAPIAdd5   ' 取得PATHの設定
+            strGetPath = PharmaLibClient.ClientDefines.c_strApiBaseUrl + cGetWebAPIIryoukikan   ' 取得PATHの設定
 
             strGetPath = Replace(strGetPath, "{0}", m_TaisyoDate)                                        ' パスに取得する値を埋める
             strGetPath = Replace(strGetPath, "{1}", c_strKikanCode)
 
-            If jsonConverter.GetDataFromWebAPI(strGetPath,
+            If objGetByWebApi.GetDataFromWebAPI(strGetPath,
                                                strURI,
                                                strjson, r_strError) = False Then
                 Return False
             End If
 
             ' テーブルに読込
-            SetReadDataToDataTable(strjson, EnmSQLNum.Iryokikan)
+            SetReadDataToDataTable(strjson, EnmGetDataSbt.Iryokikan)
 
             ' 処方薬剤情報 と 服薬時点１情報をデータベースから読み込む
             If GetDataFromDatabase(r_strError) = False Then
@@ -533,7 +533,7 @@ Public Class FY1500
             Return False
 
         Finally
-            jsonConverter = Nothing
+            objGetByWebApi = Nothing
         End Try
 
     End Function
@@ -678,21 +678,21 @@ Public Class FY1500
     End Function
 
     ''' <summary>
-    ''' v_nSetMode is an EnmSQLNum value. An unknown value loads nothing and still returns True.
+    ''' v_nSetMode is an EnmGetDataSbt value. An unknown value loads nothing and still returns True.
     ''' </summary>
     Friend Function SetReadDataToDataTable(ByVal v_strJson As String, v_nSetMode As Byte) As Boolean
 
         ' DataTableにデータセットする
-        Select Case CType(v_nSetMode, EnmSQLNum)
-            Case EnmSQLNum.Name
+        Select Case CType(v_nSetMode, EnmGetDataSbt)
+            Case EnmGetDataSbt.Name
                 SetDatatableDataCommon.SetRiyousyaDaichoDt(m_dtbMT_利用者台帳, v_strJson)
-            Case EnmSQLNum.Syohousen
+            Case EnmGetDataSbt.Syohousen
                 SetDatatableDataCommon.SetSyohouInfoDt(m_dtbTT_処方箋情報, v_strJson)
-            Case EnmSQLNum.Iryokikan
+            Case EnmGetDataSbt.Iryokikan
                 SetDatatableDataCommon.SetIryoukikanInfo(m_dtbMT_医療機関マスタ, v_strJson)
-            Case EnmSQLNum.Yakuzai
+            Case EnmGetDataSbt.Yakuzai
                 SetDatatableDataCommon.SetSyohouYakuzaiDt(m_dtbTT_処方薬剤情報, v_strJson)
-            Case EnmSQLNum.Fukuyaku1
+            Case EnmGetDataSbt.Fukuyaku1
                 SetDatatableDataCommon.SetFukuyakuJitenDt(m_dtbTT_服薬時点１情報, v_strJson)
         End Select
         Return True
@@ -727,7 +727,7 @@ Public Class FY1500
     Private Function ControldataTodatatable() As Boolean
 
         '日数から、開始日～終了日の日数を入力
-        Dim y As New Dictionary(Of String, Dictionary(Of String, Single))                                        ' 年月日／時点
+        Dim dicNengappiJiten As New Dictionary(Of String, Dictionary(Of String, Single))                         ' 年月日／時点
         m_clsArrSyohoInf = New ClsSyohosenInfData(0) {}                                                       ' 処方箋サーバー登録データクラス
         Dim rowSyohosen As DSetCommon.TT_処方箋情報Row() = CType(m_dtbTT_処方箋情報.Select(
                     "処方コード ='" & m_strSyohoCD & "'"), DSetCommon.TT_処方箋情報Row())            ' 処方箋情報
@@ -824,7 +824,7 @@ Public Class FY1500
         '薬剤時点情報の作成
         If Not m_clsArrSyohoYakuzaiInf Is Nothing Then
             '最大日数を使用
-            For inti As Integer = 0 To CInt(m_clsArrSyohoYakuzaiInf.Length - 1)
+            For inti As Integer = 0 To m_clsArrSyohoYakuzaiInf.Length - 1
                 ' The longest day count among the drugs sets how many days are expanded: drugs of
                 ' 7 and 14 days give 14 days.
                 If m_clsArrSyohoYakuzaiInf(inti).nFlg <> EnmDBflg.KesiFlg AndAlso CDbl(m_clsArrSyohoYakuzaiInf(inti).nNissu) > intAcsNisuu Then
@@ -836,16 +836,16 @@ Public Class FY1500
             Dim datTekiDate As Date
             Dim datSyoryoDate As Date
             ' 服薬時点情報一覧作成
-            For inti As Integer = 0 To CInt(intAcsNisuu - 1)
+            For inti As Integer = 0 To intAcsNisuu - 1
                 dicWrite = New Dictionary(Of String, Single)
                 datTekiDate = DateAdd(DateInterval.Day, inti, datInputDate)
-                For intj As Integer = 0 To CInt(m_clsArrSyohoYakuzaiInf.Length - 1)
+                For intj As Integer = 0 To m_clsArrSyohoYakuzaiInf.Length - 1
                     ' A drug is due through start + its days - 1. With 7 days it covers day
                     ' indexes 0 to 6 and is skipped from index 7 on.
                     datSyoryoDate = DateAdd(DateInterval.Day, CDbl(m_clsArrSyohoYakuzaiInf(intj).nNissu) - 1, datInputDate)
                     If datTekiDate <= datSyoryoDate AndAlso m_clsArrSyohoYakuzaiInf(intj).nFlg <> EnmDBflg.KesiFlg Then
                         '' 服薬が必要な場合の処理
-                        Dim sbtTeiruzai As String = m_clsArrSyohoYakuzaiInf(intj).strKbnCD
+                        Dim strKbnCD As String = m_clsArrSyohoYakuzaiInf(intj).strKbnCD
                         ' 起床
                         If m_clsArrSyohoYakuzaiInf(intj).dJKisyo > 0 Then
                             ' Keys are 区分 followed by the time code from MakeFukuyakuJitenCD. The
@@ -853,62 +853,62 @@ Public Class FY1500
                             ' 時点コード. Wake-up and bedtime always use variant 1. Drugs sharing 区分
                             ' and slot use the same key, and SaveValueToDictionaly decides how
                             ' their amounts combine.
-                            SaveValueToDictionaly(sbtTeiruzai & MakeFukuyakuJitenCD(EnmFukuJiten.Kisyo, 1), m_clsArrSyohoYakuzaiInf(intj).dJKisyo, dicWrite)
+                            SaveValueToDictionaly(strKbnCD & MakeFukuyakuJitenCD(EnmFukuJiten.Kisyo, 1), m_clsArrSyohoYakuzaiInf(intj).dJKisyo, dicWrite)
                         End If
 
                         ' 朝食
                         If m_clsArrSyohoYakuzaiInf(intj).dJAsa > 0 Then
-                            SaveValueToDictionaly(sbtTeiruzai & MakeFukuyakuJitenCD(EnmFukuJiten.Asa, CByte(ConvNum(m_clsArrSyohoYakuzaiInf(intj).strJKbn, 1D))), m_clsArrSyohoYakuzaiInf(intj).dJAsa, dicWrite)
+                            SaveValueToDictionaly(strKbnCD & MakeFukuyakuJitenCD(EnmFukuJiten.Asa, CByte(ConvNum(m_clsArrSyohoYakuzaiInf(intj).strJKbn, 1D))), m_clsArrSyohoYakuzaiInf(intj).dJAsa, dicWrite)
                         End If
 
                         ' 昼食
                         If m_clsArrSyohoYakuzaiInf(intj).dJHiru > 0 Then
-                            SaveValueToDictionaly(sbtTeiruzai & MakeFukuyakuJitenCD(EnmFukuJiten.Hiru, CByte(ConvNum(m_clsArrSyohoYakuzaiInf(intj).strJKbn, 1D))), m_clsArrSyohoYakuzaiInf(intj).dJHiru, dicWrite)
+                            SaveValueToDictionaly(strKbnCD & MakeFukuyakuJitenCD(EnmFukuJiten.Hiru, CByte(ConvNum(m_clsArrSyohoYakuzaiInf(intj).strJKbn, 1D))), m_clsArrSyohoYakuzaiInf(intj).dJHiru, dicWrite)
                         End If
 
                         ' 夕食
                         If m_clsArrSyohoYakuzaiInf(intj).dJYuu > 0 Then
-                            SaveValueToDictionaly(sbtTeiruzai & MakeFukuyakuJitenCD(EnmFukuJiten.Yuu, CByte(ConvNum(m_clsArrSyohoYakuzaiInf(intj).strJKbn, 1D))), m_clsArrSyohoYakuzaiInf(intj).dJYuu, dicWrite)
+                            SaveValueToDictionaly(strKbnCD & MakeFukuyakuJitenCD(EnmFukuJiten.Yuu, CByte(ConvNum(m_clsArrSyohoYakuzaiInf(intj).strJKbn, 1D))), m_clsArrSyohoYakuzaiInf(intj).dJYuu, dicWrite)
                         End If
 
                         ' 就寝
                         If m_clsArrSyohoYakuzaiInf(intj).dJSyushin > 0 Then
-                            SaveValueToDictionaly(sbtTeiruzai & MakeFukuyakuJitenCD(EnmFukuJiten.Syushin, 1), m_clsArrSyohoYakuzaiInf(intj).dJSyushin, dicWrite)
+                            SaveValueToDictionaly(strKbnCD & MakeFukuyakuJitenCD(EnmFukuJiten.Syushin, 1), m_clsArrSyohoYakuzaiInf(intj).dJSyushin, dicWrite)
                         End If
 
                         ' その他
                         If m_clsArrSyohoYakuzaiInf(intj).dJEtc > 0 Then
-                            SaveValueToDictionaly(sbtTeiruzai & MakeFukuyakuJitenCD(EnmFukuJiten.Sonota, CByte(ConvNum(m_clsArrSyohoYakuzaiInf(intj).strJKbn, 1D))), m_clsArrSyohoYakuzaiInf(intj).dJEtc, dicWrite)
+                            SaveValueToDictionaly(strKbnCD & MakeFukuyakuJitenCD(EnmFukuJiten.Sonota, CByte(ConvNum(m_clsArrSyohoYakuzaiInf(intj).strJKbn, 1D))), m_clsArrSyohoYakuzaiInf(intj).dJEtc, dicWrite)
                         End If
 
                     End If
                 Next
                 ' Every day in the range gets an entry, even when no drug is due. Date keys are
                 ' unique, so Add never meets a duplicate.
-                y.Add(RemvdateStringSep(CStr(datTekiDate)), dicWrite)
+                dicNengappiJiten.Add(RemvdateStringSep(CStr(datTekiDate)), dicWrite)
             Next
-            For inti As Integer = 0 To CInt(y.Count - 1)
-                Dim strYmd As String = y.Keys(inti)
-                Dim clasTeiru As Dictionary(Of String, Single) = y.Item(strYmd)
+            For inti As Integer = 0 To dicNengappiJiten.Count - 1
+                Dim strYmd As String = dicNengappiJiten.Keys(inti)
+                Dim dicJiten As Dictionary(Of String, Single) = dicNengappiJiten.Item(strYmd)
                 '   リストから年月日を呼び出す
-                For intJikan As Integer = 0 To CInt(clasTeiru.Count - 1)
-                    Dim sbtJikan As String = clasTeiru.Keys(intJikan)
+                For intJikan As Integer = 0 To dicJiten.Count - 1
+                    Dim strKbnJitenCD As String = dicJiten.Keys(intJikan)
                     '   リストから時点コードを呼び出す
-                    Dim sys As String = "処方コード='" & m_strSyohoCD & "'" _
+                    Dim strWhere As String = "処方コード='" & m_strSyohoCD & "'" _
                                          & " AND 年月日 = '" & strYmd & "'" _
-                                         & " AND 時点コード ='" & RightTrim(sbtJikan, 2) _
-                                         & "' AND 区分 ='" & LeftTrim(sbtJikan, 1) & "'"
+                                         & " AND 時点コード ='" & RightTrim(strKbnJitenCD, 2) _
+                                         & "' AND 区分 ='" & LeftTrim(strKbnJitenCD, 1) & "'"
                     ' A row counts as the same slot when code, date, 時点コード and 区分 all match. A
                     ' match is updated in place instead of adding a second row.
-                    Dim rowFukuyaku() As DSetCommon.TT_服薬時点１情報Row = CType(m_dtbTT_服薬時点１情報.Select(sys), DSetCommon.TT_服薬時点１情報Row())
+                    Dim rowFukuyaku() As DSetCommon.TT_服薬時点１情報Row = CType(m_dtbTT_服薬時点１情報.Select(strWhere), DSetCommon.TT_服薬時点１情報Row())
 
-                    Dim sngJosuu As Single = CType(clasTeiru(sbtJikan), Single)
+                    Dim sngJosuu As Single = dicJiten(strKbnJitenCD)
                     If rowFukuyaku.Length > 0 Then
                         rowFukuyaku(0).錠数 = CStr(sngJosuu)
                         ' 識別コード is the slot's position in that day's dictionary plus one, so it
                         ' follows the order in which drugs and slots were added that day.
                         rowFukuyaku(0).識別コード = CStr(intJikan + 1)
-                        rowFukuyaku(0).区分 = LeftTrim(sbtJikan, 1)
+                        rowFukuyaku(0).区分 = LeftTrim(strKbnJitenCD, 1)
                         rowFukuyaku(0).フラグ = CStr(EnmDBflg.SyoriFlg)
                         rowFukuyaku(0).AcceptChanges()
                     Else
@@ -917,10 +917,10 @@ Public Class FY1500
                         rowF.利用者コード = m_clsArrSyohoInf(0).strRiyouCD
                         rowF.処方コード = m_clsArrSyohoInf(0).strSyohouCD
                         rowF.年月日 = strYmd
-                        rowF.区分 = LeftTrim(sbtJikan, 1)
+                        rowF.区分 = LeftTrim(strKbnJitenCD, 1)
                         rowF.識別コード = CStr(intJikan + 1)
                         rowF.錠数 = CStr(sngJosuu)
-                        rowF.時点コード = RightTrim(sbtJikan, 2)
+                        rowF.時点コード = RightTrim(strKbnJitenCD, 2)
                         rowF.済フラグ = CType("0", Int16)
                         rowF.中止フラグ = CType("0", Int16)
                         rowF.フラグ = CStr(EnmDBflg.AddFlg)
@@ -932,11 +932,11 @@ Public Class FY1500
             Next
             ' Rows of this prescription with 区分 '1' that are still at NoSyuseiFlg were not
             ' produced by this expansion and are marked KesiFlg. Rows of other 区分 keep their flag.
-            Dim sysFind As String = "処方コード='" & m_strSyohoCD & "'" _
+            Dim strWhereFind As String = "処方コード='" & m_strSyohoCD & "'" _
                                          & " AND フラグ = " & EnmDBflg.NoSyuseiFlg _
                                          & " AND 区分 = '1' "
-            Dim rowFind() As DSetCommon.TT_服薬時点１情報Row = CType(m_dtbTT_服薬時点１情報.Select(sysFind), DSetCommon.TT_服薬時点１情報Row())
-            For inti As Integer = 0 To CInt(rowFind.Length - 1)
+            Dim rowFind() As DSetCommon.TT_服薬時点１情報Row = CType(m_dtbTT_服薬時点１情報.Select(strWhereFind), DSetCommon.TT_服薬時点１情報Row())
+            For inti As Integer = 0 To rowFind.Length - 1
                 rowFind(inti).フラグ = CStr(EnmDBflg.KesiFlg)
                 rowFind(inti).AcceptChanges()
             Next
@@ -977,36 +977,36 @@ Public Class FY1500
     Private Function CommitDataToDatabase(ByRef r_strError As String) As Boolean
 
         ' クライアント用
-        Dim jsonConverter As PharmaLibClient.ClsPostByWebApi
+        Dim objPostByWebApi As PharmaLibClient.ClsPostByWebApi
         Dim strjson As String = ""             ' 取得データ(json形式)
         Dim strPostPath As String = ""
 
 
         Dim strAPIURI As String = ""
 
-        jsonConverter = New PharmaLibClient.ClsPostByWebApi()
+        objPostByWebApi = New PharmaLibClient.ClsPostByWebApi()
 
         Try
 
-            jsonConverter.SetauthInfo(PharmaLibClient.ClientDefines.c_strAccessID, PharmaLibClient.ClientDefines.c_strAccessPass)
+            objPostByWebApi.SetauthInfo(PharmaLibClient.ClientDefines.c_strAccessID, PharmaLibClient.ClientDefines.c_strAccessPass)
 
             ' 認証用
             strAPIURI = PharmaLibClient.ClientDefines.c_strApiBaseUrl
             strAPIURI += "Token"
 
             ' データベース書き込み(処方箋情報)
-            strPostPath = PharmaLibClient.ClientDefines.c_strApiBaseUrl + strCstFY1500PostAPI1    ' 送信PATHの設定
-            If jsonConverter.PostDataToWebAPI(strPostPath, strAPIURI, m_clsArrSyohoInf, strjson, r_strError) = False Then
+            strPostPath = PharmaLibClient.ClientDefines.c_strApiBaseUrl + strCstPostSyohosen    ' 送信PATHの設定
+            If objPostByWebApi.PostDataToWebAPI(strPostPath, strAPIURI, m_clsArrSyohoInf, strjson, r_strError) = False Then
                 Return False
             End If
             'データベース書き込み(処方薬剤情報)
-            strPostPath = PharmaLibClient.ClientDefines.c_strApiBaseUrl + strCstFY1500PostAPI2    ' 送信PATHの設定
-            If jsonConverter.PostDataToWebAPI(strPostPath, strAPIURI, m_clsArrSyohoYakuzaiInf, strjson, r_strError) = False Then
+            strPostPath = PharmaLibClient.ClientDefines.c_strApiBaseUrl + strCstPostYakuzai    ' 送信PATHの設定
+            If objPostByWebApi.PostDataToWebAPI(strPostPath, strAPIURI, m_clsArrSyohoYakuzaiInf, strjson, r_strError) = False Then
                 Return False
             End If
             'データベース書き込み(服薬時点１情報)
-            strPostPath = PharmaLibClient.ClientDefines.c_strApiBaseUrl + strCstFY1500PostAPI3    ' 送信PATHの設定
-            If jsonConverter.PostDataToWebAPI(strPostPath, strAPIURI, m_clsArrFukuyakuInf, strjson, r_strError) = False Then
+            strPostPath = PharmaLibClient.ClientDefines.c_strApiBaseUrl + strCstPostFukuyaku    ' 送信PATHの設定
+            If objPostByWebApi.PostDataToWebAPI(strPostPath, strAPIURI, m_clsArrFukuyakuInf, strjson, r_strError) = False Then
                 Return False
             End If
 
@@ -1018,7 +1018,7 @@ Public Class FY1500
             Return False
 
         Finally
-            jsonConverter = Nothing
+            objPostByWebApi = Nothing
 
         End Try
     End Function
@@ -1035,8 +1035,8 @@ Public Class FY1500
             With row(0)
                 ' A row with フラグ 1 is kept in the table and re-flagged 4. Any other row is
                 ' removed, since Delete followed by AcceptChanges drops it from the table.
-                If .フラグ = 1 Then
-                    .フラグ = 4
+                If .フラグ = EnmDBflg.NoSyuseiFlg Then
+                    .フラグ = EnmDBflg.KesiFlg
                 Else
                     .Delete()
                 End If
@@ -1047,8 +1047,8 @@ Public Class FY1500
             Dim rowFind() As DSetCommon.TT_服薬時点１情報Row = CType(m_dtbTT_服薬時点１情報.Select(
                         "処方コード='" & m_strSyohoCD & "'"), DSetCommon.TT_服薬時点１情報Row())
             If rowFind.Count > 0 Then
-                For inti As Integer = 0 To CInt(rowFind.Length - 1)
-                    rowFind(inti)("フラグ") = CByte(4)
+                For inti As Integer = 0 To rowFind.Length - 1
+                    rowFind(inti)("フラグ") = EnmDBflg.KesiFlg
                     rowFind(inti).AcceptChanges()
                 Next
             End If
@@ -1206,7 +1206,7 @@ Public Class FY1500
     '-----------------------------------------------------------------------
     ' フォームロード
     '-----------------------------------------------------------------------
-    Private Sub FY0200_Load(ByVal sender As System.Object,
+    Private Sub FY1500_Load(ByVal sender As System.Object,
                             ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
@@ -1387,8 +1387,8 @@ Public Class FY1500
 
                 ' Same rule as for prescriptions: a row with フラグ 1 stays and is posted with 4, and
                 ' other rows are dropped.
-                If row.フラグ = 1 Then
-                    row.フラグ = 4
+                If row.フラグ = EnmDBflg.NoSyuseiFlg Then
+                    row.フラグ = EnmDBflg.KesiFlg
                 Else
                     row.Delete()
                 End If
@@ -1409,7 +1409,7 @@ Public Class FY1500
     '--------------------------------------------------------------------------
     '　薬情一覧　行選択時イベント　薬剤情報一覧の内容を更新
     '--------------------------------------------------------------------------
-    Private Sub dgvYakujo_SelectionChanged(ByVal sender As System.Object,
+    Private Sub dgvYakujo_RowEnter(ByVal sender As System.Object,
                             ByVal e As System.EventArgs) Handles dgvYakujo.RowEnter
 
         Try
@@ -1474,7 +1474,7 @@ Public Class FY1500
     '-----------------------------------------------------------------------
     ' 日数テキスト変更時イベント
     '-----------------------------------------------------------------------
-    Private Sub GtxNissu_TextChanged(sender As Object, e As EventArgs) Handles GtxNissu.LostFocus
+    Private Sub GtxNissu_LostFocus(sender As Object, e As EventArgs) Handles GtxNissu.LostFocus
 
         Try
 

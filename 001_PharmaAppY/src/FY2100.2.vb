@@ -107,9 +107,9 @@ Partial Public Class FY2100
                       Where drwItem.施設コード = shisetsuCD
         End If
 
-        Dim astKana = uscKanaFilter1.GetSelectedKana()
+        Dim enmKana = uscKanaFilter1.GetSelectedKana()
         ienQuery = From drwItem As DSetIchiran.FY2100Row In ienQuery _
-                    Where FilterByKana(drwItem("利用者カナ"), astKana)
+                    Where FilterByKana(drwItem("利用者カナ"), enmKana)
 
 
         ' The value must match a Case label below; a sort entry added to InitCmbSort without a
@@ -187,13 +187,13 @@ Partial Public Class FY2100
     ''' <returns>DSetIchiran.FY2100DataTable(コピー先)</returns>
     ''' <remarks></remarks>
     Private Function CopyToDtb(ByVal ienQuery As IEnumerable(Of DSetIchiran.FY2100Row)) As DSetIchiran.FY2100DataTable
-        Dim retNowPage = New DSetIchiran.FY2100DataTable
+        Dim dtbCopy = New DSetIchiran.FY2100DataTable
         For Each drwItem As DSetIchiran.FY2100Row In ienQuery.AsEnumerable()
             ' ImportRow copies values and row state into the new table; the rows in m_dtbAllPage
             ' stay where they are.
-            retNowPage.ImportRow(drwItem)
+            dtbCopy.ImportRow(drwItem)
         Next
-        Return retNowPage
+        Return dtbCopy
     End Function
 
     ''' <summary>

@@ -122,7 +122,7 @@ Partial Public Class FY2100
         ' NowPage counts from zero, so numbering continues across pages: page 2 with 20 rows per
         ' page shows 41 on its first row.
         Dim intRowNumber As Integer = uscPager1.NowPage * uscPager1.RecordsPerPage + 1
-        Dim btnSender As GrapeCity.Win.Buttons.GcButton
+        Dim btnHistory As GrapeCity.Win.Buttons.GcButton
 
         'ラベルのテキストを空にする
         m_objIchiranMgr.ClearLabelsText(0, -1)
@@ -139,11 +139,11 @@ Partial Public Class FY2100
                 ' The kana is converted to half-width and placed on the line above the full name.
                 DirectCast(gccTblIchiran.Controls("lblRiyousyaName" & intLoopCnt), GrapeCity.Win.Buttons.GcLabel).Text = StrConv(.利用者カナ, VbStrConv.Narrow) & vbCrLf & .利用者氏名
                 DirectCast(gccTblIchiran.Controls("lblJikoku" & intLoopCnt), GrapeCity.Win.Buttons.GcLabel).Text = .最終測定時刻
-                btnSender = DirectCast(gccTblIchiran.Controls("btnHistory" & intLoopCnt), GrapeCity.Win.Buttons.GcButton)
+                btnHistory = DirectCast(gccTblIchiran.Controls("btnHistory" & intLoopCnt), GrapeCity.Win.Buttons.GcButton)
                 ' The clear step above hides the button, so each filled row shows it again; slots
                 ' with no data keep it hidden.
-                btnSender.Visible = True
-                btnSender.Enabled = True
+                btnHistory.Visible = True
+                btnHistory.Enabled = True
                 DirectCast(gccTblIchiran.Controls("lblVitalN1" & intLoopCnt), GrapeCity.Win.Buttons.GcLabel).Text = .脈拍
                 DirectCast(gccTblIchiran.Controls("lblVitalN2" & intLoopCnt), GrapeCity.Win.Buttons.GcLabel).Text = .血圧高
                 DirectCast(gccTblIchiran.Controls("lblVitalN3" & intLoopCnt), GrapeCity.Win.Buttons.GcLabel).Text = .血圧低

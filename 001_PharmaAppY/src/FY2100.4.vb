@@ -43,13 +43,13 @@ Partial Public Class FY2100
 
             ShowLoading(Me)
 
-            ' dk and dl run at the same time on thread-pool threads, so neither may touch form
-            ' controls.
-            Dim taskA As Task = Task.Run(AddressOf dk)
-            Dim taskB As Task = Task.Run(AddressOf dl)
+            ' LoadKanjaIchiran and LoadVitalInfo run at the same time on thread-pool threads, so neither
+            ' may touch form controls.
+            Dim tskKanja As Task = Task.Run(AddressOf LoadKanjaIchiran)
+            Dim tskVital As Task = Task.Run(AddressOf LoadVitalInfo)
 
             ' If either task fails, its exception is rethrown here and handled by the Catch below.
-            Await Task.WhenAll(taskA, taskB)
+            Await Task.WhenAll(tskKanja, tskVital)
 
             HideLoading(Me)
 
@@ -70,14 +70,14 @@ Partial Public Class FY2100
     ''' <summary>
     ''' 患者一覧の取得
     ''' </summary>
-    Private Sub dk()
+    Private Sub LoadKanjaIchiran()
         m_stuLstRiyousyaIchiran = ClsWebApiOfT(Of PharmaLibGlobal.StuRiyousyaIchiranData).GetLstData(CreateApiUrl(m_strCstApiUrlGetKanja, m_strTaisyoDate, c_strKikanCode))
     End Sub
 
     ''' <summary>
     ''' 対象日のバイタル情報(患者ごとの最新)の取得
     ''' </summary>
-    Private Sub dl()
+    Private Sub LoadVitalInfo()
         m_stuLstVitalInfo = ClsWebApiOfT(Of PharmaLibGlobal.StuVitalInfoData).GetLstData(CreateApiUrl(m_strCstApiUrlGetVital, m_strTaisyoDate, c_strKikanCode))
     End Sub
 

@@ -37,7 +37,7 @@ Partial Public Class FY2300
   ''' 画面表示
   ''' </summary>
   Private Sub SetCtlFromNowPageDtb()
-    Dim lblNoInfo As GrapeCity.Win.Buttons.GcLabel = Nothing
+    Dim lblCtl As GrapeCity.Win.Buttons.GcLabel = Nothing
     '番号欄の開始番号をセット
     Dim intStartNum As Integer = (uscPager1.NowPage * uscPager1.RecordsPerPage) + 1
 
@@ -61,9 +61,9 @@ Partial Public Class FY2300
       ' lblNumber/btnEdit/btnDelete slots. If it does, the lookup returns Nothing and the next
       ' line throws. Row numbers continue across pages: NowPage 2 (zero-based) with 10 records per
       ' page makes the first row show 21.
-      lblNoInfo = CType(Me.gccTblIchiran.Controls("lblNumber" & CStr(Index)), GrapeCity.Win.Buttons.GcLabel)
+      lblCtl = CType(Me.gccTblIchiran.Controls("lblNumber" & CStr(Index)), GrapeCity.Win.Buttons.GcLabel)
       '行番号を表示(開始番号から連番)
-      lblNoInfo.Text = CStr(intStartNum + Index)
+      lblCtl.Text = CStr(intStartNum + Index)
 
       '行末ボタンを表示
       Dim btnEdit As System.Windows.Forms.Control = CType(Me.gccTblIchiran.Controls("btnEdit" & CStr(Index)), GrapeCity.Win.Buttons.GcButton)
@@ -76,44 +76,44 @@ Partial Public Class FY2300
 
       '値をセット
       '測定年月日
-      lblNoInfo = CType(Me.gccTblIchiran.Controls("lblDate" & CStr(Index)), GrapeCity.Win.Buttons.GcLabel)
-      lblNoInfo.Text = drwItem.測定年月日
+      lblCtl = CType(Me.gccTblIchiran.Controls("lblDate" & CStr(Index)), GrapeCity.Win.Buttons.GcLabel)
+      lblCtl.Text = drwItem.測定年月日
       '測定時刻
-      lblNoInfo = CType(Me.gccTblIchiran.Controls("lblTime" & CStr(Index)), GrapeCity.Win.Buttons.GcLabel)
-      lblNoInfo.Text = drwItem.測定時刻
+      lblCtl = CType(Me.gccTblIchiran.Controls("lblTime" & CStr(Index)), GrapeCity.Win.Buttons.GcLabel)
+      lblCtl.Text = drwItem.測定時刻
       '脈拍
-      lblNoInfo = CType(Me.gccTblIchiran.Controls("lblVitalN1" & CStr(Index)), GrapeCity.Win.Buttons.GcLabel)
-      lblNoInfo.Text = drwItem.脈拍
+      lblCtl = CType(Me.gccTblIchiran.Controls("lblVitalN1" & CStr(Index)), GrapeCity.Win.Buttons.GcLabel)
+      lblCtl.Text = drwItem.脈拍
       '血圧 最高
-      lblNoInfo = CType(Me.gccTblIchiran.Controls("lblVitalN2" & CStr(Index)), GrapeCity.Win.Buttons.GcLabel)
-      lblNoInfo.Text = drwItem.血圧高
+      lblCtl = CType(Me.gccTblIchiran.Controls("lblVitalN2" & CStr(Index)), GrapeCity.Win.Buttons.GcLabel)
+      lblCtl.Text = drwItem.血圧高
       '血圧 最低
-      lblNoInfo = CType(Me.gccTblIchiran.Controls("lblVitalN3" & CStr(Index)), GrapeCity.Win.Buttons.GcLabel)
-      lblNoInfo.Text = drwItem.血圧低
+      lblCtl = CType(Me.gccTblIchiran.Controls("lblVitalN3" & CStr(Index)), GrapeCity.Win.Buttons.GcLabel)
+      lblCtl.Text = drwItem.血圧低
       '体温
-      lblNoInfo = CType(Me.gccTblIchiran.Controls("lblVitalN4" & CStr(Index)), GrapeCity.Win.Buttons.GcLabel)
-      lblNoInfo.Text = drwItem.体温
+      lblCtl = CType(Me.gccTblIchiran.Controls("lblVitalN4" & CStr(Index)), GrapeCity.Win.Buttons.GcLabel)
+      lblCtl.Text = drwItem.体温
       '血中酸素飽和度
-      lblNoInfo = CType(Me.gccTblIchiran.Controls("lblVitalN5" & CStr(Index)), GrapeCity.Win.Buttons.GcLabel)
-      lblNoInfo.Text = drwItem.血中酸素飽和度
+      lblCtl = CType(Me.gccTblIchiran.Controls("lblVitalN5" & CStr(Index)), GrapeCity.Win.Buttons.GcLabel)
+      lblCtl.Text = drwItem.血中酸素飽和度
 
       '測定項目1-5
-      lblNoInfo = CType(Me.gccTblIchiran.Controls("lblVitalJ1" & CStr(Index)), GrapeCity.Win.Buttons.GcLabel)
-      lblNoInfo.Text = drwItem.測定項目1
-      lblNoInfo = CType(Me.gccTblIchiran.Controls("lblVitalJ2" & CStr(Index)), GrapeCity.Win.Buttons.GcLabel)
-      lblNoInfo.Text = drwItem.測定項目2
-      lblNoInfo = CType(Me.gccTblIchiran.Controls("lblVitalJ3" & CStr(Index)), GrapeCity.Win.Buttons.GcLabel)
-      lblNoInfo.Text = drwItem.測定項目3
-      lblNoInfo = CType(Me.gccTblIchiran.Controls("lblVitalJ4" & CStr(Index)), GrapeCity.Win.Buttons.GcLabel)
-      lblNoInfo.Text = drwItem.測定項目4
-      lblNoInfo = CType(Me.gccTblIchiran.Controls("lblVitalJ5" & CStr(Index)), GrapeCity.Win.Buttons.GcLabel)
-      lblNoInfo.Text = drwItem.測定項目5
+      lblCtl = CType(Me.gccTblIchiran.Controls("lblVitalJ1" & CStr(Index)), GrapeCity.Win.Buttons.GcLabel)
+      lblCtl.Text = drwItem.測定項目1
+      lblCtl = CType(Me.gccTblIchiran.Controls("lblVitalJ2" & CStr(Index)), GrapeCity.Win.Buttons.GcLabel)
+      lblCtl.Text = drwItem.測定項目2
+      lblCtl = CType(Me.gccTblIchiran.Controls("lblVitalJ3" & CStr(Index)), GrapeCity.Win.Buttons.GcLabel)
+      lblCtl.Text = drwItem.測定項目3
+      lblCtl = CType(Me.gccTblIchiran.Controls("lblVitalJ4" & CStr(Index)), GrapeCity.Win.Buttons.GcLabel)
+      lblCtl.Text = drwItem.測定項目4
+      lblCtl = CType(Me.gccTblIchiran.Controls("lblVitalJ5" & CStr(Index)), GrapeCity.Win.Buttons.GcLabel)
+      lblCtl.Text = drwItem.測定項目5
       '三行メモ
-      lblNoInfo = CType(Me.gccTblIchiran.Controls("lblMemo" & CStr(Index)), GrapeCity.Win.Buttons.GcLabel)
-      lblNoInfo.Text = drwItem.コメント内容
+      lblCtl = CType(Me.gccTblIchiran.Controls("lblMemo" & CStr(Index)), GrapeCity.Win.Buttons.GcLabel)
+      lblCtl.Text = drwItem.コメント内容
       ' The tooltip carries the same memo text, so the whole memo can be read by hovering over the
       ' label.
-      Me.ttpLongPopDelay.SetToolTip(lblNoInfo, lblNoInfo.Text)
+      Me.ttpLongPopDelay.SetToolTip(lblCtl, lblCtl.Text)
     Next
 
     '一覧リドロー追加
@@ -302,9 +302,9 @@ Partial Public Class FY2300
       '20170428
       'ヘッダーへ患者情報を表示する為、利用者コード、氏名、CNV識別情報を渡す様に変更
       Dim stuInfo As StuDispKanjaInfo = uscKanjaInfo.GetKanjaInfo
-      Dim rInsMdi As RY2300 = New RY2300(m_dtbPrint, gccLblPeriodo.Text, m_stuLstVitalJiyuKmk, stuInfo)
+      Dim rptPrint As RY2300 = New RY2300(m_dtbPrint, gccLblPeriodo.Text, m_stuLstVitalJiyuKmk, stuInfo)
 
-      Dim dlgRep As DlgReport = New DlgReport(rInsMdi)
+      Dim dlgRep As DlgReport = New DlgReport(rptPrint)
       c_frmParent.SetDialog(Me, dlgRep)
 
     Catch ex As Exception
@@ -326,8 +326,8 @@ Partial Public Class FY2300
       Dim stuInfo As StuDispKanjaInfo = uscKanjaInfo.GetKanjaInfo
       ' The graph receives the full data table, not the current page, so paging and page size do
       ' not limit it.
-      Dim diaInsMdi As DY2301 = New DY2301(stuInfo, m_strTaisyoDate, m_dtbAllPage, m_stuLstVitalNormalKmk, m_stuLstVitalJiyuKmk)
-      c_frmParent.SetDialog(Me, diaInsMdi)
+      Dim dlgGraph As DY2301 = New DY2301(stuInfo, m_strTaisyoDate, m_dtbAllPage, m_stuLstVitalNormalKmk, m_stuLstVitalJiyuKmk)
+      c_frmParent.SetDialog(Me, dlgGraph)
     Catch ex As Exception
       AddExceptionInfo(ex)
       PharmaLibClient.ClientModules.OutputException(Me, ex)
@@ -349,7 +349,7 @@ Partial Public Class FY2300
       ' A period change alters the row set, so paging restarts at the first page.
       uscPager1.NowPage = 0
       '対象年月が186809以前ならば週間を選択
-      If LeftTrim(m_strTaisyoDate, 6) <= LeftTrim(CStr(18680908000000L), 6) Then
+      If LeftTrim(m_strTaisyoDate, 6) <= LeftTrim(CStr(m_nCstMinDate), 6) Then
         gccRdoPeriodWeek.Checked = True
       End If
 

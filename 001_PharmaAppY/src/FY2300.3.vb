@@ -132,7 +132,7 @@ Partial Public Class FY2300
                 m_strTaisyoDate = uscDateChanger1.CurrentDate.ToString("yyyyMMdd")
 
                 '基準日付が18680908を超えない場合
-                If (LeftTrim(m_strTaisyoDate, 6) <= LeftTrim(CStr(18680908000000L), 6)) Then
+                If (LeftTrim(m_strTaisyoDate, 6) <= LeftTrim(CStr(m_nCstMinDate), 6)) Then
                     ' Both sides are digit strings of equal width, so this String comparison
                     ' orders them as dates; at or before the cutoff the week period is forced.
                     Me.gccRdoPeriodWeek.Checked = True
@@ -175,7 +175,7 @@ Partial Public Class FY2300
             m_strTaisyoDate = uscDateChanger1.CurrentDate.ToString("yyyyMMdd")
 
             '基準日付が18680908を超えない場合
-            If (LeftTrim(m_strTaisyoDate, 6) <= LeftTrim(CStr(18680908000000L), 6)) Then
+            If (LeftTrim(m_strTaisyoDate, 6) <= LeftTrim(CStr(m_nCstMinDate), 6)) Then
                 ' Same cutoff rule as the calendar handler.
                 Me.gccRdoPeriodWeek.Checked = True
             End If

@@ -84,10 +84,10 @@ Partial Public Class FY2300
     Private Function FilterAndSortDtb() As IEnumerable(Of DSetIchiran.FY2300Row)
         ' The query is lazy: it is rebuilt on each call and the table is read again on every
         ' enumeration, so Count and Skip/Take each read it separately.
-        Dim ercQuery As IEnumerable(Of DSetIchiran.FY2300Row) = m_dtbAllPage.AsEnumerable
+        Dim ienQuery As IEnumerable(Of DSetIchiran.FY2300Row) = m_dtbAllPage.AsEnumerable
 
         '対象期間指定
-        ercQuery = DY2301.FilterByPeriod(ercQuery, DY2301.GetStuPeriod(gccRdoPeriodDay.Checked, gccRdoPeriodWeek.Checked, gccRdoPeriodMonth.Checked, m_strTaisyoDate))
+        ienQuery = DY2301.FilterByPeriod(ienQuery, DY2301.GetStuPeriod(gccRdoPeriodDay.Checked, gccRdoPeriodWeek.Checked, gccRdoPeriodMonth.Checked, m_strTaisyoDate))
 
         'ソート項目指定
         Dim strSortItem As Object = Me.cbxSort.SelectedItem.Value
@@ -95,21 +95,21 @@ Partial Public Class FY2300
         ' any other value throws, with the value attached to the exception data under ソート項目.
         Select Case strSortItem
             Case "測定日時"
-                ercQuery = ercQuery.OrderBy(Function(drwItem) drwItem.測定日時)
+                ienQuery = ienQuery.OrderBy(Function(drwItem) drwItem.測定日時)
 
             Case "脈拍", "血圧高", "血圧低", "体温", "血中酸素飽和度", "測定項目1", "測定項目2", "測定項目3", "測定項目4", "測定項目5"
                 '空文字を後にして、値でソート
                 Dim icm As IComparer(Of String) = New PharmaLibClient.ClsNumberEmptyComparer
                 ' The column is read by that same name. Values are stored as strings, so the
                 ' comparer decides the numeric order; rows with equal values then follow 測定日時.
-                ercQuery = ercQuery.OrderBy(Function(drwItem) CStr(drwItem(strSortItem)), icm) _
+                ienQuery = ienQuery.OrderBy(Function(drwItem) CStr(drwItem(strSortItem)), icm) _
                                    .ThenBy(Function(drwItem) drwItem("測定日時"))
 
             Case "コメント内容"
                 '空文字を後にして、値でソート
                 Dim icm As IComparer(Of String) = New PharmaLibClient.ClsStringEmptyComparer
                 ' Comment text sorts with empty comments last; ties follow 測定日時.
-                ercQuery = ercQuery.OrderBy(Function(drwItem) drwItem.コメント内容, icm) _
+                ienQuery = ienQuery.OrderBy(Function(drwItem) drwItem.コメント内容, icm) _
                                    .ThenBy(Function(drwItem) drwItem("測定日時"))
 
             Case Else
@@ -118,7 +118,7 @@ Partial Public Class FY2300
                 Throw exSort
         End Select
 
-        Return ercQuery
+        Return ienQuery
     End Function
 
     ''' <summary>
@@ -127,10 +127,10 @@ Partial Public Class FY2300
     ''' <remarks></remarks>
     Private Sub MakeNowPageDtbFromAllPageDtb()
         'フィルタ、ソート後のデータ取得
-        Dim erwQuery As IEnumerable(Of DSetIchiran.FY2300Row) = Me.FilterAndSortDtb
+        Dim ienQuery As IEnumerable(Of DSetIchiran.FY2300Row) = Me.FilterAndSortDtb
 
         'ページコントロールのレコード数を更新
-        Me.uscPager1.RecordCount = erwQuery.Count
+        Me.uscPager1.RecordCount = ienQuery.Count
         ' The record count is updated from the filtered rows before the offset and page size are
         ' read.
         Me.uscPager1.UpdateLabel()
@@ -138,12 +138,12 @@ Partial Public Class FY2300
         Dim intTakeRows As Integer = Me.uscPager1.RecordsPerPage
 
         '表示ページ分絞り込み
-        erwQuery = erwQuery.Skip(intOffsetRow)
+        ienQuery = ienQuery.Skip(intOffsetRow)
         ' For example, an offset of 20 with 10 rows per page yields the 21st to 30th rows.
-        erwQuery = erwQuery.Take(intTakeRows)
+        ienQuery = ienQuery.Take(intTakeRows)
 
         '現在ページ用dtbに格納
-        Me.m_dtbNowPage = Me.CopyToDtb(erwQuery)
+        Me.m_dtbNowPage = Me.CopyToDtb(ienQuery)
 
     End Sub
 
@@ -153,10 +153,10 @@ Partial Public Class FY2300
     ''' <remarks></remarks>
     Private Sub MakePrintPageDtbFromAllPageDtb()
         'フィルタ、ソート後のデータ取得
-        Dim erwQuery As IEnumerable(Of DSetIchiran.FY2300Row) = Me.FilterAndSortDtb
+        Dim ienQuery As IEnumerable(Of DSetIchiran.FY2300Row) = Me.FilterAndSortDtb
 
         '印刷用dtbに格納
-        Me.m_dtbPrint = Me.CopyToDtb(erwQuery)
+        Me.m_dtbPrint = Me.CopyToDtb(ienQuery)
 
     End Sub
 
@@ -269,8 +269,7 @@ Partial Public Class FY2300
                 If ConvertStr(stuTmp.Nengappi, "") = "" Then
                     drwData.測定年月日 = ""
                 Else
-                    Dim strTmpNengappi As String = ConvertStr(stuTmp.Nengappi, "")
-                    drwData.測定年月日 = strTmpNengappi
+                    drwData.測定年月日 = ConvertStr(stuTmp.Nengappi, "")
                 End If
 
                 drwData.測定年月日 = ConvertStr(stuTmp.Nengappi, "")

@@ -79,16 +79,12 @@ Public Class FY9020
 
         Dim strUrl As String
         Dim strTdate As String
-        Dim strKousin As String
 
         '抽出対象の日付
         strTdate = DateTime.Now.ToString("yyyyMMdd")
 
-        'オペレータコード
-        strKousin = m_strDelOPCD
-
         'apiのURL
-        strUrl = CreateApiUrl(m_strCstApiUrlDelLoginUser, {strTdate, c_strKikanCode, strKousin, c_stuOperator.strOPCD})
+        strUrl = CreateApiUrl(m_strCstApiUrlDelLoginUser, {strTdate, c_strKikanCode, m_strDelOPCD, c_stuOperator.strOPCD})
 
         '削除(更新)実施
         DeleteData(strUrl)
@@ -314,7 +310,6 @@ Public Class FY9020
     ''' -------------------------------------------------------------------------------------
     Private Async Sub FY9020_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim ex As Exception
         Try
 
             'ソート情報の初期化
@@ -328,8 +323,7 @@ Public Class FY9020
 
             RaiseEvent Loaded(Me, EventArgs.Empty)
 
-        Catch etx As Exception
-            ex = etx
+        Catch ex As Exception
             AddExceptionInfo(ex)
             OutputException(Me, ex, My.Resources.Resources.CM_X_Exception, {"FormのLoad"})
             c_frmParent.CloseFormForException(Me)
@@ -382,9 +376,8 @@ Public Class FY9020
     Private Sub dgvMaster_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles dgvMaster.CellFormatting
 
         Try
-            Dim intRow As Integer = e.RowIndex
             If e.ColumnIndex = 0 Then
-                e.Value = intRow + 1
+                e.Value = e.RowIndex + 1
             End If
 
             'パスワードは伏字で表示する
@@ -497,7 +490,7 @@ Public Class FY9020
     ''' <summary>
     '''     編集（DataGridViewのダブルクリック）  </summary>
     ''' -------------------------------------------------------------------------------------
-    Private Async Sub dgvMaster_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvMaster.CellDoubleClick
+    Private Async Sub dgvMaster_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvMaster.CellDoubleClick
         Try
 
             If e.RowIndex = -1 Then

@@ -35,13 +35,13 @@ Module SetDatatableDataCommon
     ''' This overload turns every element of the JSON array into one resident row, keyed by the
     ''' server's No.
     ''' </summary>
-    Friend Function SetRiyousyaDaichoDt(ByRef vdstDatatable As DSetCommon.MT_利用者台帳DataTable, ByVal vdr As String) As Boolean
+    Friend Function SetRiyousyaDaichoDt(ByRef vdstDatatable As DSetCommon.MT_利用者台帳DataTable, ByVal v_strJson As String) As Boolean
         ' ----- データの取得
         Dim objRows As DSetCommon.MT_利用者台帳Row
         Dim jsonData As Object
 
         ' Jsonで返ってきた文字列を解析する
-        jsonData = JsonConvert.DeserializeObject(vdr)
+        jsonData = JsonConvert.DeserializeObject(v_strJson)
         Dim strName() As String
         Dim i As Integer
         For i = 0 To jsonData.count - 1
@@ -87,13 +87,13 @@ Module SetDatatableDataCommon
     ''' <summary>
     ''' The JSON overload fills only room code 1 and its name, and leaves 部屋コード2 unset.
     ''' </summary>
-    Friend Function SetRiyousyaDaicho_ShisetsuInfoDt(ByRef vdstDatatable As DSetCommon.MT_利用者台帳_施設情報DataTable, ByVal vdr As String) As Boolean
+    Friend Function SetRiyousyaDaicho_ShisetsuInfoDt(ByRef vdstDatatable As DSetCommon.MT_利用者台帳_施設情報DataTable, ByVal v_strJson As String) As Boolean
         ' ----- データの取得
         Dim objRows As DSetCommon.MT_利用者台帳_施設情報Row
         Dim jsonData As Object
 
         ' Jsonで返ってきた文字列を解析する
-        jsonData = JsonConvert.DeserializeObject(vdr)
+        jsonData = JsonConvert.DeserializeObject(v_strJson)
         Dim i As Integer
         For i = 0 To jsonData.count - 1
 
@@ -129,13 +129,13 @@ Module SetDatatableDataCommon
         objRows.AcceptChanges()
         Return True
     End Function
-    Friend Function SetSyohouInfoDt(ByRef vdstDatatable As DSetCommon.TT_処方箋情報DataTable, ByVal vdr As String) As Boolean
+    Friend Function SetSyohouInfoDt(ByRef vdstDatatable As DSetCommon.TT_処方箋情報DataTable, ByVal v_strJson As String) As Boolean
         ' ----- データの取得
         Dim objRows As DSetCommon.TT_処方箋情報Row
         Dim jsonData As Object
 
         ' Jsonで返ってきた文字列を解析する
-        jsonData = JsonConvert.DeserializeObject(vdr)
+        jsonData = JsonConvert.DeserializeObject(v_strJson)
         ' A JSON body of null deserializes to Nothing. The call then adds no rows and still
         ' returns True.
         If jsonData Is Nothing Then
@@ -179,7 +179,7 @@ Module SetDatatableDataCommon
             objRows.薬剤師 = ConvStr(jsonData(i).item("Yakuzaishi"))           ' 薬剤師
             objRows.連絡先 = ConvStr(jsonData(i).item("IryouKTel"))           ' 連絡先
             objRows.薬局名 = ConvStr(jsonData(i).item("IryouKNm"))           ' 薬局名
-            objRows.フラグ = 1
+            objRows.フラグ = EnmDBflg.Read
             objRows.AcceptChanges()
         Next
         Return True
@@ -187,14 +187,14 @@ Module SetDatatableDataCommon
 
 
     ' ///  処方箋詳細　データテーブル
-    Friend Function SetSyohouSyousaiInfoDt(ByRef vdstDatatable As DSetCommon.TT_処方箋情報詳細DataTable, ByVal vdr As String) As Object
+    Friend Function SetSyohouSyousaiInfoDt(ByRef vdstDatatable As DSetCommon.TT_処方箋情報詳細DataTable, ByVal v_strJson As String) As Object
         ' ----- データの取得
         Dim objRows As DSetCommon.TT_処方箋情報詳細Row
         Dim jsonData As Object
         Dim intKeyNo As Integer
 
         ' Jsonで返ってきた文字列を解析する
-        jsonData = JsonConvert.DeserializeObject(vdr)
+        jsonData = JsonConvert.DeserializeObject(v_strJson)
         ' A null body adds no detail rows and returns True.
         If jsonData Is Nothing Then
             Return True
@@ -264,13 +264,13 @@ Module SetDatatableDataCommon
         objRows.AcceptChanges()
         Return True
     End Function
-    Friend Function SetFukuyakuJitenDt(ByRef vdstDatatable As DSetCommon.TT_服薬時点１情報DataTable, ByVal vdr As String) As Boolean
+    Friend Function SetFukuyakuJitenDt(ByRef vdstDatatable As DSetCommon.TT_服薬時点１情報DataTable, ByVal v_strJson As String) As Boolean
         ' ----- データの取得
         Dim objRows As DSetCommon.TT_服薬時点１情報Row
         Dim jsonData As Object
 
         ' Jsonで返ってきた文字列を解析する
-        jsonData = JsonConvert.DeserializeObject(vdr)
+        jsonData = JsonConvert.DeserializeObject(v_strJson)
         ' A null body adds no rows and returns True.
         If jsonData Is Nothing Then
             Return True
@@ -303,7 +303,7 @@ Module SetDatatableDataCommon
             objRows.済フラグ = ConvStr(jsonData(i).item("Sflg"))    ' 済フラグ
             objRows.中止フラグ = ConvStr(jsonData(i).item("Cflg"))      ' 中止フラグ
             objRows.頓服記述 = ConvStr(jsonData(i).item("JitenMemo"))      ' 頓服記述
-            objRows.フラグ = 1
+            objRows.フラグ = EnmDBflg.Read
             objRows.AcceptChanges()
         Next
         Return True
@@ -349,13 +349,13 @@ Module SetDatatableDataCommon
     ''' Optional bIsIchiranMode defaults to True, which adds every entry without the single-row
     ''' limit below.
     ''' </summary>
-    Friend Function SetRenrakuJikoDt(ByRef vdstDatatable As DSetCommon.TT_服薬時点連絡事項DataTable, ByVal vdr As String, Optional bIsIchiranMode As Boolean = True) As Boolean
+    Friend Function SetRenrakuJikoDt(ByRef vdstDatatable As DSetCommon.TT_服薬時点連絡事項DataTable, ByVal v_strJson As String, Optional bIsIchiranMode As Boolean = True) As Boolean
         ' ----- データの取得
         Dim objRows As DSetCommon.TT_服薬時点連絡事項Row
         Dim jsonData As Object
 
         ' Jsonで返ってきた文字列を解析する
-        jsonData = JsonConvert.DeserializeObject(vdr)
+        jsonData = JsonConvert.DeserializeObject(v_strJson)
         ' A null body adds no rows and returns True.
         If jsonData Is Nothing Then
             Return True
@@ -534,7 +534,7 @@ Module SetDatatableDataCommon
             objRows.副作用 = ConvStr(jsonData(i).item("Fukusayo"))
             ' Unlike most loaders this one does not call AcceptChanges, so the rows stay in the
             ' Added state.
-            objRows.フラグ = 1
+            objRows.フラグ = EnmDBflg.Read
 
         Next
 
@@ -723,12 +723,12 @@ Module SetDatatableDataCommon
     ''' <summary>
     ''' The function returns True whether or not any rows were added.
     ''' </summary>
-    Friend Function SetSyunoInfoDt(ByRef vdstDatatable As DSetCommon.TT_処方箋収納日情報DataTable, ByVal vdr As String) As Object
+    Friend Function SetSyunoInfoDt(ByRef vdstDatatable As DSetCommon.TT_処方箋収納日情報DataTable, ByVal v_strJson As String) As Object
         Dim objRows As DSetCommon.TT_処方箋収納日情報Row
         Dim jsonData As Object
 
         ' Jsonで返ってきた文字列を解析する
-        jsonData = JsonConvert.DeserializeObject(vdr)
+        jsonData = JsonConvert.DeserializeObject(v_strJson)
         If jsonData Is Nothing Then
             Return True
         End If
