@@ -157,7 +157,7 @@ Public Module ClientFunctions
                                 Dim strarr() As String = Split(ConvStr(v_dctControl.Item(strKeyName)), vbCrLf)
                                 If strarr.Length = 1 Then  'CheckState, Value
                                     If ConvStr(DirectCast(objFind(0), ComboBox).SelectedValue) <> ConvStr(v_dctControl.Item(strKeyName)) Then Return True
-                                ElseIf CDbl(strarr(1)) = 2 Then
+                                ElseIf CDbl(strarr(1)) = EnmControlPropetyType.Text Then
                                     If ConvStr(DirectCast(objFind(0), ComboBox).Text) <> ConvStr(strarr(0)) Then Return True
                                 End If
                             End If
@@ -353,19 +353,19 @@ Public Module ClientFunctions
     ''' SortedDictionary（ソート機能付き）で処理するバージョン
     ''' </summary>
     ''' <param name="v_strKey">キーとして入れる文字列</param>
-    ''' <param name="v_nValue">値</param>
+    ''' <param name="v_strValue">値</param>
     ''' <param name="r_dctOutput">値段としてして入れるDictionary</param>
     ''' <returns>True：成功/False：失敗</returns>
     Public Function SaveValueToDictionaly( _
            ByVal v_strKey As String, _
-           ByVal v_nValue As String, _
+           ByVal v_strValue As String, _
            ByRef r_dctOutput As SortedDictionary(Of String, String)) _
            As Boolean
 
         If Not r_dctOutput.ContainsKey(v_strKey) Then
-            r_dctOutput.Add(v_strKey, v_nValue)
+            r_dctOutput.Add(v_strKey, v_strValue)
         Else
-            r_dctOutput.Item(v_strKey) += v_nValue
+            r_dctOutput.Item(v_strKey) += v_strValue
         End If
         Return False
     End Function

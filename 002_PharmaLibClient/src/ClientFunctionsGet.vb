@@ -74,8 +74,8 @@ Partial Public Module ClientFunctions
                 objGetData.strRoomNm = objRiyousyaApiData.RoomNm
 
                 If objRiyousyaApiData.pict <> "" Then
-                    Dim bImageByte() As Byte = Convert.FromBase64String(objRiyousyaApiData.pict)
-                    objGetData.imgFace = imgConverter.ConvertFrom(bImageByte)
+                    Dim bytArrImage() As Byte = Convert.FromBase64String(objRiyousyaApiData.pict)
+                    objGetData.imgFace = imgConverter.ConvertFrom(bytArrImage)
                 End If
 
             End If
@@ -178,8 +178,8 @@ Partial Public Module ClientFunctions
                 objGetData.strSistuNm = objKanjaApiData.SistuNm
 
                 If objKanjaApiData.pict <> "" Then
-                    Dim bImageByte() As Byte = Convert.FromBase64String(objKanjaApiData.pict)
-                    objGetData.imgFace = imgConverter.ConvertFrom(bImageByte)
+                    Dim bytArrImage() As Byte = Convert.FromBase64String(objKanjaApiData.pict)
+                    objGetData.imgFace = imgConverter.ConvertFrom(bytArrImage)
                 End If
             End If
 

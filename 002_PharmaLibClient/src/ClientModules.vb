@@ -336,7 +336,7 @@ Public Module ClientModules
         Dim strCapture As String = ""
         ' On a background thread the dialog receives an empty capture string.
         If Not Threading.Thread.CurrentThread.IsBackground Then
-            strCapture = ConvBase64FromImg(CaptureControl(frmTarget, 0.4D))
+            strCapture = ConvBase64FromImg(CaptureControl(frmTarget, c_dCstScreenshotScale))
         End If
 
         Dim strHistory As String = ""
@@ -444,10 +444,10 @@ Public Module ClientModules
     Public Sub InitGcCalendarRange(gccCalendar As GcCalendar)
 
         'GCCalendarで選択できる日付の範囲は1868年9月8日～2999年12月31日とする
-        gccCalendar.MinDate = ConvertDate(Left(18680908000000, 8))
+        gccCalendar.MinDate = ConvertDate(Left(m_nCstMinDate, 8))
         ' Left turns the number into text and keeps the first eight digits, the yyyyMMdd part,
         ' here "29991231".
-        gccCalendar.MaxDate = ConvertDate(Left(29991231000000, 8))
+        gccCalendar.MaxDate = ConvertDate(Left(m_nCstMaxDate, 8))
 
     End Sub
 
@@ -458,8 +458,8 @@ Public Module ClientModules
     Public Sub InitGcDateRange(gccDate As GcDate)
 
         'GcDateで選択できる日付の範囲は1868年9月8日～2999年12月31日とする
-        gccDate.MinDate = ConvertDate(Left(18680908000000, 8))
-        gccDate.MaxDate = ConvertDate(Left(29991231000000, 8))
+        gccDate.MinDate = ConvertDate(Left(m_nCstMinDate, 8))
+        gccDate.MaxDate = ConvertDate(Left(m_nCstMaxDate, 8))
 
     End Sub
 
@@ -579,16 +579,13 @@ Public Module ClientModules
     ''' <returns>対象行のレコード番号 格納されていない場合は-1を返す</returns>
     Public Function GetDgvRowNumer(objDgv As DataGridView, nColNum As Integer, strValue As String) As Integer
 
-        Dim intRowIdx As Integer
-
         For Each objDgvr As DataGridViewRow In objDgv.Rows
 
             ' The first row whose cell text equals strValue wins. Every row checked before it must
             ' have a non-Nothing Value in column nColNum, since ToString is called on it.
             If objDgvr.Cells(nColNum).Value.ToString() = strValue Then
 
-                intRowIdx = objDgvr.Index
-                Return intRowIdx
+                Return objDgvr.Index
 
             End If
 

@@ -301,15 +301,13 @@ Public Class ClsConvFukuCode
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Shared Function ConvYakuTypeCodeToName(ByVal strCode As String) As String
-        Dim byLen As Byte, strText As String
+        Dim byLen As Byte
 
         ' This reads m_strArrYakuType, so "2" gives "個別医薬品(YJ)コード" and "5" gives "ＪＡＮコード".
         byLen = (m_strArrYakuType.Length / 2) - 1
-        strText = ""
         For i As Byte = 0 To byLen
             If m_strArrYakuType(i, 0) = strCode Then
-                strText = strText & m_strArrYakuType(i, 1)
-                Return strText
+                Return m_strArrYakuType(i, 1)
             End If
         Next
         Return ""

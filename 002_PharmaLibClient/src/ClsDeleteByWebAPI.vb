@@ -57,14 +57,13 @@ Public Class ClsDeleteByWebAPI
         ' shared cache before the DELETE request, so a later call reuses the token even if the
         ' request throws.
         Dim strAccessToken As String = m_strAccessToken
-        Dim strGetTokenUrl1 As String = strGetTokenUrl
         Dim dteExpires As Date = m_dteExpires
 
         Try
             ' Tests the shared expiry; it holds the same value as the local copy at this point.
             If Now > m_dteExpires Then
                 'セキュリティトークンの取得
-                objClsAuthorizationWebAPI.GetWebAPIAccessToken(strGetTokenUrl1, r_strError, strAccessToken, dteExpires)
+                objClsAuthorizationWebAPI.GetWebAPIAccessToken(strGetTokenUrl, r_strError, strAccessToken, dteExpires)
             End If
             m_strAccessToken = strAccessToken
             m_dteExpires = dteExpires

@@ -58,8 +58,7 @@ Public Class ClsIchiranManager
                                Optional enmAlignType As EnmAlignType = EnmAlignType.CenterMiddle,
                                Optional strText As String = "",
                                Optional dFontSize As Single = m_dCstLblFontSize) As GcLabel
-        Dim strNm As String = strBaseName
-        Dim objLbl As GcLabel = MakeGcLabel(strNm, enmAlignType, strText, dFontSize)
+        Dim objLbl As GcLabel = MakeGcLabel(strBaseName, enmAlignType, strText, dFontSize)
 
         AddControl(objLbl, nCol, nRow)
 
@@ -135,12 +134,11 @@ Public Class ClsIchiranManager
                                 nCol As Integer,
                                 nRow As Integer,
                                 Optional strText As String = "") As GcButton
-        Dim strNm As String = strBaseName
-        Dim objLbl As GcButton = MakeGcButton(strNm, strText)
+        Dim objBtn As GcButton = MakeGcButton(strBaseName, strText)
 
-        AddControl(objLbl, nCol, nRow)
+        AddControl(objBtn, nCol, nRow)
 
-        Return objLbl
+        Return objBtn
 
     End Function
 

@@ -220,17 +220,17 @@ Public Class DlgExceptionMsg
     ''' <param name="strDirectMsg">Resource例外以外で直接提示したいメッセージ</param>
     ''' <remarks></remarks>
     Private Sub SetCtlFromException(ByVal ex As Exception, ByVal strDirectMsg As String)
-        Dim nActiveResource As Exception
+        Dim exResource As Exception
 
-        nActiveResource = GetResourceException(ex)
+        exResource = GetResourceException(ex)
 
-        If nActiveResource Is Nothing Then
+        If exResource Is Nothing Then
             ' strDirectMsg must not be Nothing when no exception in the chain carries "[X]",
             ' because Regex.Replace throws on Nothing. Only a leading "[X]" is stripped, so a
             ' marker further in stays in the text.
             lblError.Text = Regex.Replace(strDirectMsg, "^\[X\]", "")
         Else
-            lblError.Text = Regex.Replace(nActiveResource.Message, "^\[X\]", "")
+            lblError.Text = Regex.Replace(exResource.Message, "^\[X\]", "")
         End If
 
         lbxErrDetail.Items.AddRange(m_lstErrMsgs.ToArray())
@@ -356,11 +356,8 @@ Public Class DlgExceptionMsg
         gccHeadingContainer.IsExpanded = False
         Me.Height = ScaleHight(m_nCstDetailHideHight)
 
-        Me.MinimumSize = New Size(800, ScaleHight(m_nCstDetailHideHight))
-        ' The collapsed size of 800x300 equals the minimum and the expanded size of 1300x800
-        ' equals the maximum. The literal 800s match m_nCstDetailHideWidth and
-        ' m_nCstDetailShowHight and must stay in step with them.
-        Me.MaximumSize = New Size(m_nCstDetailShowWidth, ScaleHight(800))
+        Me.MinimumSize = New Size(m_nCstDetailHideWidth, ScaleHight(m_nCstDetailHideHight))
+        Me.MaximumSize = New Size(m_nCstDetailShowWidth, ScaleHight(m_nCstDetailShowHight))
 
         'ログインされていない=ログイン画面発生の場合
         If c_stuOperator.bIslogined = False AndAlso c_strApiBaseUrl = "" Then
@@ -385,9 +382,9 @@ Public Class DlgExceptionMsg
     Private Sub gccHeadingContainer_IsExpandedChanged(sender As Object, e As EventArgs) Handles gccHeadingContainer.IsExpandedChanged
         If gccHeadingContainer.IsExpanded Then
             Me.Width = m_nCstDetailShowWidth
-            Me.Height = ScaleHight(800)
+            Me.Height = ScaleHight(m_nCstDetailShowHight)
         Else
-            Me.Width = 800
+            Me.Width = m_nCstDetailHideWidth
             Me.Height = ScaleHight(m_nCstDetailHideHight)
         End If
     End Sub

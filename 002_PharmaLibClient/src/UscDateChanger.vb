@@ -82,7 +82,7 @@ Public Class UscDateChanger
         End If
         ' Both sides are fixed-width 8-digit strings, so string order matches date order. Example:
         ' "20180302" > "18680908" steps back, but a value of 1868-09-08 stays put.
-        If Format(Me.CurrentDate, "yyyyMMdd") > Mid(CStr(18680908000000), 1, 8) Then
+        If Format(Me.CurrentDate, "yyyyMMdd") > Mid(CStr(m_nCstMinDate), 1, 8) Then
             Me.gccDteDisp.Value = Me.CurrentDate.AddDays(-1)
             RaiseEvent PrevButtonClick(Me, e)
         End If
@@ -98,7 +98,7 @@ Public Class UscDateChanger
             Me.gccDteDisp.Value = Now
         End If
         ' From 2999-12-30 one step reaches 2999-12-31, and no further step happens after that.
-        If Format(Me.CurrentDate, "yyyyMMdd") < Mid(CStr(29991231000000), 1, 8) Then
+        If Format(Me.CurrentDate, "yyyyMMdd") < Mid(CStr(m_nCstMaxDate), 1, 8) Then
             Me.gccDteDisp.Value = Me.CurrentDate.AddDays(1)
             RaiseEvent NextButtonClick(Me, e)
         End If

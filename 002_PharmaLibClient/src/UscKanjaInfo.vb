@@ -40,8 +40,8 @@ Public Class UscKanjaInfo
 
         ' Every child starts hidden in the designer, so show them only after the fields above are
         ' filled and the placeholder texts never appear.
-        For Each lbl As Control In GcTableLayoutContainer1.Controls
-            lbl.Visible = True
+        For Each ctl As Control In GcTableLayoutContainer1.Controls
+            ctl.Visible = True
         Next
 
         GcTableLayoutContainer1.Visible = True

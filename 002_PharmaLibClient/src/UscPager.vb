@@ -117,8 +117,7 @@ Public Class UscPager
         End If
         ' Raised even when the page is already at a bound, with the unchanged page in the args.
         ' Handlers can cast the args to PagerBtnClickEventArgs to read the page.
-        Dim btnEvtArgs As PagerBtnClickEventArgs = New PagerBtnClickEventArgs(m_nNowPage)
-        RaiseEvent PrevButtonClick(Me, btnEvtArgs)
+        RaiseEvent PrevButtonClick(Me, New PagerBtnClickEventArgs(m_nNowPage))
         UpdateLabel()
     End Sub
 
@@ -126,22 +125,19 @@ Public Class UscPager
         If (m_nNowPage < GetPageMax()) Then
             m_nNowPage += 1
         End If
-        Dim btnEvtArgs As PagerBtnClickEventArgs = New PagerBtnClickEventArgs(m_nNowPage)
-        RaiseEvent NextButtonClick(Me, btnEvtArgs)
+        RaiseEvent NextButtonClick(Me, New PagerBtnClickEventArgs(m_nNowPage))
         UpdateLabel()
     End Sub
 
     Private Sub btnFirstPage_Click(sender As Object, e As EventArgs) Handles btnFirstPage.Click
         m_nNowPage = 0
-        Dim btnEvtArgs As PagerBtnClickEventArgs = New PagerBtnClickEventArgs(m_nNowPage)
-        RaiseEvent FirstButtonClick(Me, btnEvtArgs)
+        RaiseEvent FirstButtonClick(Me, New PagerBtnClickEventArgs(m_nNowPage))
         UpdateLabel()
     End Sub
 
     Private Sub btnLastPage_Click(sender As Object, e As EventArgs) Handles btnLastPage.Click
         m_nNowPage = GetPageMax()
-        Dim btnEvtArgs As PagerBtnClickEventArgs = New PagerBtnClickEventArgs(m_nNowPage)
-        RaiseEvent LastButtonClick(Me, btnEvtArgs)
+        RaiseEvent LastButtonClick(Me, New PagerBtnClickEventArgs(m_nNowPage))
         UpdateLabel()
     End Sub
 

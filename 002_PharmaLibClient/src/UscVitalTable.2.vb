@@ -431,7 +431,7 @@ Partial Public Class UscVitalTable
     '**********************************************************************************
     Public Function GetRowTitleByRowIdx(ByVal nIdx As Integer) As String
         ' The index is zero-based, so row 01 is index 0.
-        Return m_ctlArrRowTitle(nIdx).Text.ToString
+        Return m_ctlArrRowTitle(nIdx).Text
     End Function
 #End Region
 End Class

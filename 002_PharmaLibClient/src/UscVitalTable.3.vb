@@ -20,7 +20,7 @@ Partial Public Class UscVitalTable
     End Sub
 
     Public Function GetUnitByRowIdx(nIdx As Integer) As String
-        GetUnitByRowIdx = m_ctlArrUnit(nIdx).Text.ToString
+        GetUnitByRowIdx = m_ctlArrUnit(nIdx).Text
     End Function
 
     Public Sub SetUnitByRowIdx(nIdx As Integer, strUnit As String)
@@ -28,7 +28,7 @@ Partial Public Class UscVitalTable
     End Sub
 
     Public Function GetValByRowIdx(nIdx As Integer) As String
-        GetValByRowIdx = m_ctlArrVal(nIdx).Text.ToString
+        GetValByRowIdx = m_ctlArrVal(nIdx).Text
     End Function
 
     Public Sub SetValByRowIdx(nIdx As Integer, strVal As String)
@@ -108,13 +108,13 @@ Partial Public Class UscVitalTable
     End Sub
 
     Public Sub gccNumVal_Validating(ByVal sender As Object, e As System.ComponentModel.CancelEventArgs) Handles gccNumVal01.Validating, gccNumVal02.Validating, gccNumVal03.Validating, gccNumVal04.Validating, gccNumVal05.Validating, gccNumVal06.Validating, gccNumVal07.Validating, gccNumVal08.Validating, gccNumVal09.Validating, gccNumVal10.Validating
-        Dim result = CType(sender, GrapeCity.Win.Editors.GcNumber)
-        Dim items = Me.gccNumValidator.GetValidateItems(result)
+        Dim gccNum = CType(sender, GrapeCity.Win.Editors.GcNumber)
+        Dim items = Me.gccNumValidator.GetValidateItems(gccNum)
         For Each item In items
             If item.IsValid = False Then
                 ' Selects the invalid entry so typing replaces it. The event is not cancelled, so
                 ' focus can still leave.
-                result.SelectAll()
+                gccNum.SelectAll()
             End If
         Next
 
