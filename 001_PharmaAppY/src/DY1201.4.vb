@@ -317,7 +317,7 @@ Partial Public Class DY1201
                     Dim wchkJiten = CType(wctl, CheckBox)
                     If wchkJiten IsNot Nothing Then
                         If wchkJiten.Checked() = True Then
-                            SaveValueToDictionaly(w_strJitenCD, "1", wdicJiten)
+                            SaveValueToDictionary(w_strJitenCD, "1", wdicJiten)
                         End If
                     End If
                 End If

@@ -71,7 +71,7 @@ Partial Public Class DY1201
                     Dim linqResultData = From stuFukuyaku In Me.m_stuLstFukuyakuInfoData
                                          Where stuFukuyaku.SyohouCD = strSyohouCD AndAlso stuFukuyaku.Kbn = "1" AndAlso stuFukuyaku.JitenCD = strCtrlName
                     If linqResultData.Count > 0 Then
-                        Call SaveValueToDictionaly(strCtrlName, CSng(ConvStr(linqResultData(0).Josu, "0")), m_dctJiten)
+                        Call SaveValueToDictionary(strCtrlName, CSng(ConvStr(linqResultData(0).Josu, "0")), m_dctJiten)
                     End If
                 Case 1, 2, 3
                     For j As Integer = 1 To 9
@@ -79,7 +79,7 @@ Partial Public Class DY1201
                         Dim linqResultData = From stuFukuyaku In Me.m_stuLstFukuyakuInfoData
                                              Where stuFukuyaku.SyohouCD = strSyohouCD AndAlso stuFukuyaku.Kbn = "1" AndAlso stuFukuyaku.JitenCD = strCtrlName
                         If linqResultData.Count > 0 Then
-                            Call SaveValueToDictionaly(strCtrlName, CSng(ConvStr(linqResultData(0).Josu, "0")), m_dctJiten)
+                            Call SaveValueToDictionary(strCtrlName, CSng(ConvStr(linqResultData(0).Josu, "0")), m_dctJiten)
                         End If
                     Next
             End Select

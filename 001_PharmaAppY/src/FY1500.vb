@@ -851,34 +851,34 @@ Public Class FY1500
                             ' Keys are 区分 followed by the time code from MakeFukuyakuJitenCD. The
                             ' split below reads only the first character as 区分 and the last two as
                             ' 時点コード. Wake-up and bedtime always use variant 1. Drugs sharing 区分
-                            ' and slot use the same key, and SaveValueToDictionaly decides how
+                            ' and slot use the same key, and SaveValueToDictionary decides how
                             ' their amounts combine.
-                            SaveValueToDictionaly(strKbnCD & MakeFukuyakuJitenCD(EnmFukuJiten.Kisyo, 1), m_clsArrSyohoYakuzaiInf(intj).dJKisyo, dicWrite)
+                            SaveValueToDictionary(strKbnCD & MakeFukuyakuJitenCD(EnmFukuJiten.Kisyo, 1), m_clsArrSyohoYakuzaiInf(intj).dJKisyo, dicWrite)
                         End If
 
                         ' 朝食
                         If m_clsArrSyohoYakuzaiInf(intj).dJAsa > 0 Then
-                            SaveValueToDictionaly(strKbnCD & MakeFukuyakuJitenCD(EnmFukuJiten.Asa, CByte(ConvNum(m_clsArrSyohoYakuzaiInf(intj).strJKbn, 1D))), m_clsArrSyohoYakuzaiInf(intj).dJAsa, dicWrite)
+                            SaveValueToDictionary(strKbnCD & MakeFukuyakuJitenCD(EnmFukuJiten.Asa, CByte(ConvNum(m_clsArrSyohoYakuzaiInf(intj).strJKbn, 1D))), m_clsArrSyohoYakuzaiInf(intj).dJAsa, dicWrite)
                         End If
 
                         ' 昼食
                         If m_clsArrSyohoYakuzaiInf(intj).dJHiru > 0 Then
-                            SaveValueToDictionaly(strKbnCD & MakeFukuyakuJitenCD(EnmFukuJiten.Hiru, CByte(ConvNum(m_clsArrSyohoYakuzaiInf(intj).strJKbn, 1D))), m_clsArrSyohoYakuzaiInf(intj).dJHiru, dicWrite)
+                            SaveValueToDictionary(strKbnCD & MakeFukuyakuJitenCD(EnmFukuJiten.Hiru, CByte(ConvNum(m_clsArrSyohoYakuzaiInf(intj).strJKbn, 1D))), m_clsArrSyohoYakuzaiInf(intj).dJHiru, dicWrite)
                         End If
 
                         ' 夕食
                         If m_clsArrSyohoYakuzaiInf(intj).dJYuu > 0 Then
-                            SaveValueToDictionaly(strKbnCD & MakeFukuyakuJitenCD(EnmFukuJiten.Yuu, CByte(ConvNum(m_clsArrSyohoYakuzaiInf(intj).strJKbn, 1D))), m_clsArrSyohoYakuzaiInf(intj).dJYuu, dicWrite)
+                            SaveValueToDictionary(strKbnCD & MakeFukuyakuJitenCD(EnmFukuJiten.Yuu, CByte(ConvNum(m_clsArrSyohoYakuzaiInf(intj).strJKbn, 1D))), m_clsArrSyohoYakuzaiInf(intj).dJYuu, dicWrite)
                         End If
 
                         ' 就寝
                         If m_clsArrSyohoYakuzaiInf(intj).dJSyushin > 0 Then
-                            SaveValueToDictionaly(strKbnCD & MakeFukuyakuJitenCD(EnmFukuJiten.Syushin, 1), m_clsArrSyohoYakuzaiInf(intj).dJSyushin, dicWrite)
+                            SaveValueToDictionary(strKbnCD & MakeFukuyakuJitenCD(EnmFukuJiten.Syushin, 1), m_clsArrSyohoYakuzaiInf(intj).dJSyushin, dicWrite)
                         End If
 
                         ' その他
                         If m_clsArrSyohoYakuzaiInf(intj).dJEtc > 0 Then
-                            SaveValueToDictionaly(strKbnCD & MakeFukuyakuJitenCD(EnmFukuJiten.Sonota, CByte(ConvNum(m_clsArrSyohoYakuzaiInf(intj).strJKbn, 1D))), m_clsArrSyohoYakuzaiInf(intj).dJEtc, dicWrite)
+                            SaveValueToDictionary(strKbnCD & MakeFukuyakuJitenCD(EnmFukuJiten.Sonota, CByte(ConvNum(m_clsArrSyohoYakuzaiInf(intj).strJKbn, 1D))), m_clsArrSyohoYakuzaiInf(intj).dJEtc, dicWrite)
                         End If
 
                     End If

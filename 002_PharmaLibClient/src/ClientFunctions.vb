@@ -356,7 +356,7 @@ Public Module ClientFunctions
     ''' <param name="v_strValue">値</param>
     ''' <param name="r_dctOutput">値段としてして入れるDictionary</param>
     ''' <returns>True：成功/False：失敗</returns>
-    Public Function SaveValueToDictionaly( _
+    Public Function SaveValueToDictionary( _
            ByVal v_strKey As String, _
            ByVal v_strValue As String, _
            ByRef r_dctOutput As SortedDictionary(Of String, String)) _
@@ -379,7 +379,7 @@ Public Module ClientFunctions
     ''' <param name="v_nValue">値</param>
     ''' <param name="r_dctOutput">値段としてして入れるDictionary</param>
     ''' <returns>True：成功/False：失敗</returns>
-    Public Function SaveValueToDictionaly( _
+    Public Function SaveValueToDictionary( _
            ByVal v_strKey As String, _
            ByVal v_nValue As Single, _
            ByRef r_dctOutput As SortedDictionary(Of String, Single)) _
@@ -400,7 +400,7 @@ Public Module ClientFunctions
     ''' <param name="v_nValue">値</param>
     ''' <param name="r_dctOutput">値段としてして入れるDictionary</param>
     ''' <returns>True：成功/False：失敗</returns>
-    Public Function SaveValueToDictionaly( _
+    Public Function SaveValueToDictionary( _
            ByVal v_strKey As String, _
            ByVal v_nValue As Single, _
            ByRef r_dctOutput As Dictionary(Of String, Single)) _
