@@ -81,11 +81,6 @@ Partial Public Class DY1201
         '最も古い収納日を取得
         Dim strRtnSyunouDate = "99991231"
 
-        ' With no matching record there is no oldest date, so the count is 0.
-        If lstStuSyunoInfoData.Count = 0 Then
-            Return 0
-        End If
-
         If lstStuSyunoInfoData.Count > 0 Then
             For intCnt As Integer = 0 To lstStuSyunoInfoData.Count - 1
                 ' Dates are compared as strings, which orders them correctly only while all of
@@ -94,6 +89,9 @@ Partial Public Class DY1201
                     strRtnSyunouDate = lstStuSyunoInfoData(intCnt).SyunoDate
                 End If
             Next
+        Else
+            ' With no matching record there is no oldest date, so the count is 0.
+            Return 0
         End If
 
         ' This counts the days from the oldest dispensing to the target date, e.g. 10 when the

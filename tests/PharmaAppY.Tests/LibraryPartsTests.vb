@@ -58,6 +58,8 @@ Public Class LibraryPartsTests
     Public Sub RiyousyaInfo_LoadsSeedResident()
         Session.Login()
         Dim usc As UscRiyousyaInfo = Nothing
+        Dim jobNoBirth = CType(Session.Server.Store("Patients"), Newtonsoft.Json.Linq.JArray).Cast(Of Newtonsoft.Json.Linq.JObject).Single(Function(p) CStr(p("RiyouCD")) = "000003")
+        Dim strBirthDate = CStr(jobNoBirth("BirthDate"))
         Dim frm = Ui.Run(Function()
                              usc = New UscRiyousyaInfo
                              Dim f = ShowOnForm(usc)
@@ -74,14 +76,14 @@ Public Class LibraryPartsTests
 
             '-- 生年月日のない利用者を続けて読むと、前の人の生年月日は消える
             SyncLock Session.Server.SyncRoot
-                CType(Session.Server.Store("Patients"), Newtonsoft.Json.Linq.JArray).Cast(Of Newtonsoft.Json.Linq.JObject).Single(Function(p) CStr(p("RiyouCD")) = "000003")("BirthDate") = ""
+                jobNoBirth("BirthDate") = ""
             End SyncLock
             Ui.Run(Sub() usc.LoadRiyousyaInfoAsync(Today.ToString("yyyyMMdd"), "000003"))
             Assert.True(Ui.WaitFor(Function() usc.lblNyukyosyaNm.Text.EndsWith("田中 ヨシ")))
             Assert.Equal("", Ui.Run(Function() usc.lblBirthDate.Text))
         Finally
             SyncLock Session.Server.SyncRoot
-                CType(Session.Server.Store("Patients"), Newtonsoft.Json.Linq.JArray).Cast(Of Newtonsoft.Json.Linq.JObject).Single(Function(p) CStr(p("RiyouCD")) = "000003")("BirthDate") = "19351120"
+                jobNoBirth("BirthDate") = strBirthDate
             End SyncLock
             Ui.Run(Sub() frm.Close())
         End Try
