@@ -104,7 +104,7 @@ Partial Public Class FY1100
     '/*  改訂履歴：2015/05/21 ワークフロー管理対応                               */
     '/*　　　　：2015/05/21 DY1100の中に連絡情報を表示する [5/22]               */
     '/**************************************************************************/
-    Public Async Sub ShowDlgRenraku(ByVal enmRenraku As EnmRenrakuType, ByVal sender As Object)
+    Public Async Function ShowDlgRenraku(ByVal enmRenraku As EnmRenrakuType, ByVal sender As Object) As Task
         ' sender must be a control that sits in a cell of the table managed by m_objIchiranMgr.
         ' The cast throws for any other object.
         Dim ctlSender As Windows.Forms.Control = CType(sender, Windows.Forms.Control)
@@ -122,10 +122,10 @@ Partial Public Class FY1100
 
         '保存する連絡情報(薬局・施設)を選択する[5/22]
         Dim strRenraku As String = ""
-        ' For any other type, strRenraku stays empty.
-        If enmRenraku = RENRAKUTYPE_SHISETSU Then
+        ' For any other type, or when no row matches, strRenraku stays empty.
+        If rowSelect.Length > 0 AndAlso enmRenraku = RENRAKUTYPE_SHISETSU Then
             strRenraku = rowSelect(0).施設連絡情報
-        ElseIf enmRenraku = RENRAKUTYPE_YAKKYOKU Then
+        ElseIf rowSelect.Length > 0 AndAlso enmRenraku = RENRAKUTYPE_YAKKYOKU Then
             strRenraku = rowSelect(0).薬局連絡情報
         End If
 
@@ -140,7 +140,7 @@ Partial Public Class FY1100
             End If
 
         End If
-    End Sub
+    End Function
 
 #End Region
 
@@ -207,12 +207,10 @@ Partial Public Class FY1100
         End Try
     End Sub
 
-    Private Sub btnRenrakuStoY_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Async Sub btnRenrakuStoY_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         '施設→薬局連絡情報の記入及び取得処理
         Try
-            ' ShowDlgRenraku is an Async Sub, so an exception raised after its first Await does
-            ' not reach this Catch.
-            ShowDlgRenraku(RENRAKUTYPE_SHISETSU, sender)
+            Await ShowDlgRenraku(RENRAKUTYPE_SHISETSU, sender)
 
         Catch ex As Exception
             AddExceptionInfo(ex)
@@ -221,10 +219,10 @@ Partial Public Class FY1100
         End Try
     End Sub
 
-    Private Sub btnRenrakuYtoS_Click(sender As System.Object, e As System.EventArgs)
+    Private Async Sub btnRenrakuYtoS_Click(sender As System.Object, e As System.EventArgs)
         '薬局→施設連絡情報の記入及び取得処理
         Try
-            ShowDlgRenraku(RENRAKUTYPE_YAKKYOKU, sender)
+            Await ShowDlgRenraku(RENRAKUTYPE_YAKKYOKU, sender)
         Catch ex As Exception
             AddExceptionInfo(ex)
             OutputException(Me, ex)

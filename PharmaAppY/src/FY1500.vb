@@ -300,9 +300,9 @@ Public Class FY1500
         GtbNissu.Enabled = v_bEnable
         GtxNissu.Enabled = v_bEnable
 
-        ' Edit and delete need more than one drug row on display. With one row or none they stay
-        ' disabled, whatever v_bEnable says.
-        If m_dtbDispYakuzai.Rows.Count > 1 Then
+        ' Edit and delete need a drug row on display. With none they stay disabled, whatever
+        ' v_bEnable says.
+        If m_dtbDispYakuzai.Rows.Count > 0 Then
             ' 薬情データがある時
             btnDelete.Enabled = v_bEnable
             btnEdit.Enabled = v_bEnable
@@ -318,7 +318,7 @@ Public Class FY1500
     ''' </summary>
     Private Sub SetYakuControlEnable(ByVal v_bEnable As Boolean)
 
-        If m_dtbDispYakuzai.Rows.Count > 1 Then
+        If m_dtbDispYakuzai.Rows.Count > 0 Then
             ' 薬品データがある時　ボタン設定のみ
             btnDelete.Enabled = v_bEnable
             btnEdit.Enabled = v_bEnable
@@ -729,6 +729,8 @@ Public Class FY1500
         '日数から、開始日～終了日の日数を入力
         Dim dicNengappiJiten As New Dictionary(Of String, Dictionary(Of String, Single))                         ' 年月日／時点
         m_clsArrSyohoInf = New ClsSyohosenInfData(0) {}                                                       ' 処方箋サーバー登録データクラス
+        m_clsArrSyohoYakuzaiInf = Nothing
+        m_clsArrFukuyakuInf = Nothing
         Dim rowSyohosen As DSetCommon.TT_処方箋情報Row() = CType(m_dtbTT_処方箋情報.Select(
                     "処方コード ='" & m_strSyohoCD & "'"), DSetCommon.TT_処方箋情報Row())            ' 処方箋情報
         If rowSyohosen.Length > 0 Then
@@ -1409,8 +1411,8 @@ Public Class FY1500
     '--------------------------------------------------------------------------
     '　薬情一覧　行選択時イベント　薬剤情報一覧の内容を更新
     '--------------------------------------------------------------------------
-    Private Sub dgvYakujo_RowEnter(ByVal sender As System.Object,
-                            ByVal e As System.EventArgs) Handles dgvYakujo.RowEnter
+    Private Sub dgvYakujo_SelectionChanged(ByVal sender As System.Object,
+                            ByVal e As System.EventArgs) Handles dgvYakujo.SelectionChanged
 
         Try
 

@@ -67,6 +67,8 @@ Public Class DrugEntryTests
 
         AddDrug(frm, "ファモチジン錠10mg", "", "1", "1", "3")
         Assert.Equal({"ファモチジン錠10mg"}, Cells(frm.dgvIchiran, "薬名").ToArray())
+        '-- 薬剤が1件でも修正・削除できる
+        Assert.True(Ui.Run(Function() frm.btnEdit.Enabled AndAlso frm.btnDelete.Enabled))
 
         Ui.TakeMessages()
         Ui.Run(Sub() frm.btnSave.PerformClick())
@@ -104,9 +106,12 @@ Public Class DrugEntryTests
         Ui.Run(Sub() dlgReport.Dispose())
         Assert.Same(frm2, Session.Active())
 
-        '-- 同じ日の次の処方は 002（11桁の最大コードの末尾3桁＋1）
+        '-- 同じ日の次の処方は 002（11桁の最大コードの末尾3桁＋1）。001を保存した後に薬剤なしで保存しても、001の薬は入らない
+        Ui.Run(Sub() frm2.btnSave.PerformClick())
         Ui.Run(Sub() frm2.btnYakujoAdd.PerformClick())
         Assert.Equal("20200110002", Ui.Run(Function() frm2.GetSyohoCD))
+        Ui.Run(Sub() frm2.btnSave.PerformClick())
+        Assert.Empty(DoseRecords("20200110002"))
     End Sub
 
     <Fact>

@@ -164,6 +164,23 @@ Public Class MedicationListTests
         Assert.True(Ui.Run(Function() dlg2.Visible))
         Ui.Run(Sub() dlg2.btnBack.PerformClick())
         Assert.True(Ui.WaitFor(Function() Not dlg2.Visible))
+
+        '-- 保存後の一覧の読み直しに失敗すると、エラーを出して一覧を閉じる
+        Dim dlg3 = OpenDY1101(frm.gccTblIchiran.Controls("btnRenrakuYtoS0"))
+        Dim strBase = ClientDefines.c_strApiBaseUrl
+        Try
+            Ui.TakeMessages()
+            Ui.Run(Sub()
+                       AddHandler dlg3.FormClosed, Sub() ClientDefines.c_strApiBaseUrl = "http://127.0.0.1:1/"
+                       dlg3.gccTbxRenrakuJiko.Text = "朝食後の薬も一包化しました"
+                       dlg3.btnSave.PerformClick()
+                   End Sub)
+            Assert.True(Ui.WaitFor(Function() TypeOf Session.Active() Is PharmaAppY.FY0020))
+            Assert.Contains(Ui.TakeMessages(), Function(m) m.Contains("ネットワークに接続できません"))
+        Finally
+            ClientDefines.c_strApiBaseUrl = strBase
+        End Try
+        Assert.Equal("朝食後の薬も一包化しました", CStr(Notes("000011").Single()("GReJikou")))
     End Sub
 
     <Fact>
