@@ -120,16 +120,16 @@ Partial Public Class FY1100
         Dim strWhere As String = "施設コード = '" & strShisetsuCode & "'" & " AND " & "利用者コード ='" & strUserCode & "'" & " AND " & "処方コード ='" & strYakujousyoNo & "'"
         Dim rowSelect() As DSetIchiran.FY1100Row = CType(m_dtbAllPage.Select(strWhere), DSetIchiran.FY1100Row())
 
-        '保存する連絡情報(薬局・施設)を選択する[5/22]
-        Dim strRenraku As String = ""
-        ' For any other type, or when no row matches, strRenraku stays empty.
-        If rowSelect.Length > 0 AndAlso enmRenraku = RENRAKUTYPE_SHISETSU Then
-            strRenraku = rowSelect(0).施設連絡情報
-        ElseIf rowSelect.Length > 0 AndAlso enmRenraku = RENRAKUTYPE_YAKKYOKU Then
-            strRenraku = rowSelect(0).薬局連絡情報
-        End If
-
         If rowSelect.Length > 0 Then
+            '保存する連絡情報(薬局・施設)を選択する[5/22]
+            Dim strRenraku As String = ""
+            ' For any other type, strRenraku stays empty.
+            If enmRenraku = RENRAKUTYPE_SHISETSU Then
+                strRenraku = rowSelect(0).施設連絡情報
+            ElseIf enmRenraku = RENRAKUTYPE_YAKKYOKU Then
+                strRenraku = rowSelect(0).薬局連絡情報
+            End If
+
             Dim dlgRenraku As New DY1101(enmRenraku, strShisetsuCode, strUserCode, strYakujousyoNo, m_strTaisyoDate, strRenraku, rowSelect(0).施設名, rowSelect(0).利用者氏名)
 
             c_frmParent.SetDialog(Me, dlgRenraku)
